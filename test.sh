@@ -1,0 +1,11 @@
+#!/bin/bash
+# Builds everything (the program, Report.dll, the stand-ins in stubs/, the tests) and runs the tests
+# under Mono and Xvfb.
+set -e
+cd "$(dirname "$0")"
+export MONO_IOMAP=all LANG=ja_JP.UTF-8 LC_ALL=ja_JP.UTF-8
+dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
+bash stubs/printer/setup-printer.sh
+RUNNER="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
+cd tests/bin/Debug/net48
+xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" Tests.dll -noshadow -parallel none "$@"
