@@ -60,6 +60,10 @@ Friend Module bas共通変数
     Public Const gstr拡張子 As String = ".accdb"
     Public Const gstr拡張子_mdb As String = ".mdb"
 
+    '閉じるボタン（WM_SYSCOMMAND の SC_CLOSE）の無効処理用
+    Public Const WM_SYSCOMMAND As Integer = &H112
+    Public Const SC_CLOSE As Integer = &HF060
+
     Public Enum gnum印刷区分
         プレビュー = 1
         印刷 = 2
