@@ -245,9 +245,9 @@ Partial Friend Class frm2010個人情報
                     ' them by date. Example: birthday in October, today in March, DateDiff gives
                     ' 44, "0301" < "1005", so the age shown is 43.
                     If VB6Format(Today, "MMdd") < VB6Format(imdte_生年月日.Value, "MMdd") Then
-                        imnum_年齢.Value = DateDiff(DateInterval.Year, imdte_生年月日.Value, Today) - 1
+                        imnum_年齢.Value = DateDiff(DateInterval.Year, CDate(imdte_生年月日.Value), Today) - 1
                     Else
-                        imnum_年齢.Value = DateDiff(DateInterval.Year, imdte_生年月日.Value, Today)
+                        imnum_年齢.Value = DateDiff(DateInterval.Year, CDate(imdte_生年月日.Value), Today)
                     End If
                     If objRow("メモ").ToString <> はafter仮値 Then
                         imtxt_メモ.Text = objRow("メモ").ToString

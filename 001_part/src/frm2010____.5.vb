@@ -271,11 +271,11 @@ Partial Friend Class frm2010個人情報
 						
 						' The code is built from characters 1-2, 4-5 and 7-8 of the combo text,
 						' skipping positions 3 and 6, e.g. "12-34-56 …" becomes "123456".
-						datRec.Rows(i).Item("所属コード") = Left(cbo_所属.Text, 2) & Mid(cbo_所属.Text, 4, 2) & Mid(cbo_所属.Text, 7, 2)
+						datRec.Rows(i).Item("所属コード") = VB.Left(cbo_所属.Text, 2) & Mid(cbo_所属.Text, 4, 2) & Mid(cbo_所属.Text, 7, 2)
 						' The occupation code is the first two characters of the combo text and
 						' the work-type code is the first character.
-						datRec.Rows(i).Item("職業コード") = Left(cbo_職業.Text, 2)
-						datRec.Rows(i).Item("就業形態コード") = Left(cbo_就業形態.Text, 1)
+						datRec.Rows(i).Item("職業コード") = VB.Left(cbo_職業.Text, 2)
+						datRec.Rows(i).Item("就業形態コード") = VB.Left(cbo_就業形態.Text, 1)
 						' The join date is set only on insert. The update path keeps the stored
 						' value and checks the birth date against it.
 						datRec.Rows(i).Item("入団年月日") = Today
@@ -545,9 +545,9 @@ Partial Friend Class frm2010個人情報
 							datRec.Rows(i).Item("電話勤務先") = System.DBNull.Value
 						End If
 						
-						datRec.Rows(i).Item("所属コード") = Left(cbo_所属.Text, 2) & Mid(cbo_所属.Text, 4, 2) & Mid(cbo_所属.Text, 7, 2)
-						datRec.Rows(i).Item("職業コード") = Left(cbo_職業.Text, 2)
-						datRec.Rows(i).Item("就業形態コード") = Left(cbo_就業形態.Text, 1)
+						datRec.Rows(i).Item("所属コード") = VB.Left(cbo_所属.Text, 2) & Mid(cbo_所属.Text, 4, 2) & Mid(cbo_所属.Text, 7, 2)
+						datRec.Rows(i).Item("職業コード") = VB.Left(cbo_職業.Text, 2)
+						datRec.Rows(i).Item("就業形態コード") = VB.Left(cbo_就業形態.Text, 1)
 						
 						If Trim(imtxt_メモ.Text) <> "" Then
 							datRec.Rows(i).Item("メモ") = Trim(imtxt_メモ.Text)

@@ -338,7 +338,7 @@ Partial Friend Class frm2020階級情報
                         '団員番号 = imtxt_団員番号.Text
                         objDataTable.Rows(0).Item("団員番号") = CInt(imtxt_団員番号.Text)
                         '請求基礎階級コード = left(imtxt_基礎階級.Text, 1)
-                        objDataTable.Rows(0).Item("請求基礎階級コード") = CInt(Left(imtxt_基礎階級.Text, 1))
+                        objDataTable.Rows(0).Item("請求基礎階級コード") = CInt(Microsoft.VisualBasic.Left(imtxt_基礎階級.Text, 1))
                         objDataTable.Rows(0).Item("退職年度") = CInt(int年度)
 
                         '所属部門コード の設定
@@ -353,7 +353,7 @@ Partial Friend Class frm2020階級情報
                         'データが存在する場合は更新(団員が存在するので自動更新となるが)
 
                         objDataTable.Rows(0).Item("団員番号") = CInt(imtxt_団員番号.Text)
-                        objDataTable.Rows(0).Item("請求基礎階級コード") = CInt(Left(imtxt_基礎階級.Text, 1))
+                        objDataTable.Rows(0).Item("請求基礎階級コード") = CInt(Microsoft.VisualBasic.Left(imtxt_基礎階級.Text, 1))
                         objDataTable.Rows(0).Item("退職年度") = CInt(int年度)
 
                         '所属部門コード　の設定
