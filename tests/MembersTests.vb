@@ -1,0 +1,381 @@
+Imports System.Reflection
+
+''' <summary>
+''' Member screens (issue 6): personal info (frm2010), ranks and periods (frm2020 with frm2021/2022/2023),
+''' awards (frm2030) and search (frm2040), opened as the main menu opens them (their default instances),
+''' on a brigade file made as screen 6020 makes one (a copy of default\default.accdb with T_団体/T_消防団).
+''' Modal dialogs and message boxes are driven by a timer on the UI thread.
+''' </summary>
+Public Class MembersTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
+    Private Const DbName As String = "members_test.accdb"
+    Private ReadOnly _boxes As New List(Of String)
+    Private ReadOnly _answers As New Queue(Of DialogResult)
+    Private ReadOnly _steps As New Queue(Of KeyValuePair(Of String, Action(Of Object)))
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        Dim db As New 請求システム.MdbAccess
+        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        ' The rows screen 6020 writes, and the code rows screens 6013/6014 would add.
+        Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "パスワード", "      ", "直接支給フラグ", False, "更新年月日", Today)
+        Add("T_消防団", "消防団名", "テスト消防団", "条例定員数", 100, "更新年月日", Today)
+        Dim code As String = Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0).ToString()
+        Add("T_所属コード", "消防団コード", code, "所属コード", "010101", "所属名", "第一分団")
+        Add("T_所属コード", "消防団コード", code, "所属コード", "010102", "所属名", "第二分団")
+        Add("T_表彰コード", "消防団コード", code, "表彰コード", 1, "表彰名", "団長表彰")
+        SetGlobal("gstr消防団DB名称", DbName)
+        SetGlobal("gstrファイル名", DbName)
+        SetGlobal("gstr消防団名", "テスト消防団")
+        SetGlobal("gstr消防団コード", code)
+        SetGlobal("gstr内部番号", "")
+        SetGlobal("gbln個人新規", False)
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        For Each g In {"gstr消防団DB名称", "gstrファイル名", "gstr消防団名", "gstr消防団コード", "gstr内部番号"}
+            SetGlobal(g, Nothing)
+        Next
+        For Each g In {"gbln個人新規", "gbln変更", "gbln仮登録", "gbln勤務除算変更"}
+            SetGlobal(g, False)
+        Next
+    End Sub
+
+    ' ---- helpers ----
+
+    Private Shared Sub SetGlobal(name As String, value As Object)
+        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
+    End Sub
+
+    Private Shared Function GetGlobal(name As String) As Object
+        Return Prog.GetType("請求システム.bas共通変数").GetField(name).GetValue(Nothing)
+    End Function
+
+    ''' <summary>Answers message boxes (queued answers, else Yes) and runs the queued steps on the dialogs they name.</summary>
+    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
+                Dim answer = If(_answers.Count > 0, _answers.Dequeue(), DialogResult.Yes)
+                f.DialogResult = answer
+                Return
+            End If
+        Next
+        If _steps.Count > 0 Then
+            Dim target = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Name = _steps.Peek().Key AndAlso x.Visible)
+            If target IsNot Nothing Then
+                Dim s = _steps.Dequeue()
+                target.BeginInvoke(Sub() s.Value.Invoke(target))
+            End If
+        End If
+    End Sub
+
+    ''' <summary>Queues what to do on a dialog once it shows.</summary>
+    Private Sub OnDialog(name As String, act As Action(Of Object))
+        _steps.Enqueue(New KeyValuePair(Of String, Action(Of Object))(name, act))
+    End Sub
+
+    ''' <summary>The form's default instance (My.Forms), opened with Show as frm1000 opens it.</summary>
+    Private Shared Function Open(name As String) As Object
+        Dim f As Form = DefaultForm(name)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Function DefaultForm(name As String) As Form
+        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Return DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
+    End Function
+
+    Private Shared Function C(f As Object, name As String) As Object
+        Return DirectCast(f, Form).Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Sub Click(f As Object, name As String)
+        DirectCast(C(f, name), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Msg(f As Object) As String
+        Return C(f, "lbl_メッセージ").Text
+    End Function
+
+    ''' <summary>Selects the combo item that starts with the given text.</summary>
+    Private Shared Sub Pick(f As Object, name As String, start As String)
+        Dim cb As ComboBox = C(f, name)
+        cb.SelectedIndex = cb.Items.Cast(Of Object).ToList().FindIndex(Function(x) x.ToString().StartsWith(start))
+    End Sub
+
+    Private Shared Function Query(sql As String) As DataTable
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Return db.Query(sql)
+        Finally
+            db.DisConnect()
+        End Try
+    End Function
+
+    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
+    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
+            Dim r = t.NewRow()
+            For i = 0 To pairs.Length - 1 Step 2
+                r(CStr(pairs(i))) = pairs(i + 1)
+            Next
+            t.Rows.Add(r)
+            db.SetTable(t, table, 1, "")
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
+    ''' <summary>Registers a member on frm2010 as a clerk does (新規, fields, 登録) and returns its 内部番号.</summary>
+    Private Function NewMember(name As String, kana As String, born As Date, section As String) As String
+        Dim f = Open("frm2010個人情報")
+        Click(f, "cmd_新規")
+        C(f, "imtxt_氏名").Text = name
+        C(f, "imtxt_カナ").Text = kana
+        C(f, "imdte_生年月日").Value = born
+        Pick(f, "cbo_所属", section)
+        Pick(f, "cbo_職業", "01")
+        Pick(f, "cbo_就業形態", "1")
+        Click(f, "cmd_登録")          ' 登録してもよろしいですか？ → Yes; 階級情報も登録して下さい。 → OK; frm2020 opens
+        Dim no = CStr(GetGlobal("gstr内部番号"))
+        For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
+            x.Dispose()
+        Next
+        Return no
+    End Function
+
+    ''' <summary>Enters one service period in frm2021 (opened from frm2020's 勤務 新規).</summary>
+    Private Sub ServiceDialog(rank As String, fromDate As Date, toDate As Date?, reentry As Boolean)
+        OnDialog("frm2021勤務情報", Sub(d)
+                                    Pick(d, "cbo_階級", rank)
+                                    C(d, "_imdte_勤務期間_0").Value = fromDate
+                                    C(d, "_imdte_勤務期間_1").Value = toDate
+                                    C(d, "_chk_状態_0").Checked = reentry
+                                    If toDate IsNot Nothing Then
+                                        C(d, "_chk_状態_1").Checked = True
+                                        Pick(d, "cbo_退職事由", "01")
+                                    End If
+                                    Click(d, "cmd_仮登録")
+                                End Sub)
+    End Sub
+
+    ' ---- jobs ----
+
+    <Fact>
+    Public Sub Job09_PersonalInfo_NewCheckRegisterMoveChangeDelete()
+        Dim f = Open("frm2010個人情報")
+        Click(f, "cmd_新規")
+        Assert.Equal("000001", C(f, "imtxt_団員番号").Text)
+        Click(f, "cmd_登録")
+        Assert.Equal("入力必須項目です。入力して下さい。", Msg(f))
+        f.Dispose()
+
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        Dim b = NewMember("消防　二郎", "ｼｮｳﾎﾞｳ ｼﾞﾛｳ", #5/2/1975#, "01-01-02")
+        Assert.Contains("階級情報も登録して下さい。", _boxes)
+        Dim rows = Query("SELECT 団員番号, 氏名, 検索カナ氏名, 所属コード FROM T_団員 ORDER BY 団員番号")
+        Assert.Equal(2, rows.Rows.Count)
+        Assert.Equal("消防　二郎", rows.Rows(1)("氏名"))
+        Assert.Equal("010102", rows.Rows(1)("所属コード"))
+
+        ' Open the first, move to the next, change the address and register.
+        SetGlobal("gstr内部番号", a)
+        f = Open("frm2010個人情報")
+        Assert.Equal("消防　一郎", C(f, "imtxt_氏名").Text)
+        Click(f, "_cmd_移動_1")
+        Assert.Equal("消防　二郎", C(f, "imtxt_氏名").Text)
+        Click(f, "_cmd_移動_1")
+        Assert.Equal("最後の団員です。", Msg(f))
+        C(f, "_imtxt_住所_0").Text = "東京都千代田区"
+        Click(f, "cmd_登録")
+        Assert.Equal("登録しました。", Msg(f))
+        Assert.Equal("東京都千代田区", Query("SELECT 住所1 FROM T_団員 WHERE 内部番号 = " & b).Rows(0)(0))
+
+        ' Delete the second member.
+        Click(f, "cmd_削除")
+        Assert.Equal("削除しました。", Msg(f))
+        Assert.Equal(1, Query("SELECT * FROM T_団員").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Job11_Ranks_PeriodsDeductionPaymentRegisterAndRollback()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        SetGlobal("gstr内部番号", a)
+        Dim f = Open("frm2020階級情報")
+
+        ' Service 2000/04/01–2010/03/31 (rank 7, retired), deduction 2005/04/01–2006/03/31, re-entry 2012/04/01–2020/03/31 (rank 5).
+        ServiceDialog("07", #4/1/2000#, #3/31/2010#, False)
+        Click(f, "_cmd_新規_0")
+        OnDialog("frm2022除算情報", Sub(d)
+                                    C(d, "_imdte_除算期間_0").Value = #4/1/2005#
+                                    C(d, "_imdte_除算期間_1").Value = #3/31/2006#
+                                    Pick(d, "cbo_除算理由", "01")
+                                    Click(d, "cmd_仮登録")
+                                End Sub)
+        Click(f, "_cmd_新規_1")
+        ServiceDialog("05", #4/1/2012#, #3/31/2020#, True)
+        Click(f, "_cmd_新規_0")
+        Assert.Equal(2, DirectCast(C(f, "pfgrd_勤務情報"), DataGridView).RowCount)
+
+        Click(f, "cmd_登録")
+        Assert.Equal("登録しました。", Msg(f))
+        Assert.Equal("18", C(f, "imtxt_勤務年").Text)
+        Assert.Equal("1", C(f, "imtxt_除算年").Text)
+        Assert.Equal("17", C(f, "imtxt_基礎勤務年").Text)
+        Dim target = Query("SELECT 請求基礎階級コード, 請求基礎勤務年, 請求基礎勤務月 FROM T_請求対象者 WHERE 内部番号 = " & a)
+        Assert.Equal(1, target.Rows.Count)
+
+        ' A payment entered in frm2023, then leaving without 登録 restores the member.
+        OnDialog("frm2023支給情報", Sub(d)
+                                    C(d, "_imdte_支給年月日").Value = #6/1/2020#
+                                    Pick(d, "cbo_支給基礎階級", "05")
+                                    C(d, "imtxt_支給年数").Text = "17"
+                                    C(d, "imtxt_支給月数").Text = "0"
+                                    C(d, "imtxt_支給金額").Text = "300000"
+                                    Click(d, "cmd_仮登録")
+                                End Sub)
+        Click(f, "_cmd_新規_2")
+        Assert.Equal(1, DirectCast(C(f, "pfgrd_支給情報"), DataGridView).RowCount)
+        Assert.Equal(1, Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a).Rows.Count)
+        Click(f, "_cmd_戻る_98")      ' 現在までの仮登録内容を登録しなくてもよろしいですか？ → Yes
+        Assert.Equal(0, Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a).Rows.Count)
+        Assert.Equal(2, Query("SELECT * FROM T_勤務情報 WHERE 内部番号 = " & a).Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Job12_Awards_AddChangeDelete()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        SetGlobal("gstr内部番号", a)
+        Dim f = Open("frm2030表彰情報")
+        Click(f, "cmd_新規")
+        Pick(f, "cbo_表彰名", "01")
+        C(f, "imdte_授与年月日").Value = Today
+        Click(f, "cmd_登録")
+        Assert.Equal("登録しました。", Msg(f))
+        Dim grid As DataGridView = C(f, "pfgrd_表彰")
+        Assert.Equal(1, grid.RowCount)
+
+        grid.Rows(0).Selected = True
+        grid.CurrentCell = grid.Rows(0).Cells(0)
+        Click(f, "cmd_選択")
+        C(f, "imdte_授与年月日").Value = Today.AddDays(-1)
+        Click(f, "cmd_登録")
+        Assert.Equal(Today.AddDays(-1), CDate(Query("SELECT 授与年月日 FROM T_表彰情報").Rows(0)(0)).Date)
+
+        grid.Rows(0).Selected = True
+        grid.CurrentCell = grid.Rows(0).Cells(0)
+        Click(f, "cmd_選択")
+        Click(f, "cmd_削除")
+        Assert.Equal("削除しました。", Msg(f))
+        Assert.Equal(0, Query("SELECT * FROM T_表彰情報").Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Job13_Search_ConditionsAndStatus()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        Dim b = NewMember("消防　二郎", "ｼｮｳﾎﾞｳ ｼﾞﾛｳ", #5/2/1975#, "01-01-02")
+        Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
+        Add("T_勤務情報", "内部番号", CInt(b), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2001#, "退職フラグ", False, "更新年月日", Today)
+
+        SetGlobal("gstrFormName", "frm2010個人情報")
+        Dim f As Form = DefaultForm("frm2040検索")
+        f.Show()
+        Application.DoEvents()
+        Dim grid As DataGridView = C(f, "pfgrd_検索")
+        ' No condition.
+        Click(f, "cmd_検索")
+        Assert.Equal("検索条件を1つ以上入力して下さい。", Msg(f))
+        ' カナ氏名 "ｼﾞﾛｳ" finds the second member only.
+        C(f, "_chk_検索_2").Checked = True
+        C(f, "imtxt_カナ").Text = "ｼﾞﾛｳ"
+        C(f, "_opt_状態_2").Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal("検索件数 1件です。", Msg(f))
+        Assert.Equal("消防　二郎", grid.Rows(0).Cells("氏名").Value)
+        ' 所属 and the retired status.
+        Click(f, "cmd_クリア")
+        C(f, "_chk_検索_0").Checked = True
+        C(f, "_imtxt_団員番号_0").Text = "1"
+        C(f, "_imtxt_団員番号_1").Text = "2"
+        C(f, "_opt_状態_1").Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal(1, grid.RowCount)
+        Assert.Equal("消防　一郎", grid.Rows(0).Cells("氏名").Value)
+        ' Choosing the row hands the member over.
+        grid.Rows(0).Selected = True
+        Click(f, "cmd_選択")
+        Assert.Equal(a, GetGlobal("gstr内部番号"))
+    End Sub
+
+    ' ---- the rules the jobs rest on ----
+
+    ''' <summary>Service months and rank across a deduction inside the first period and a re-entry.</summary>
+    <Fact>
+    Public Sub Rule_RankComputation_DeductionAndReentry()
+        Dim m = Prog.GetType("請求システム.bas共通変数")
+        Dim SetArr = Sub(n As String, i As Integer, v As Object) DirectCast(m.GetField(n).GetValue(Nothing), Array).SetValue(v, i)
+        Dim svc = {New Object() {7, #4/1/2000#, #3/31/2010#, True, False}, New Object() {5, #4/1/2012#, #3/31/2020#, True, True}}
+        For i = 1 To 33
+            Dim s = If(i <= 2, svc(i - 1), New Object() {999, #1/1/1900#, #1/1/1900#, False, False})
+            SetArr("gint勤務階級コード", i, CShort(s(0)))
+            SetArr("gdte勤務自勤務期間", i, s(1))
+            SetArr("gdte勤務至勤務期間", i, s(2))
+            SetArr("gbln勤務退職フラグ", i, s(3))
+            SetArr("gbln勤務再入団フラグ", i, s(4))
+        Next
+        For i = 1 To 49
+            SetArr("gint除算除算コード", i, CShort(If(i = 1, 1, 999)))
+            SetArr("gdte除算自除算年月日", i, If(i = 1, #4/1/2005#, #1/1/1900#))
+            SetArr("gdte除算至除算年月日", i, If(i = 1, #3/31/2006#, #1/1/1900#))
+        Next
+        SetGlobal("gdte直近支給日", #1/1/1900#)
+        Dim ds As New DataSet
+        ds.ReadXml(Prog.GetManifestResourceStream("請求システム.WorkDataSet.xsd"), XmlReadMode.ReadSchema)
+        Dim common = Prog.GetType("請求システム.bas共通処理")
+        common.GetMethod("gs_階級算出作成").Invoke(Nothing, {ds})
+        Assert.Equal(216S, GetGlobal("gint勤務月数"))
+        Assert.Equal(12S, GetGlobal("gint除算月数"))
+        Assert.Equal(204S, GetGlobal("gint退職月数"))
+        Assert.Equal(#3/31/2020#, GetGlobal("gdte最終退職日"))
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            common.GetMethod("gs_請求基礎階級取得").Invoke(Nothing, {db, ds})
+        Finally
+            db.DisConnect()
+        End Try
+        Assert.Equal(5S, GetGlobal("gint退職階級"))
+    End Sub
+
+    ''' <summary>The payment dialog's required fields: no payment rank → its message, nothing written.</summary>
+    <Fact>
+    Public Sub Rule_PaymentDialog_RequiredField()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
+        SetGlobal("gstr内部番号", a)
+        SetGlobal("gstr自勤務年月日", "")
+        Dim d As Form = DefaultForm("frm2023支給情報")
+        d.Show()
+        Application.DoEvents()
+        C(d, "imtxt_支給年数").Text = "10"
+        Click(d, "cmd_仮登録")
+        Assert.Equal("支給基礎階級を入力して下さい。", Msg(d))
+        Assert.Equal(0, Query("SELECT * FROM T_支給情報").Rows.Count)
+    End Sub
+End Class
