@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports SqliteOleDb
 Imports Microsoft.Office.Interop
 
 ''' <summary>
