@@ -122,8 +122,22 @@ Namespace SqliteOleDb
                         p.DbType = DbType.Double
                         p.Value = CDbl(d)
                     End If
+                ElseIf TypeOf v Is String OrElse TypeOf v Is Char Then
+                    p.DbType = DbType.String
+                ElseIf TypeOf v Is Integer OrElse TypeOf v Is Long OrElse TypeOf v Is Short OrElse TypeOf v Is Byte Then
+                    p.DbType = DbType.Int64
+                ElseIf TypeOf v Is Double OrElse TypeOf v Is Single Then
+                    p.DbType = DbType.Double
+                ElseIf TypeOf v Is Byte() Then
+                    p.DbType = DbType.Binary
                 End If
             Next
+            If Environment.GetEnvironmentVariable("OLEDB_TRACE") <> "" Then
+                Console.Error.WriteLine(_inner.CommandText)
+                For Each p As SqliteParameter In _inner.Parameters
+                    Console.Error.WriteLine("  " & p.ParameterName & " " & p.DbType.ToString() & " = " & If(p.Value Is Nothing, "(nothing)", p.Value.ToString()))
+                Next
+            End If
             Return _inner
         End Function
 

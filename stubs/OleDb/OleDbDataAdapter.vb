@@ -60,6 +60,8 @@ Namespace SqliteOleDb
         Public Sub New()
             QuotePrefix = "["
             QuoteSuffix = "]"
+            ' Updates and deletes find the row by its primary key.
+            ConflictOption = ConflictOption.OverwriteChanges
         End Sub
         Public Sub New(adapter As OleDbDataAdapter)
             Me.New()
