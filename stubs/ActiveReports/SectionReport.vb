@@ -109,6 +109,11 @@ Namespace Global.GrapeCity.ActiveReports
 
     Public Class SectionCollection
         Inherits List(Of Section)
+        Default Public Overloads ReadOnly Property Item(name As String) As Section
+            Get
+                Return Me.First(Function(s) s.Name = name)
+            End Get
+        End Property
     End Class
 
     Public Class StyleSheet

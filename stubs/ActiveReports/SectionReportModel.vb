@@ -57,6 +57,11 @@ Namespace Global.GrapeCity.ActiveReports.SectionReportModel
 
     Public Class ControlCollection
         Inherits List(Of ARControl)
+        Default Public Overloads ReadOnly Property Item(name As String) As ARControl
+            Get
+                Return Me.First(Function(c) c.Name = name)
+            End Get
+        End Property
     End Class
 
     Public Class Detail
