@@ -54,7 +54,7 @@ Partial Public Class R_個人別消防団員名簿
                 Key .key1 = detail("内部番号"),
                 Key .key2 = detail("明細番号")
                 } Select 内部番号 = ord.ord("内部番号"), 明細番号 = ord.ord("明細番号"), 団体名 = ord.ord("団体名"),
-            消防団名 = ord.ord("消防団名"), 団員番号 = ord.ord("団員番号"), ﾌﾘｶﾞﾅ = ord.ord("ﾌﾘｶﾞﾅ"),
+            消防団名 = ord.ord("消防団名"), 団員番号 = ord.ord("団員番号"), ﾌﾘｶﾞﾅ = ord.ord("フリガナ"),
             氏名 = ord.ord("氏名"), 生年月日 = ord.ord("生年月日"), 年齢 = ord.ord("年齢"), 性別 = ord.ord("性別"),
             所属分団等 = ord.ord("所属分団等"), 階級名 = ord.ord("階級名"),
             入団年月日1 = ord.ord("入団年月日1"), 入団年月日2 = ord.ord("入団年月日2"),
