@@ -6,19 +6,6 @@ Friend Class clsCryptFile
     '　関数宣言
     '**************************************************************************
     '
-    Private Declare Function CryptAcquireContext Lib "advapi32.dll" Alias "CryptAcquireContextA" (ByRef phProv As Integer, ByVal pszContainer As String, ByVal pszProvider As String, ByVal dwProvType As Integer, ByVal dwFlags As Integer) As Integer
-    Private Declare Function CryptGenKey Lib "advapi32.dll" (ByVal hProv As Integer, ByVal Algid As Integer, ByVal dwFlags As Integer, ByRef phKey As Integer) As Integer
-    Private Declare Function CryptGetUserKey Lib "advapi32.dll" (ByVal hProv As Integer, ByVal dwKeySpec As Integer, ByRef phUserKey As Integer) As Integer
-    Private Declare Function CryptExportKey Lib "advapi32.dll" (ByVal hKey As Integer, ByVal hExpKey As Integer, ByVal dwBlobType As Integer, ByVal dwFlags As Integer, ByVal pbData() As Byte, ByRef pdwDataLen As Integer) As Integer
-    Private Declare Function CryptDestroyKey Lib "advapi32.dll" (ByVal hKey As Integer) As Integer
-    Private Declare Function CryptCreateHash Lib "advapi32.dll" (ByVal hProv As Integer, ByVal Algid As Integer, ByVal hKey As Integer, ByVal dwFlags As Integer, ByRef phHash As Integer) As Integer
-    Private Declare Function CryptHashData Lib "advapi32.dll" (ByVal hHash As Integer, ByVal pbData As String, ByVal cbData As Integer, ByVal dwFlags As Integer) As Integer
-    Private Declare Function CryptDeriveKey Lib "advapi32.dll" (ByVal hProv As Integer, ByVal Algid As Integer, ByVal hBaseData As Integer, ByVal dwFlags As Integer, ByRef phKey As Integer) As Integer
-    Private Declare Function CryptEncrypt Lib "advapi32.dll" (ByVal hKey As Integer, ByVal hHash As Integer, ByVal Final As Integer, ByVal dwFlags As Integer, ByVal pbData() As Byte, ByRef pcbData As Integer, ByVal cbBuffer As Integer) As Integer
-    Private Declare Function CryptDecrypt Lib "advapi32.dll" (ByVal hKey As Integer, ByVal hHash As Integer, ByVal Final As Integer, ByVal dwFlags As Integer, ByVal pbData() As Byte, ByRef pdwDataLen As Integer) As Integer
-    Private Declare Function CryptReleaseContext Lib "advapi32.dll" (ByVal hProv As Integer, ByVal dwFlags As Integer) As Integer
-    Private Declare Function CryptDestroyHash Lib "advapi32.dll" (ByVal hHash As Integer) As Integer
-    Private Declare Function CryptImportKey Lib "advapi32.dll" (ByVal hProv As Integer, ByRef pbData() As Byte, ByVal dwDataLen As Integer, ByVal hPubKey As Integer, ByVal dwFlags As Integer, ByRef phKey As Integer) As Integer
 
 
     '**************************************************************************
