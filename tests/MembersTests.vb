@@ -21,8 +21,18 @@ Public Class MembersTests
         File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
         ' The rows screen 6020 writes, and the code rows screens 6013/6014 would add.
         Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "パスワード", "      ", "直接支給フラグ", False, "更新年月日", Today)
-        Add("T_消防団", "消防団名", "テスト消防団", "条例定員数", 100, "更新年月日", Today)
-        Dim code As String = Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0).ToString()
+        Dim code As String = ""
+        db.ConnectCurrentDB(DbName)
+        Try
+            Dim t = db.Query("SELECT * FROM T_消防団")      ' the template's row, filled in as frm6020 does
+            t.Rows(0)("消防団名") = "テスト消防団"
+            t.Rows(0)("条例定員数") = 100
+            t.Rows(0)("更新年月日") = Today
+            db.SetTable(t, "T_消防団", 0, "")
+            code = t.Rows(0)("消防団コード").ToString()
+        Finally
+            db.DisConnect()
+        End Try
         Add("T_所属コード", "消防団コード", code, "所属コード", "010101", "所属名", "第一分団")
         Add("T_所属コード", "消防団コード", code, "所属コード", "010102", "所属名", "第二分団")
         Add("T_表彰コード", "消防団コード", code, "表彰コード", 1, "表彰名", "団長表彰")
