@@ -15,6 +15,8 @@ Public Class MembersTests
     Private ReadOnly _answers As New Queue(Of DialogResult)
     Private ReadOnly _steps As New Queue(Of KeyValuePair(Of String, Action(Of Object)))
     Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private _modal As Form
+    Private _modalSince As Date
 
     Public Sub New()
         Dim db As New 請求システム.MdbAccess
@@ -47,6 +49,7 @@ Public Class MembersTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Stop()
+        Console.WriteLine(String.Join(" | ", _boxes))
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
@@ -79,6 +82,15 @@ Public Class MembersTests
                 Return
             End If
         Next
+        ' A dialog that nothing drives is closed after 10 s, and the test sees it in _boxes.
+        Dim modal = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
+        If modal Is Nothing OrElse modal IsNot _modal Then
+            _modal = modal
+            _modalSince = Now
+        ElseIf (_steps.Count = 0 OrElse _steps.Peek().Key <> modal.Name) AndAlso (Now - _modalSince).TotalSeconds > 10 Then
+            _boxes.Add("(left open) " & modal.Name & ": " & Msg(modal))
+            modal.Close()
+        End If
         If _steps.Count > 0 Then
             Dim target = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(x) x.Name = _steps.Peek().Key AndAlso x.Visible)
             If target IsNot Nothing Then
@@ -112,7 +124,17 @@ Public Class MembersTests
 
     Private Shared Sub Click(f As Object, name As String)
         DirectCast(C(f, name), Button).PerformClick()
-        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Selects a grid row as a click does (current cell and selection).</summary>
+    Private Shared Sub SelectRow(grid As DataGridView, i As Integer)
+        grid.CurrentCell = grid.Rows(i).Cells.Cast(Of DataGridViewCell).First(Function(x) x.Visible)
+        grid.Rows(i).Selected = True
+    End Sub
+
+    ''' <summary>No system error dialog and no dialog left open during the test.</summary>
+    Private Sub NoErrors()
+        Assert.DoesNotContain(_boxes, Function(x) x.Contains("システム管理者") OrElse x.StartsWith("(left open)"))
     End Sub
 
     Private Shared Function Msg(f As Object) As String
@@ -217,10 +239,20 @@ Public Class MembersTests
         Assert.Equal("登録しました。", Msg(f))
         Assert.Equal("東京都千代田区", Query("SELECT 住所1 FROM T_団員 WHERE 内部番号 = " & b).Rows(0)(0))
 
-        ' Delete the second member.
+        ' Find the second member again through 検索 (frm2040) and delete it.
+        OnDialog("frm2040検索", Sub(d)
+                                  C(d, "_chk_検索_2").Checked = True
+                                  C(d, "imtxt_カナ").Text = "ｼﾞﾛｳ"
+                                  Click(d, "cmd_検索")
+                                  SelectRow(C(d, "pfgrd_検索"), 0)
+                                  Click(d, "cmd_選択")
+                              End Sub)
+        Click(f, "cmd_検索")
+        Assert.Equal(b, GetGlobal("gstr内部番号"))
         Click(f, "cmd_削除")
         Assert.Equal("削除しました。", Msg(f))
         Assert.Equal(1, Query("SELECT * FROM T_団員").Rows.Count)
+        NoErrors()
     End Sub
 
     <Fact>
@@ -266,6 +298,7 @@ Public Class MembersTests
         Click(f, "_cmd_戻る_98")      ' 現在までの仮登録内容を登録しなくてもよろしいですか？ → Yes
         Assert.Equal(0, Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a).Rows.Count)
         Assert.Equal(2, Query("SELECT * FROM T_勤務情報 WHERE 内部番号 = " & a).Rows.Count)
+        NoErrors()
     End Sub
 
     <Fact>
@@ -281,19 +314,18 @@ Public Class MembersTests
         Dim grid As DataGridView = C(f, "pfgrd_表彰")
         Assert.Equal(1, grid.RowCount)
 
-        grid.Rows(0).Selected = True
-        grid.CurrentCell = grid.Rows(0).Cells(0)
+        SelectRow(grid, 0)
         Click(f, "cmd_選択")
         C(f, "imdte_授与年月日").Value = Today.AddDays(-1)
         Click(f, "cmd_登録")
         Assert.Equal(Today.AddDays(-1), CDate(Query("SELECT 授与年月日 FROM T_表彰情報").Rows(0)(0)).Date)
 
-        grid.Rows(0).Selected = True
-        grid.CurrentCell = grid.Rows(0).Cells(0)
+        SelectRow(grid, 0)
         Click(f, "cmd_選択")
         Click(f, "cmd_削除")
         Assert.Equal("削除しました。", Msg(f))
         Assert.Equal(0, Query("SELECT * FROM T_表彰情報").Rows.Count)
+        NoErrors()
     End Sub
 
     <Fact>
@@ -328,9 +360,10 @@ Public Class MembersTests
         Assert.Equal(1, grid.RowCount)
         Assert.Equal("消防　一郎", grid.Rows(0).Cells("氏名").Value)
         ' Choosing the row hands the member over.
-        grid.Rows(0).Selected = True
+        SelectRow(grid, 0)
         Click(f, "cmd_選択")
         Assert.Equal(a, GetGlobal("gstr内部番号"))
+        NoErrors()
     End Sub
 
     ' ---- the rules the jobs rest on ----
@@ -371,6 +404,7 @@ Public Class MembersTests
             db.DisConnect()
         End Try
         Assert.Equal(5S, GetGlobal("gint退職階級"))
+        NoErrors()
     End Sub
 
     ''' <summary>The payment dialog's required fields: no payment rank → its message, nothing written.</summary>
@@ -387,5 +421,6 @@ Public Class MembersTests
         Click(d, "cmd_仮登録")
         Assert.Equal("支給基礎階級を入力して下さい。", Msg(d))
         Assert.Equal(0, Query("SELECT * FROM T_支給情報").Rows.Count)
+        NoErrors()
     End Sub
 End Class

@@ -435,9 +435,9 @@ Friend Class frm2040検索
 			gbln個人新規 = False
 			検索表示判定 = False
 			
-			' The form is hidden, not closed, so the conditions and results survive for the next
-			' display.
-			Me.Visible = False
+			' The dialog ends with a result: the form is hidden, not disposed, so the conditions and
+			' results survive for the next display (hiding it alone leaves the caller disabled under Mono).
+			Me.DialogResult = System.Windows.Forms.DialogResult.OK
 			
 		Catch ex As Exception
 			gs_システムエラー処理(lbl_処理名.Text, ex.TargetSite.Name, False, "")
