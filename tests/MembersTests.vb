@@ -192,6 +192,19 @@ Public Class MembersTests
         Return no
     End Function
 
+    ''' <summary>Sets T_団員.入団年月日 as frm2020's 登録 does from the first service period.</summary>
+    Private Shared Sub SetJoined(no As String, d As Date)
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Dim t = db.Query("SELECT * FROM T_団員 WHERE 内部番号 = " & no)
+            t.Rows(0)("入団年月日") = d
+            db.SetTable(t, "T_団員", 0, "")
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
     ''' <summary>Enters one service period in frm2021 (opened from frm2020's 勤務 新規).</summary>
     Private Sub ServiceDialog(rank As String, fromDate As Date, toDate As Date?, reentry As Boolean)
         OnDialog("frm2021勤務情報", Sub(d)
@@ -305,10 +318,11 @@ Public Class MembersTests
     Public Sub Job12_Awards_AddChangeDelete()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         SetGlobal("gstr内部番号", a)
+        SetJoined(a, #4/1/2000#)
         Dim f = Open("frm2030表彰情報")
         Click(f, "cmd_新規")
         Pick(f, "cbo_表彰名", "01")
-        C(f, "imdte_授与年月日").Value = Today
+        C(f, "imdte_授与年月日").Value = #4/1/2010#
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
         Dim grid As DataGridView = C(f, "pfgrd_表彰")
@@ -316,9 +330,9 @@ Public Class MembersTests
 
         SelectRow(grid, 0)
         Click(f, "cmd_選択")
-        C(f, "imdte_授与年月日").Value = Today.AddDays(-1)
+        C(f, "imdte_授与年月日").Value = #4/1/2011#
         Click(f, "cmd_登録")
-        Assert.Equal(Today.AddDays(-1), CDate(Query("SELECT 授与年月日 FROM T_表彰情報").Rows(0)(0)).Date)
+        Assert.Equal(#4/1/2011#, CDate(Query("SELECT 授与年月日 FROM T_表彰情報").Rows(0)(0)).Date)
 
         SelectRow(grid, 0)
         Click(f, "cmd_選択")
