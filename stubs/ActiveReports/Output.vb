@@ -12,18 +12,22 @@ Imports GrapeCity.ActiveReports.Document.Section
 Namespace Global.GrapeCity.ActiveReports
 
     Public Module PageRenderer
-        ''' <summary>Draws a page with its top left corner at (originX, originY) pixels, ppi pixels an inch.</summary>
+        ''' <summary>Draws a page with its top left corner at (originX, originY) in the Graphics' units, ppi units an inch
+        ''' (the screen's pixels, or the printer's 1/100 inch); font sizes are points.</summary>
         Public Sub Draw(g As Graphics, page As Page, originX As Single, originY As Single, ppi As Single)
             g.SmoothingMode = SmoothingMode.AntiAlias
             For Each it In page.Items
                 Dim x = originX + it.Left * ppi, y = originY + it.Top * ppi, w = it.Width * ppi, h = it.Height * ppi
                 Select Case it.Kind
                     Case PageItemKind.Text
-                        Using f As New Font(If(it.Gothic, "IPAGothic", "IPAMincho"), Math.Max(1.0!, it.FontSize * ppi / 72), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel),
+                        Using f As New Font(If(it.Gothic, "IPAGothic", "IPAMincho"), Math.Max(1.0!, it.FontSize), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
                               sf As New StringFormat
                             sf.Alignment = CType(it.Align, StringAlignment)
                             If it.Vertical Then sf.FormatFlags = StringFormatFlags.DirectionVertical
-                            g.DrawString(it.Text, f, Brushes.Black, New RectangleF(x, y, Math.Max(w, 1), Math.Max(h, 1)), sf)
+                            sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoClip
+                            ' A box lower than the font's line would drop the text: the box grows to the lines it holds.
+                            Dim lineH = f.GetHeight(g) * (it.Text.Split(ChrW(10)).Length + 1)
+                            g.DrawString(it.Text, f, Brushes.Black, New RectangleF(x, y, Math.Max(w, 1), Math.Max(h, lineH)), sf)
                         End Using
                     Case Else
                         Using p As New Pen(Color.Black, Math.Max(1.0!, it.LineWeight * ppi / 96))

@@ -134,13 +134,22 @@ Namespace Global.GrapeCity.ActiveReports
                     End Using
                 End If
                 pd.PrintController = New StandardPrintController
+                pd.DefaultPageSettings.Landscape = document.Pages(0).Width > document.Pages(0).Height
                 Dim index As Integer = 0
                 AddHandler pd.QueryPageSettings, Sub(s, e) e.PageSettings.Landscape = document.Pages(index).Width > document.Pages(index).Height
                 AddHandler pd.PrintPage,
                     Sub(s, e)
-                        e.Graphics.PageUnit = GraphicsUnit.Pixel
-                        Dim ppi = e.Graphics.DpiX
-                        PageRenderer.Draw(e.Graphics, document.Pages(index), -e.PageSettings.HardMarginX / 100.0! * ppi, -e.PageSettings.HardMarginY / 100.0! * ppi, ppi)
+                        ' Drawn as the viewer draws it, on a 150 dpi picture of the page, then placed on the printer's
+                        ' page (unit 1/100 inch): Mono's printer surface loses text laid out in boxes.
+                        Dim pg = document.Pages(index)
+                        Using bmp As New Bitmap(CInt(pg.Width * 150), CInt(pg.Height * 150))
+                            bmp.SetResolution(150, 150)
+                            Using g = Graphics.FromImage(bmp)
+                                g.Clear(Color.White)
+                                PageRenderer.Draw(g, pg, 0, 0, 150)
+                            End Using
+                            e.Graphics.DrawImage(bmp, New RectangleF(-e.PageSettings.HardMarginX, -e.PageSettings.HardMarginY, pg.Width * 100, pg.Height * 100))
+                        End Using
                         index += 1
                         e.HasMorePages = index < document.Pages.Count
                     End Sub
