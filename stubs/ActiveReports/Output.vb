@@ -57,7 +57,7 @@ Namespace Global.GrapeCity.ActiveReports
                 Next
                 objs.Add("<< /Type /Catalog /Pages 2 0 R >>")
                 objs.Add("<< /Type /Pages /Kids [" & kids.ToString() & "] /Count " & document.Pages.Count & " >>")
-                objs.Add("<< /Type /Font /Subtype /Type0 /BaseFont /IPAMincho /Encoding /UniJIS-UCS2-H /DescendantFonts [4 0 R] >>")
+                objs.Add("<< /Type /Font /Subtype /Type0 /BaseFont /IPAMincho /Encoding /UniJIS-UCS2-HW-H /DescendantFonts [4 0 R] >>")
                 objs.Add("<< /Type /Font /Subtype /CIDFontType0 /BaseFont /IPAMincho /CIDSystemInfo << /Registry (Adobe) /Ordering (Japan1) /Supplement 2 >> /FontDescriptor 5 0 R /DW 1000 >>")
                 objs.Add("<< /Type /FontDescriptor /FontName /IPAMincho /Flags 6 /FontBBox [0 -141 1000 859] /ItalicAngle 0 /Ascent 859 /Descent -141 /CapHeight 700 /StemV 80 >>")
                 For i = 0 To document.Pages.Count - 1
