@@ -194,6 +194,17 @@ Public Class ReportTests
         Assert.Contains("令和06年5月10日", text)
     End Sub
 
+    <Fact>
+    Public Sub Failing_report_is_logged_and_rethrown()
+        Dim ds = NewDataSet()
+        ds.Tables.Remove("T_請求書")
+        Dim log = Path.Combine(Path.GetDirectoryName(GetType(Report.ReportAccess).Assembly.Location), "LOG", "ErrorLog.txt")
+        File.Delete(log)
+        Assert.ThrowsAny(Of Exception)(Function() New Report.ReportAccess().PreviewFromDS(3, ds))
+        Assert.Contains("ReportAccess.PreviewFromDS:", File.ReadAllText(log))
+        Assert.Empty(Application.OpenForms.OfType(Of Report.frmViewer)())
+    End Sub
+
     Private Shared Function PdfText(pdf As String) As String
         Dim psi As New Diagnostics.ProcessStartInfo("pdftotext", """" & pdf & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}
         Using p = Diagnostics.Process.Start(psi)
