@@ -107,11 +107,12 @@ Namespace Global.GrapeCity.ActiveReports
                                 If ln = "" Then Continue For
                                 Dim tw = ln.Sum(Function(ch) If(AscW(ch) < 256 OrElse (AscW(ch) >= &HFF61 AndAlso AscW(ch) <= &HFF9F), 0.5!, 1.0!)) * size
                                 Dim tx = x + If(it.Align = 1, (w - tw) / 2, If(it.Align = 2, w - tw, 0))
-                                Dim hex As New StringBuilder
+                                ' A space is a move of half the font size (the font has no glyph for it).
+                                Dim tj As New StringBuilder
                                 For Each ch In ln
-                                    hex.Append(AscW(ch).ToString("X4"))
+                                    tj.Append(If(ch = " "c, " -500 ", "<" & AscW(ch).ToString("X4") & ">"))
                                 Next
-                                sb.AppendFormat("BT /F1 {0} Tf {1} {2} Td <{3}> Tj ET" & vbLf, N(size), N(tx), N(y - size * (li + 1) * 1.1!), hex)
+                                sb.AppendFormat("BT /F1 {0} Tf {1} {2} Td [{3}] TJ ET" & vbLf, N(size), N(tx), N(y - size * (li + 1) * 1.1!), tj)
                             Next
                         Case PageItemKind.Line
                             sb.AppendFormat("{0} w {1} {2} m {3} {4} l S" & vbLf, N(it.LineWeight * 0.75!), N(x), N(y), N(x + w), N(y - hh))
