@@ -12,6 +12,14 @@ Imports GrapeCity.ActiveReports.Document.Section
 Namespace Global.GrapeCity.ActiveReports
 
     Public Module PageRenderer
+        ' Japanese fonts of this machine (Debian's fonts-ipafont-mincho / -gothic) for the forms' 明朝 and ゴシック.
+        Private ReadOnly Gothic As String = If(HasFont("IPAGothic"), "IPAGothic", SystemFonts.DefaultFont.FontFamily.Name)
+        Private ReadOnly Mincho As String = If(HasFont("IPAMincho"), "IPAMincho", Gothic)
+
+        Private Function HasFont(name As String) As Boolean
+            Return FontFamily.Families.Any(Function(f) f.Name = name)
+        End Function
+
         ''' <summary>Draws a page with its top left corner at (originX, originY) in the Graphics' units, ppi units an inch
         ''' (the screen's pixels, or the printer's 1/100 inch); font sizes are points.</summary>
         Public Sub Draw(g As Graphics, page As Page, originX As Single, originY As Single, ppi As Single)
@@ -20,7 +28,7 @@ Namespace Global.GrapeCity.ActiveReports
                 Dim x = originX + it.Left * ppi, y = originY + it.Top * ppi, w = it.Width * ppi, h = it.Height * ppi
                 Select Case it.Kind
                     Case PageItemKind.Text
-                        Using f As New Font(If(it.Gothic, "IPAGothic", "IPAMincho"), Math.Max(1.0!, it.FontSize), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
+                        Using f As New Font(If(it.Gothic, Gothic, Mincho), Math.Max(1.0!, it.FontSize), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
                               sf As New StringFormat
                             sf.Alignment = CType(it.Align, StringAlignment)
                             If it.Vertical Then sf.FormatFlags = StringFormatFlags.DirectionVertical
