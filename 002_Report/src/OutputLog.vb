@@ -90,7 +90,7 @@ Public Class OutputLog
     ''' <param name="vstr処理名">エラーログ出力元</param>
     ''' <param name="vstr発生場所">発生場所</param>
     ''' <remarks></remarks>
-    Public Sub ErrorLog(ByVal vstr処理名 As String, ByVal vstr発生場所 As String)
+    Public Sub ErrorLog(ByVal vstr処理名 As String, ByVal vstr発生場所 As String, Optional ByVal vstrエラー理由 As String = "")
         Dim hFile As Integer
         Dim logStr As String = ""
 
@@ -109,7 +109,7 @@ Public Class OutputLog
             ' Errno
             logStr = logStr & "［エラー番号］" & Err.Number & ", "
             ' Error理由
-            logStr = logStr & "［エラー理由］" & ErrorToString.Replace(vbCrLf, "") & ", "
+            logStr = logStr & "［エラー理由］" & If(vstrエラー理由 = "", ErrorToString.Replace(vbCrLf, ""), vstrエラー理由) & ", "
             ' App Version
             With My.Application.Info.Version
                 logStr = logStr & "［バージョン］" & .Major & "." & .Minor & "." & .Revision & ", "
