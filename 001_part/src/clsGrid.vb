@@ -83,7 +83,7 @@ Friend Class clsGrid
         '行前処理
         Protected Sub RowPrePaint(ByVal sender As Object, ByVal e As DataGridViewRowPrePaintEventArgs) Handles MyBase.RowPrePaint
             '選択した行に対する処理は行わず
-            e.PaintParts = e.PaintParts And Not DataGridViewPaintParts.Selection
+            e.PaintParts = e.PaintParts And Not DataGridViewPaintParts.SelectionBackground
             ' Each row's style is rebuilt from the stored marks every time it is painted.
             subSelectRowsView(e.RowIndex)
 
