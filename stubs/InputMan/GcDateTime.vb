@@ -306,11 +306,11 @@ Namespace Global.GrapeCity.Win.Editors
                 Dim d As Date
                 If eraNo <> 0 OrElse eraYear >= 0 Then
                     If eraNo = 0 OrElse eraYear < 1 Then Return Nothing
-                    If month > 0 AndAlso day > 0 Then
+                    If day >= 0 Then
                         d = Era.Calendar.ToDateTime(eraYear, month, day, 0, 0, 0, 0, eraNo)
                         If Era.Calendar.GetEra(d) <> eraNo Then Return Nothing
                     Else
-                        ' No month or day field: the first day of that year that lies in the era.
+                        ' No day field: the first day of that year that lies in the era.
                         Dim y As Integer = Era.Calendar.ToDateTime(eraYear, 12, 31, 0, 0, 0, 0, eraNo).Year
                         d = New Date(y, If(month > 0, month, 1), 1)
                         While Era.Calendar.GetEra(d) <> eraNo

@@ -74,7 +74,7 @@ Namespace Global.GrapeCity.Win.Editors
         Protected Overrides Sub OnEnter(ByVal e As EventArgs)
             MyBase.OnEnter(e)
             ShowValue()
-            If HighlightText Then SelectAll()
+            SelectAll()
         End Sub
 
         Protected Overrides Sub OnLeave(ByVal e As EventArgs)
@@ -92,7 +92,8 @@ Namespace Global.GrapeCity.Win.Editors
             If e.Handled OrElse Char.IsControl(e.KeyChar) Then Return
             Dim c As Char = e.KeyChar
             If c = "-"c Then
-                If ValueSign = ValueSignControl.PositiveOnly OrElse ValueSign = ValueSignControl.Positive Then e.Handled = True
+                ' Only in front, and not in boxes that take positive numbers only.
+                If SelectionStart <> 0 OrElse ValueSign = ValueSignControl.PositiveOnly OrElse ValueSign = ValueSignControl.Positive Then e.Handled = True
                 Return
             End If
             If c = "."c AndAlso Fields.DecimalPart.MaxDigits > 0 Then Return
