@@ -46,6 +46,16 @@ Namespace Global.GrapeCity.Win.Editors
 
         Public ReadOnly Property DropDownEditor As New DropDownEditor()
 
+        ''' <summary>Text set from code is kept as it is; only typed and pasted text is filtered.</summary>
+        Public Overrides Property Text As String
+            Get
+                Return MyBase.Text
+            End Get
+            Set(ByVal value As String)
+                ShowText(If(value, ""))
+            End Set
+        End Property
+
         ''' <summary>F2 shortcut: empties the box.</summary>
         Public Sub ShortcutClear()
             If Not [ReadOnly] Then Text = ""
