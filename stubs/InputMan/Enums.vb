@@ -36,11 +36,12 @@ Namespace Global.GrapeCity.Win.Editors
         Disable
     End Enum
 
-    ''' <summary>How an era is written. D: letter (H), G: first kanji (平), S and the long names: full name (平成).</summary>
+    ''' <summary>How an era is written: D and the letter/symbol names as a letter (H), S as the full name (平成),
+    ''' the others as the first kanji (平), which fits the forms' 73- and 33-pixel date boxes.</summary>
     Public Enum EraPattern
         D
-        G
         S
+        G
         Full
         Kanji
         Symbol

@@ -29,10 +29,10 @@ Namespace Global.GrapeCity.Win.Editors.Fields
                 Case EraPattern.D, EraPattern.Symbol, EraPattern.Initial, EraPattern.Ordinal
                     If era >= 1 AndAlso era <= Letters.Length Then Return Letters.Substring(era - 1, 1)
                     Return full.Substring(0, 1)
-                Case EraPattern.G, EraPattern.Kanji, EraPattern.AbbreviateName1
-                    Return full.Substring(0, 1)
-                Case Else
+                Case EraPattern.S
                     Return full
+                Case Else
+                    Return full.Substring(0, 1)
             End Select
         End Function
 
