@@ -413,7 +413,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ1") = False Then
                             個人別調書_REC.再入団フラグ1 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ1 = 1
+                            個人別調書_REC.再入団フラグ1 = "1"
                         End If
                         '勤務期間
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間1")) Then
@@ -471,7 +471,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ2") = False Then
                             個人別調書_REC.再入団フラグ2 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ2 = 1
+                            個人別調書_REC.再入団フラグ2 = "1"
                         End If
                         '課程年月日
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間2")) Then
@@ -523,7 +523,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ3") = False Then
                             個人別調書_REC.再入団フラグ3 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ3 = 1
+                            個人別調書_REC.再入団フラグ3 = "1"
                         End If
                         '課程年月日
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間3")) Then
@@ -574,7 +574,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ4") = False Then
                             個人別調書_REC.再入団フラグ4 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ4 = 1
+                            個人別調書_REC.再入団フラグ4 = "1"
                         End If
                         '課程年月日
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間4")) Then
@@ -625,7 +625,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ5") = False Then
                             個人別調書_REC.再入団フラグ5 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ5 = 1
+                            個人別調書_REC.再入団フラグ5 = "1"
                         End If
                         '課程年月日
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間5")) Then
@@ -676,7 +676,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ6") = False Then
                             個人別調書_REC.再入団フラグ6 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ6 = 1
+                            個人別調書_REC.再入団フラグ6 = "1"
                         End If
                         '自勤務期間
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間6")) Then
@@ -727,7 +727,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ7") = False Then
                             個人別調書_REC.再入団フラグ7 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ7 = 1
+                            個人別調書_REC.再入団フラグ7 = "1"
                         End If
                         '自勤務期間
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間7")) Then
@@ -778,7 +778,7 @@ Partial Class frm4020FD作成
                         ElseIf rs_明細.Rows(i).Item("再入団フラグ8") = False Then
                             個人別調書_REC.再入団フラグ8 = Space(1)
                         Else
-                            個人別調書_REC.再入団フラグ8 = 1
+                            個人別調書_REC.再入団フラグ8 = "1"
                         End If
                         '自勤務期間
                         If IsDBNullEx(rs_明細.Rows(i).Item("自勤務期間8")) Then

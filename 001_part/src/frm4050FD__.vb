@@ -161,13 +161,13 @@ Friend Class frm4050FD確認
 
 
                     'ReadOnlyかHiddenがたっている場合
-                    If (DecryptFileObj.Attributes And Scripting.FileAttributes.ReadOnly) Or (DecryptFileObj.Attributes And Scripting.FileAttributes.Hidden) Then
+                    If (DecryptFileObj.Attributes And Scripting.FileAttribute.ReadOnly) Or (DecryptFileObj.Attributes And Scripting.FileAttribute.Hidden) Then
                         DecryptMsg = "【" + DecryptDirectory & "\" + DecryptFileObj.Name & "】" & vbCr
                         DecryptMsg = DecryptMsg & "のファイル属性が、" & vbCr & vbCr
-                        If DecryptFileObj.Attributes And Scripting.FileAttributes.ReadOnly Then
+                        If DecryptFileObj.Attributes And Scripting.FileAttribute.ReadOnly Then
                             DecryptMsg = DecryptMsg & "＜読取専用＞" & vbCr
                         End If
-                        If DecryptFileObj.Attributes And Scripting.FileAttributes.Hidden Then
+                        If DecryptFileObj.Attributes And Scripting.FileAttribute.Hidden Then
                             DecryptMsg = DecryptMsg & "＜隠しファイル＞" & vbCr
                         End If
                         DecryptMsg = DecryptMsg & vbCr & "に設定されているため実行できません。"
@@ -197,7 +197,7 @@ Friend Class frm4050FD確認
                 With cCrypt
                     .InFile = vstrファイルパス
                     .OutFile = (DecryptFile)
-                    .Password = "YOUR_FILE_PASSWORD"
+                    .Password = "<ENCRYPTION_PASSWORD>"
                     If .Decrypt() = False Then
                         'メッセージを表示しあらためて手動処理とする
                         MsgBox("暗号化の復号に失敗しました。", MsgBoxStyle.Exclamation, "新退職報償金システム")
@@ -259,25 +259,25 @@ Friend Class frm4050FD確認
                 ' 1067 for the *30 types.
                 If strフイルター = "TAISYOKUFD" Then
                     'レコード数
-                    intファイルサイズ = FileLen(gstrファイル名) / 752
+                    intファイルサイズ = FileLen(vstrファイルパス) / 752
                     'ファイルサイズ
-                    dblファイルサイズ = FileLen(gstrファイル名) / 752
+                    dblファイルサイズ = FileLen(vstrファイルパス) / 752
                 End If
                 If strフイルター = "TAIDATAS20" Or _
                    strフイルター = "TAIDATAK20" Or _
                    strフイルター = "TAIDATAE20" Then
                     'レコード数
-                    intファイルサイズ = FileLen(gstrファイル名) / 760
+                    intファイルサイズ = FileLen(vstrファイルパス) / 760
                     'ファイルサイズ
-                    dblファイルサイズ = FileLen(gstrファイル名) / 760
+                    dblファイルサイズ = FileLen(vstrファイルパス) / 760
                 End If
                 If strフイルター = "TAIDATAS30" Or _
                    strフイルター = "TAIDATAK30" Or _
                    strフイルター = "TAIDATAE30" Then
                     'レコード数
-                    intファイルサイズ = FileLen(gstrファイル名) / 1067
+                    intファイルサイズ = FileLen(vstrファイルパス) / 1067
                     'ファイルサイズ
-                    dblファイルサイズ = FileLen(gstrファイル名) / 1067
+                    dblファイルサイズ = FileLen(vstrファイルパス) / 1067
                 End If
                 ' Passes only for at least two whole records. Integer assignment rounds the
                 ' quotient, so the two sizes match only on an exact multiple. For example,
@@ -452,8 +452,8 @@ Friend Class frm4050FD確認
 
             'ファイル数
             myCnt = 0
-            ' pstr選択ドライブ is joined directly to the file name when copying, so it must end with a
-            ' path separator.
+            ' pstr選択ドライブ is the bare drive ("E:"), so the copy below puts "\" between it and the
+            ' file name.
             myFOLDER = myFSO.GetFolder(usr_ドライブ.pstr選択ドライブ)
             myFILES = myFOLDER.Files
             ' Any non-.txt file stops the check at once. gstrファイル名 ends holding the last .txt
@@ -489,7 +489,7 @@ Friend Class frm4050FD確認
                 destfileName = GetAppPath() & "\" & gstrファイル名
                 ' The file is copied to the application folder, overwriting any earlier copy, and
                 ' the local copy is what gets read.
-                Call IO.File.Copy(usr_ドライブ.pstr選択ドライブ & gstrファイル名, destfileName, True)
+                Call IO.File.Copy(usr_ドライブ.pstr選択ドライブ & "\" & gstrファイル名, destfileName, True)
 
                 Call fs_ファイル表示(destfileName, 0)
 
