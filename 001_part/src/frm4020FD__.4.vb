@@ -91,7 +91,7 @@ Partial Class frm4020FD作成
                 dr_WK("氏名") = StuffChangingLine(dt_請求書.Rows(0)("氏名"))
                 ' Right keeps the last six characters of the joined string, so the code always
                 ' comes out six characters long.
-                dr_WK("調書証明団体コード") = Right(Zero(6) & StuffChangingLine(dt_請求書.Rows(0)("調書証明団体コード")), 6)
+                dr_WK("調書証明団体コード") = Microsoft.VisualBasic.Right(Zero(6) & StuffChangingLine(dt_請求書.Rows(0)("調書証明団体コード")), 6)
                 dr_WK("所在地1") = StuffChangingLine(dt_請求書.Rows(0)("所在地1"))
                 dr_WK("所在地2") = StuffChangingLine(dt_請求書.Rows(0)("所在地2"))
                 dr_WK("名称") = StuffChangingLine(dt_請求書.Rows(0)("名称"))
