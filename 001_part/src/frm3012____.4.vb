@@ -35,38 +35,38 @@ Partial Friend Class frm3012名簿一連
             ' check.
             pfgrd_個人別名簿.subClearItems()
 
-            If chk_検索_0.CheckState = CheckState.Checked Then
+            If _chk_検索_0.CheckState = CheckState.Checked Then
                 '***      団員番号範囲の入力が正しいかどうかのチェック          ***
                 '*未入力チェック
-                If Trim(imtxt_団員番号_0.Text) = "" Then
+                If Trim(_imtxt_団員番号_0.Text) = "" Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "未入力です。入力して下さい。"
-                    imtxt_団員番号_0.Focus()
+                    _imtxt_団員番号_0.Focus()
                     Exit Sub
                 Else
                     '変換処理
-                    If Trim(imtxt_団員番号_1.Text) = "" Then
+                    If Trim(_imtxt_団員番号_1.Text) = "" Then
                         ' An empty upper bound copies the lower one, giving a single-number
                         ' search.
-                        imtxt_団員番号_1.Text = imtxt_団員番号_0.Text
+                        _imtxt_団員番号_1.Text = _imtxt_団員番号_0.Text
                     End If
                     ' CInt throws on non-numeric input, and the outer Catch reports it.
-                    imtxt_団員番号_0.Text = VB6Format(CInt(StuffChangingLine(imtxt_団員番号_0.Text)), "000000")
-                    imtxt_団員番号_1.Text = VB6Format(CInt(StuffChangingLine(imtxt_団員番号_1.Text)), "000000")
+                    _imtxt_団員番号_0.Text = VB6Format(CInt(StuffChangingLine(_imtxt_団員番号_0.Text)), "000000")
+                    _imtxt_団員番号_1.Text = VB6Format(CInt(StuffChangingLine(_imtxt_団員番号_1.Text)), "000000")
                 End If
                 '*範囲チェック
-                If Trim(imtxt_団員番号_0.Text) > Trim(imtxt_団員番号_1.Text) Then
+                If Trim(_imtxt_団員番号_0.Text) > Trim(_imtxt_団員番号_1.Text) Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "至団員番号は、自団員番号以降の番号を入力して下さい。"
-                    imtxt_団員番号_0.Focus()
+                    _imtxt_団員番号_0.Focus()
                     Exit Sub
                 End If
                 '***団員マスターのSQL文設定          ***
-                strSQL検索条件 = strSQL検索条件 & "T_団員.団員番号 >= " & Trim(imtxt_団員番号_0.Text) & " AND "
-                strSQL検索条件 = strSQL検索条件 & "T_団員.団員番号 <= " & Trim(imtxt_団員番号_1.Text) & " AND "
+                strSQL検索条件 = strSQL検索条件 & "T_団員.団員番号 >= " & Trim(_imtxt_団員番号_0.Text) & " AND "
+                strSQL検索条件 = strSQL検索条件 & "T_団員.団員番号 <= " & Trim(_imtxt_団員番号_1.Text) & " AND "
             End If
 
-            If chk_検索_1.CheckState = System.Windows.Forms.CheckState.Checked Then
+            If _chk_検索_1.CheckState = System.Windows.Forms.CheckState.Checked Then
                 If cbo_所属.SelectedIndex = -1 Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "未入力です。入力して下さい。"
@@ -79,7 +79,7 @@ Partial Friend Class frm3012名簿一連
                 strSQL検索条件 = strSQL検索条件 & "T_団員.所属コード = '" & VB6Format(hash所属コード.Item(cbo_所属.SelectedIndex), "000000") & "' AND "
             End If
 
-            If chk_検索_2.CheckState = System.Windows.Forms.CheckState.Checked Then
+            If _chk_検索_2.CheckState = System.Windows.Forms.CheckState.Checked Then
                 '***      カナ氏名の入力情報チェック                    ***
                 '*未入力チェック
                 If Trim(imtxt_カナ.Text) = "" Then
@@ -95,7 +95,7 @@ Partial Friend Class frm3012名簿一連
                 strSQL検索条件 = strSQL検索条件 & "T_団員.検索カナ氏名 like '%" & mdb.Sanitize(Trim(gstr検索カナ氏名)) & "%' AND "
             End If
 
-            If chk_検索_3.CheckState = System.Windows.Forms.CheckState.Checked Then
+            If _chk_検索_3.CheckState = System.Windows.Forms.CheckState.Checked Then
 
                 ' Members with no retirement compensation date are counted as unpaid.
                 strSQL検索条件 = strSQL検索条件 & "T_団員.内部番号 = T_支給情報.内部番号 AND "
@@ -106,7 +106,7 @@ Partial Friend Class frm3012名簿一連
                 strSQL支給情報 = strSQL支給情報 & "T_支給情報,"
             End If
 
-            If chk_検索_4.CheckState = System.Windows.Forms.CheckState.Checked Then
+            If _chk_検索_4.CheckState = System.Windows.Forms.CheckState.Checked Then
                 '***      メモの入力情報チェック                        ***
                 '*未入力チェック
                 If Trim(imtxt_メモ.Text) = "" Then
@@ -132,22 +132,22 @@ Partial Friend Class frm3012名簿一連
                 strSQL検索条件 = strSQL検索条件 & "T_団員.メモ12 like '%" & mdb.Sanitize(Trim(imtxt_メモ.Text)) & "%' ) AND "
             End If
 
-            If chk_検索_5.CheckState = System.Windows.Forms.CheckState.Checked Then
-                If imdte_退職年月日_0.Value Is Nothing Then
+            If _chk_検索_5.CheckState = System.Windows.Forms.CheckState.Checked Then
+                If _imdte_退職年月日_0.Value Is Nothing Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "未入力です。入力して下さい。"
-                    imdte_退職年月日_0.Focus()
+                    _imdte_退職年月日_0.Focus()
                     Exit Sub
                 Else
-                    If imdte_退職年月日_1.Value Is Nothing Then
+                    If _imdte_退職年月日_1.Value Is Nothing Then
                         ' An empty end date copies the start date, giving a one-day range.
-                        imdte_退職年月日_1.Number = imdte_退職年月日_0.Number
+                        _imdte_退職年月日_1.Number = _imdte_退職年月日_0.Number
                     End If
 
-                    If imdte_退職年月日_0.Number > imdte_退職年月日_1.Number Then
+                    If _imdte_退職年月日_0.Number > _imdte_退職年月日_1.Number Then
                         Call gs_変更赤色(Me)
                         lbl_メッセージ.Text = "至年月日は、自年月日以降の日付を入力して下さい。"
-                        imdte_退職年月日_0.Focus()
+                        _imdte_退職年月日_0.Focus()
                         Exit Sub
                     End If
                 End If
@@ -159,17 +159,17 @@ Partial Friend Class frm3012名簿一連
                 strSQL検索条件 = strSQL検索条件 & "WHERE T_勤務情報2.退職フラグ = TRUE AND "
                 ' Jet date literals between # are read month first, so M/d/yyyy is needed whatever
                 ' the local date format.
-                strSQL検索条件 = strSQL検索条件 & "T_勤務情報2.至勤務期間 >= #" & VB6Format(imdte_退職年月日_0.Value, "M/d/yyyy") & "# AND "
-                strSQL検索条件 = strSQL検索条件 & "T_勤務情報2.至勤務期間 <= #" & VB6Format(imdte_退職年月日_1.Value, "M/d/yyyy") & "# ) AND "
+                strSQL検索条件 = strSQL検索条件 & "T_勤務情報2.至勤務期間 >= #" & VB6Format(_imdte_退職年月日_0.Value, "M/d/yyyy") & "# AND "
+                strSQL検索条件 = strSQL検索条件 & "T_勤務情報2.至勤務期間 <= #" & VB6Format(_imdte_退職年月日_1.Value, "M/d/yyyy") & "# ) AND "
             End If
 
-            If chk_検索_6.CheckState = System.Windows.Forms.CheckState.Checked Then
+            If _chk_検索_6.CheckState = System.Windows.Forms.CheckState.Checked Then
                 ' Retired-only together with suspension on the base date is refused up front,
                 ' since the message states it yields no rows.
-                If opt_状態_1.Checked = True Then
+                If _opt_状態_1.Checked = True Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "退職者のみを対象として「除算期間中」で検索した時、検索件数は0件です。"
-                    chk_検索_6.Focus()
+                    _chk_検索_6.Focus()
                     Exit Sub
                 End If
 
@@ -219,7 +219,7 @@ Partial Friend Class frm3012名簿一連
                 Call mdb.Execute(strSQL作業)
 
                 '*      団員マスタ、所属コードマスタ、勤務情報からデータを取得   *
-                If opt_状態_0.Checked = True Then
+                If _opt_状態_0.Checked = True Then
                     ' Every condition above ends in "AND ", so this state clause must come last to
                     ' close the WHERE. 0 means in service on the base date. 1 means not in service
                     ' then but having a retired period that ended earlier. Otherwise it means
@@ -229,7 +229,7 @@ Partial Friend Class frm3012名簿一連
                     strSQL検索条件 = strSQL検索条件 & "WHERE T_勤務情報3.自勤務期間 <= #" & VB6Format(imdte_基準日.Value, "M/d/yyyy") & "# "  '###2003.11.10###
                     strSQL検索条件 = strSQL検索条件 & "AND (T_勤務情報3.至勤務期間 >= #" & VB6Format(imdte_基準日.Value, "M/d/yyyy") & "# "    '###2003.11.10###
                     strSQL検索条件 = strSQL検索条件 & "OR    T_勤務情報3.至勤務期間 IS NULL)) "    '###2003.11.10###
-                ElseIf opt_状態_1.Checked = True Then
+                ElseIf _opt_状態_1.Checked = True Then
                     strSQL検索条件 = strSQL検索条件 & "T_勤務情報.内部番号 NOT In "
                     strSQL検索条件 = strSQL検索条件 & "(SELECT T_勤務情報3.内部番号 FROM T_勤務情報 AS T_勤務情報3 "
                     strSQL検索条件 = strSQL検索条件 & "WHERE T_勤務情報3.自勤務期間 <= #" & VB6Format(imdte_基準日.Value, "M/d/yyyy") & "# "  '###2003.11.10###

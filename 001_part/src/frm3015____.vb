@@ -4,6 +4,7 @@ Option Explicit On
 Friend Class frm3015名簿推薦
 #Region " 変数の定義"
 	Private cstr団体名 As String	'団体名称
+	Private Const D As Char = ","c	'CSVの区切り文字
 #End Region
 	
 	'=========================================================================
