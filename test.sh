@@ -8,4 +8,7 @@ dotnet build tests/Tests.vbproj -nologo -v q -clp:ErrorsOnly
 bash stubs/printer/setup-printer.sh
 RUNNER="$HOME/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe"
 cd tests/bin/Debug/net48
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" Tests.dll -noshadow -parallel none "$@"
+# The runner runs from beside Tests.dll: the program's report domain (ReportController's AppDomain "REPORT")
+# takes the default domain's base folder, where Report.dll must be found, as beside the exe.
+cp -u "$(dirname "$RUNNER")"/* .
+xvfb-run -a -s "-screen 0 1280x1024x24" mono ./xunit.console.exe Tests.dll -noshadow -parallel none "$@"

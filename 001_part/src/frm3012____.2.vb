@@ -395,9 +395,9 @@ Partial Friend Class frm3012名簿一連
 
                                     '年齢
                                     If VB6Format(imdte_基準日.Value, "MMdd") < VB6Format(myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), "MMdd") Then
-                                        strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), VB6Format(imdte_基準日.Value, "yyyy/MM/dd")) - 1
+                                        strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), CDate(VB6Format(imdte_基準日.Value, "yyyy/MM/dd"))) - 1
                                     Else
-                                        strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), VB6Format(imdte_基準日.Value, "yyyy/MM/dd"))
+                                        strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), CDate(VB6Format(imdte_基準日.Value, "yyyy/MM/dd")))
                                     End If
 
                                     '任命年月日
@@ -601,9 +601,9 @@ Partial Friend Class frm3012名簿一連
 
                                 '年齢
                                 If VB6Format(imdte_基準日.Value, "MMdd") < VB6Format(myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), "MMdd") Then
-                                    strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), VB6Format(imdte_基準日.Value, "yyyy/MM/dd")) - 1
+                                    strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), CDate(VB6Format(imdte_基準日.Value, "yyyy/MM/dd"))) - 1
                                 Else
-                                    strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), VB6Format(imdte_基準日.Value, "yyyy/MM/dd"))
+                                    strLine2(10) = DateDiff(DateInterval.Year, myResultDs勤務情報.Rows(myCnt_勤務)("生年月日"), CDate(VB6Format(imdte_基準日.Value, "yyyy/MM/dd")))
                                 End If
 
                                 '任命年月日

@@ -1,0 +1,223 @@
+Imports System.Reflection
+Imports GrapeCity.ActiveReports.Viewer.Win
+
+''' <summary>
+''' Lists and statistics (issue 7): the lists menu (frm3010), the member lists (frm3011, frm3012), the claim
+''' re-prints (frm3013, frm3014, frm3017, frm3018), the recommendation and award-candidate lists (frm3015,
+''' frm3016) and the statistics (frm3020), opened as frm1000/frm3010 open them (their default instances), on a
+''' brigade file made as screen 6020 makes one, with members and a claim put in through MdbAccess.
+''' Message boxes are answered Yes by a timer on the UI thread.
+''' </summary>
+Public Class ListsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
+    Private Const DbName As String = "lists_test.accdb"
+    Private ReadOnly _boxes As New List(Of String)
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _csvDir As String
+    Private ReadOnly A, B, C As Integer   ' 内部番号: A serving, B retired 2020/3/31, C retired once and re-entered
+
+    Public Sub New()
+        Dim db As New 請求システム.MdbAccess
+        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        _csvDir = Path.Combine(db.DBPath, "CSV")
+        If Directory.Exists(_csvDir) Then Directory.Delete(_csvDir, True)
+        Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "直接支給フラグ", False,
+            "請求郵便番号", "100-0001", "請求所在地1", "テスト市本町1-1", "請求団体名称", "テスト市長")
+        Dim t = Query("SELECT * FROM T_消防団")
+        t.Rows(0)("消防団名") = "テスト消防団" : t.Rows(0)("条例定員数") = 100
+        Dim x = Connected() : x.SetTable(t, "T_消防団", 2, "") : x.DisConnect()
+        Dim code As String = t.Rows(0)("消防団コード").ToString()
+        Add("T_所属コード", "消防団コード", code, "所属コード", "010000", "所属名", "第一分団")
+        Add("T_所属コード", "消防団コード", code, "所属コード", "010101", "所属名", "第一分団第一部")
+        Add("T_所属コード", "消防団コード", code, "所属コード", "020000", "所属名", "第二分団")
+        Add("T_所属コード", "消防団コード", code, "所属コード", "020101", "所属名", "第二分団第一部")
+        Add("T_表彰コード", "消防団コード", code, "表彰コード", 1, "表彰名", "団長表彰")
+        A = Member(code, 1, "山田　太郎", "ﾔﾏﾀﾞ ﾀﾛｳ", #5/10/1970#, True, "010101", #4/1/2000#)
+        Period(A, 7, #4/1/2000#, #3/31/2010#, False, False)
+        Period(A, 5, #4/1/2010#, Nothing, False, False)
+        Add("T_表彰情報", "内部番号", A, "表彰コード", 1, "授与年月日", #3/1/2015#)
+        B = Member(code, 2, "鈴木　花子", "ｽｽﾞｷ ﾊﾅｺ", #6/1/1960#, False, "020101", #4/1/1990#)
+        Period(B, 3, #4/1/1990#, #3/31/2020#, True, False, 2)
+        C = Member(code, 3, "佐藤　次郎", "ｻﾄｳ ｼﾞﾛｳ", #1/15/1975#, True, "010101", #4/1/1995#)
+        Period(C, 7, #4/1/1995#, #3/31/2005#, True, False, 3)
+        Period(C, 6, #4/1/2010#, Nothing, False, True)
+        SetGlobal("gstr消防団DB名称", DbName)
+        SetGlobal("gstr消防団名", "テスト消防団")
+        SetGlobal("gstr消防団コード", code)
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        For Each g In {"gstr消防団DB名称", "gstr消防団名", "gstr消防団コード"}
+            SetGlobal(g, Nothing)
+        Next
+    End Sub
+
+    ' ---- helpers ----
+
+    Private Shared Sub SetGlobal(name As String, value As Object)
+        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
+    End Sub
+
+    ''' <summary>Answers every message box Yes and keeps its text.</summary>
+    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
+                f.DialogResult = DialogResult.Yes
+                Return
+            End If
+        Next
+    End Sub
+
+    Private Shared Function DefaultForm(name As String) As Form
+        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Return DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
+    End Function
+
+    ''' <summary>The form's default instance, opened with Show as frm1000/frm3010 open it.</summary>
+    Private Shared Function Open(name As String) As Form
+        Dim f As Form = DefaultForm(name)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Function Ctl(f As Form, name As String) As Object
+        Return f.Controls.Find(name, True)(0)
+    End Function
+
+    Private Shared Sub Click(f As Form, name As String)
+        DirectCast(Ctl(f, name), Button).PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    Private Shared Function Msg(f As Form) As String
+        Return DirectCast(Ctl(f, "lbl_メッセージ"), Label).Text
+    End Function
+
+    Private Shared Sub Check(f As Form, name As String)
+        DirectCast(Ctl(f, name), CheckBox).Checked = True
+    End Sub
+
+    Private Shared Function Grid(f As Form, name As String) As DataGridView
+        Return DirectCast(Ctl(f, name), DataGridView)
+    End Function
+
+    Private Shared Function Column(g As DataGridView, col As String) As List(Of String)
+        Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList()
+    End Function
+
+    ''' <summary>The texts of the pages in the viewer the screen opened; the viewer is closed afterwards.</summary>
+    Private Shared Function Pages() As List(Of String)
+        Dim v = Application.OpenForms.OfType(Of Report.frmViewer)().Single()
+        Try
+            Return DirectCast(v.Controls("Viewer1"), Viewer).Document.Pages.Select(Function(p) p.ToString()).ToList()
+        Finally
+            v.Dispose()
+        End Try
+    End Function
+
+    ''' <summary>The lines of the one CSV file whose name holds the given title (Shift_JIS, as the program writes it).</summary>
+    Private Function Csv(title As String) As String()
+        Dim files = Directory.GetFiles(_csvDir, "*" & title & "*.csv")
+        Assert.Single(files)
+        Return File.ReadAllLines(files(0), Text.Encoding.GetEncoding(932))
+    End Function
+
+    Private Shared Function Connected() As 請求システム.MdbAccess
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Return db
+    End Function
+
+    Private Shared Function Query(sql As String) As DataTable
+        Dim db = Connected()
+        Try
+            Return db.Query(sql)
+        Finally
+            db.DisConnect()
+        End Try
+    End Function
+
+    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
+    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
+        Dim db = Connected()
+        Try
+            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
+            Dim r = t.NewRow()
+            For i = 0 To pairs.Length - 1 Step 2
+                r(CStr(pairs(i))) = If(pairs(i + 1), DBNull.Value)
+            Next
+            t.Rows.Add(r)
+            db.SetTable(t, table, 1, "")
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
+    Private Shared Function Member(code As String, no As Integer, name As String, kana As String, born As Date, male As Boolean, section As String, joined As Date) As Integer
+        Add("T_団員", "消防団コード", code, "団員番号", no, "氏名", name, "カナ氏名", kana, "検索カナ氏名", kana, "性別", male,
+            "生年月日", born, "所属コード", section, "職業コード", 5, "就業形態コード", 1, "入団年月日", joined, "勤務地区分フラグ", True,
+            "銀杯支給区分コード", 9, "郵便番号", "100-0001", "住所1", "テスト市本町2-" & no, "預金種目", 1)
+        Return CInt(Query("SELECT MAX(内部番号) FROM T_団員").Rows(0)(0))
+    End Function
+
+    Private Shared Sub Period(no As Integer, rank As Integer, fromDate As Date, toDate As Date?, retired As Boolean, reentry As Boolean, Optional cause As Integer = 0)
+        Add("T_勤務情報", "内部番号", no, "階級コード", rank, "自勤務期間", fromDate, "至勤務期間", toDate, "退職フラグ", retired,
+            "再入団フラグ", reentry, "退職事由コード", If(cause = 0, Nothing, CObj(cause)), "号", 0)
+    End Sub
+
+    ' ---- jobs ----
+
+    <Fact>
+    Public Sub Job14_ListsMenu_EachButtonOpensItsScreen()
+        Dim screens = {"frm3011名簿在職", "frm3012名簿一連", "frm3013個人別調書", "frm3014請求書", "frm3015名簿推薦",
+                       "frm3016表彰候補者", "frm3017退職所得受給申告書", "frm3018源泉徴収票"}
+        For i = 0 To 7
+            Dim menu = Open("frm3010名簿等メニュー")
+            Assert.Equal("テスト消防団", DirectCast(Ctl(menu, "lbl_消防団名"), Label).Text)
+            Click(menu, "_cmd_名簿メニュー_" & i)
+            Assert.True(menu.IsDisposed)
+            Dim shown = Application.OpenForms.Cast(Of Form).Single(Function(x) x.Visible)
+            Assert.Equal(screens(i), shown.GetType().Name)
+            shown.Dispose()
+        Next
+        Assert.Empty(_boxes)
+    End Sub
+
+    <Fact>
+    Public Sub Job15_MembersList_StatusFilterAndPreview()
+        Dim f = Open("frm3011名簿在職")
+        Click(f, "cmd_検索")
+        Assert.Equal("検索条件を1つ以上入力して下さい。", Msg(f))
+        Check(f, "_chk_検索_0")
+        DirectCast(Ctl(f, "_imtxt_団員番号_0"), Control).Text = "1"
+        DirectCast(Ctl(f, "_imtxt_団員番号_1"), Control).Text = "3"
+        ' 在職者: the newest period of each member decides; C's earlier retirement does not count.
+        DirectCast(Ctl(f, "_opt_状態_0"), RadioButton).Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal("検索件数 2件です。", Msg(f))
+        Assert.Equal({"山田　太郎", "佐藤　次郎"}, Column(Grid(f, "pfgrd_個人別名簿"), "氏名"))
+        Click(f, "cmd_クリア")
+        DirectCast(Ctl(f, "_opt_状態_1"), RadioButton).Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal({"鈴木　花子"}, Column(Grid(f, "pfgrd_個人別名簿"), "氏名"))
+        Click(f, "cmd_全選択")
+        Click(f, "_cmd_印刷_1")
+        Dim page = Pages().Single()
+        Assert.Contains("鈴木　花子", page)
+        Assert.Contains("ｽｽﾞｷ ﾊﾅｺ", page)
+        Assert.Contains("令和2年3月31日", page)
+        Assert.Contains("分団長", page)
+        Assert.Empty(_boxes)
+    End Sub
+
+End Class
