@@ -313,7 +313,7 @@ Partial Class frm4010請求作成
                             wk_J = wk_J + 1
                         Loop
 
-                        row_新規("口座情報フラグ") = DBNull.Value               'DB値参照せいほうしきのため削除 '20160621 追加
+                        row_新規("口座情報フラグ") = False               'DB値参照せいほうしきのため削除 '20160621 追加
 
                         row_新規("請求郵便番号") = rs団体.Rows(0)("請求郵便番号")
                         row_新規("請求所在地1") = rs団体.Rows(0)("請求所在地1")
@@ -925,7 +925,7 @@ Partial Class frm4010請求作成
                                                 ' so a month shared by two adjoining periods is
                                                 ' counted once. For slot 1 the previous end is the
                                                 ' previous page's slot 8, kept in wk_自勤務期間.
-                                                If VB6Format(wk_自勤務期間, "yyyyMM") = VB6Format(row_新規("自勤務期間1"), "yyyyMM") Then
+                                                If wk_自勤務期間 = VB6Format(row_新規("自勤務期間1"), "yyyyMM") Then
                                                     wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
                                                 Else
                                                     wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
@@ -1264,7 +1264,7 @@ Partial Class frm4010請求作成
                                                 ' on the member's next page. It is only updated when
                                                 ' slot 8 has an end date, so a null end leaves the
                                                 ' earlier value in place.
-                                                wk_自勤務期間 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
+                                                wk_自勤務期間 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM")
                                             End If
                                             If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック8") = False

@@ -404,6 +404,7 @@ Partial Friend Class frm4040請求差額
                         Row("請求人数合計") = 0
                         'データセット用追加
                         Row("差額請求フラグ") = 1
+                        Row("口座情報フラグ") = False
 
 
                         '' 団体マスター検索
@@ -833,7 +834,7 @@ Partial Friend Class frm4040請求差額
                                     ' + 3 - 4 + 1 = 60, shown as 5 years 0 months. ssyh is only
                                     ' the difference of the calendar years.
                                     ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
-                                    If VB6Format(dte退職年月, "yyyymm") = VB6Format(Row("自勤務期間1"), "yyyyM") Then
+                                    If VB6Format(dte退職年月, "yyyyM") = VB6Format(Row("自勤務期間1"), "yyyyM") Then
                                         ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
                                     Else
                                         ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
@@ -1202,7 +1203,7 @@ Partial Friend Class frm4040請求差額
                                 '// 日数計算処理
                                 If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
                                     ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
-                                    If Row("至勤務期間7") = Row("自勤務期間8") Then
+                                    If VB6Format(Row("至勤務期間7"), "yyyyM") = VB6Format(Row("自勤務期間8"), "yyyyM") Then
                                         ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
                                     Else
                                         ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
