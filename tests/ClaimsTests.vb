@@ -1,0 +1,292 @@
+Imports System.Reflection
+
+''' <summary>
+''' Claims (issue 8): claim creation (frm4010), claim cancel (frm4030) and difference claim
+''' (frm4040), driven through the forms as the main menu opens them, on a brigade file copied from
+''' default\default.accdb with two retired members of different ranks and years.
+''' </summary>
+Public Class ClaimsTests
+    Implements IDisposable
+
+    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
+    Private Const DbName As String = "claims_test.accdb"
+    Private ReadOnly _boxes As New List(Of String)
+    Private _answer As DialogResult = DialogResult.Yes
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _forms As New List(Of Form)
+
+    Public Sub New()
+        Dim db As New 請求システム.MdbAccess
+        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        SetGlobal("gstr消防団DB名称", DbName)
+        SetGlobal("gstr消防団名", "テスト消防団")
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+        SetGlobal("gstr消防団DB名称", Nothing)
+        SetGlobal("gstr消防団名", Nothing)
+    End Sub
+
+    ' ---- helpers ----
+
+    Private Shared Sub SetGlobal(name As String, value As Object)
+        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
+    End Sub
+
+    ''' <summary>Answers every message box with _answer and records its text.</summary>
+    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
+                _boxes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
+                Dim b = AllControls(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = _answer)
+                If b IsNot Nothing Then b.PerformClick() Else f.DialogResult = _answer
+            End If
+        Next
+    End Sub
+
+    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
+    End Function
+
+    ''' <summary>Opens a form as frm1000 does (its default instance, Show).</summary>
+    Private Function Open(name As String) As Object
+        Dim f As Form = DirectCast(Activator.CreateInstance(Prog.GetType("請求システム." & name)), Form)
+        f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Shared Function Query(sql As String) As DataTable
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Return db.Query(sql)
+        Finally
+            db.DisConnect()
+        End Try
+    End Function
+
+    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
+    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
+            Dim r = t.NewRow()
+            For i = 0 To pairs.Length - 1 Step 2
+                r(CStr(pairs(i))) = pairs(i + 1)
+            Next
+            t.Rows.Add(r)
+            db.SetTable(t, table, 1, "")
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
+    Private Shared Sub Exec(sql As String)
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            db.Execute(sql)
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
+    ''' <summary>Reward amounts (千円) for 算定年度 2015: rank 3 and rank 7 by band floor.</summary>
+    Private Shared Sub AddRewards(Optional rank3band15 As Integer = 400)
+        For Each b In {({3, 5, 200}), ({3, 10, 300}), ({3, 15, rank3band15}), ({3, 20, 500}),
+                       ({7, 5, 150}), ({7, 10, 250}), ({7, 15, 350})}
+            Add("T_退職報償金コード", "算定年度", "2015", "階級コード", b(0), "勤務年数", b(1), "退職金額", b(2))
+        Next
+    End Sub
+
+    ''' <summary>A retired member with one service period and a claim-target row.</summary>
+    Private Shared Sub AddMember(no As Integer, name As String, rank As Integer, from As Date, till As Date,
+                                 years As Integer, months As Integer, Optional target As Boolean = True)
+        Dim brigade = Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0)
+        Dim dept = Query("SELECT 所属コード FROM T_所属コード").Rows(0)(0)
+        Add("T_団員", "内部番号", no, "団員番号", no, "氏名", name, "カナ氏名", "ﾃｽﾄ", "生年月日", #1/2/1970#,
+            "所属コード", dept, "消防団コード", brigade, "郵便番号", "100-0001", "住所1", "東京都千代田区")
+        Add("T_勤務情報", "内部番号", no, "自勤務期間", from, "至勤務期間", till, "階級コード", rank,
+            "退職事由コード", 1, "退職フラグ", True, "再入団フラグ", False)
+        If target Then
+            Add("T_請求対象者", "内部番号", no, "団員番号", no, "請求基礎階級コード", rank,
+                "退職年度", If(till.Month >= 4, till.Year, till.Year - 1), "所属部門コード", dept,
+                "請求基礎勤務年", years, "請求基礎勤務月", months)
+        End If
+    End Sub
+
+    Private Shared Function Scalar(sql As String) As Object
+        Return Query(sql).Rows(0)(0)
+    End Function
+
+    ' ---- jobs ----
+
+    <Fact>
+    Public Sub ClaimCreation_WritesClaimAndSheetsAndRemovesTargets()
+        AddRewards()
+        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)     ' band 15 → 400
+        AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0)         ' band 5 → 150
+        Dim f = Open("frm4010請求作成")
+        f.cmd_検索.PerformClick()
+        Assert.Equal("検索件数 2件です。", f.lbl_メッセージ.Text)
+        f.cmd_全選択.PerformClick()
+        Assert.Equal(2D, f.imNum_件数.Value)
+        Assert.Equal(550D, f.imNum_金額.Value)
+
+        f.cmd_請求データ作成.PerformClick()
+        Assert.Equal("処理が終了しました。", f.lbl_メッセージ.Text)
+        Assert.Equal({"処理を開始してもよろしいですか？"}, _boxes.Select(Function(s) s.Trim()).Where(Function(s) s.Length > 0).ToArray())
+
+        Dim head = Query("SELECT * FROM T_請求書").Rows
+        Assert.Equal(1, head.Count)
+        Assert.Equal(550, CInt(head(0)("請求金額合計")))
+        Assert.Equal(2, CInt(head(0)("請求人数合計")))
+        Assert.True(IsDBNull(head(0)("識別コード")))
+        Assert.Equal(1, CInt(Scalar("SELECT max(請求書番号) FROM T_請求書番号")))
+        Dim sheets = Query("SELECT 内部番号, 請求額, 請求基礎勤務年数, 勤務年数計, 勤務月数計 FROM T_個人別調書団員 WHERE 団員ページ = 1 ORDER BY 内部番号").Rows
+        Assert.Equal({400, 150}, sheets.Cast(Of DataRow).Select(Function(r) CInt(r("請求額"))).ToArray())
+        Assert.Equal({15, 2}, {CInt(sheets(0)("勤務年数計")), CInt(sheets(0)("勤務月数計"))})
+        Dim svc = Query("SELECT 勤務年数1, 勤務月数1 FROM T_個人別調書勤務 WHERE 内部番号 = 102").Rows(0)
+        Assert.Equal({8, 0}, {CInt(svc(0)), CInt(svc(1))})
+        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_請求対象者")))
+    End Sub
+
+    <Fact>
+    Public Sub ClaimCancel_RestoresTargetsUnlessPaid()
+        AddRewards()
+        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)
+        AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0)
+        Dim c = Open("frm4010請求作成")
+        c.cmd_検索.PerformClick()
+        c.cmd_全選択.PerformClick()
+        c.cmd_請求データ作成.PerformClick()
+        DirectCast(c, Form).Close()
+
+        ' A paid member of this claim blocks the cancel.
+        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+            "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
+        Dim f = Open("frm4030請求取消")
+        Assert.Equal("550", f.lbl_請求金額.Text)
+        Assert.Equal("請求FD･CD作成前", f.lbl_証明年月日.Text)
+        f.cmd_取消.PerformClick()
+        Assert.Equal("支給済みの団員が存在します。階級情報を確認して下さい。", f.lbl_メッセージ.Text)
+        Assert.Equal(1, CInt(Scalar("SELECT count(*) FROM T_請求書")))
+
+        Exec("DELETE FROM T_支給情報")
+        f.cmd_取消.PerformClick()
+        Assert.Equal("処理不能件数 0件です。", f.lbl_メッセージ.Text)
+        Dim back = Query("SELECT 内部番号, 請求基礎階級コード, 退職年度, 請求基礎勤務年, 請求基礎勤務月 FROM T_請求対象者 ORDER BY 内部番号").Rows
+        Assert.Equal(2, back.Count)
+        Assert.Equal({101, 3, 2015, 15, 2}, back(0).ItemArray.Select(Function(v) CInt(v)).ToArray())
+        Assert.Equal({102, 7, 2015, 8, 0}, back(1).ItemArray.Select(Function(v) CInt(v)).ToArray())
+        For Each t In {"T_請求書", "T_個人別調書団員", "T_個人別調書勤務", "T_個人別調書除算"}
+            Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM " & t)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DifferenceClaim_RecomputesRewardAndWritesOneMemberClaim()
+        ' Paid 400 at rank 3 after 15 years 2 months; the 2015 amount for that band is now 450.
+        AddRewards(rank3band15:=450)
+        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
+        AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0, target:=False)
+        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+            "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
+        Add("T_支給情報", "内部番号", 102, "自勤務年月日", #4/1/2008#, "明細番号", 1, "請求書番号", 1,
+            "請求金額", 150, "支給金額", 150, "退職報償金支給年月日", #8/1/2016#, "差額請求フラグ", False)
+
+        Dim f = Open("frm4040請求差額")
+        f._imtxt_団員番号_0.Text = "101"
+        f._imtxt_団員番号_1.Text = "102"
+        f.cmd_検索.PerformClick()
+        Assert.Equal("検索件数 2件です。", f.lbl_メッセージ.Text)
+        f.pfgrd_差額.CurrentCell = f.pfgrd_差額.Rows(0).Cells("団員番号")
+        f.pfgrd_差額.Rows(0).Selected = True
+        f.cmd_選択.PerformClick()
+        Assert.Equal(400D, f.imNum_既支給金額.Value)
+        f.imdte_請求年月日.Value = #9/1/2016#
+        f.imdte_証明年月日.Value = #9/1/2016#
+        f.cmd_請求書.PerformClick()
+        Assert.Equal(50D, f.imNum_差額.Value)
+        Assert.True(f.cmd_請求内訳書.Enabled)
+
+        Dim head = Query("SELECT * FROM T_請求書").Rows(0)
+        Assert.Equal(50, CInt(head("請求金額合計")))
+        Assert.True(CBool(head("差額請求フラグ")))
+        Dim sheet = Query("SELECT * FROM T_個人別調書団員").Rows
+        Assert.Equal(1, sheet.Count)
+        Assert.Equal({101, 50, 400, 3, 15, 2}, {CInt(sheet(0)("内部番号")), CInt(sheet(0)("請求額")), CInt(sheet(0)("既支給額")),
+                     CInt(sheet(0)("請求基礎階級コード")), CInt(sheet(0)("請求基礎勤務年数")), CInt(sheet(0)("請求基礎勤務月数"))})
+        Dim pay = Query("SELECT * FROM T_支給情報 WHERE 内部番号 = 101 AND 明細番号 = 2").Rows(0)
+        Assert.Equal({450, 50}, {CInt(pay("請求金額")), CInt(pay("支給金額"))})
+        Assert.True(CBool(pay("差額請求フラグ")))
+        Assert.True(IsDBNull(pay("退職報償金支給年月日")))
+
+        ' The same member again: nothing more is due.
+        f.cmd_クリア.PerformClick()
+        f._imtxt_団員番号_0.Text = "101"
+        f.cmd_検索.PerformClick()
+        f.pfgrd_差額.Rows(0).Selected = True
+        f.cmd_選択.PerformClick()
+        Assert.Equal(450D, f.imNum_既支給金額.Value)
+        f.imdte_請求年月日.Value = #9/2/2016#
+        f.imdte_証明年月日.Value = #9/2/2016#
+        f.cmd_請求書.PerformClick()
+        Assert.Equal("差額がありません。", f.lbl_メッセージ.Text)
+    End Sub
+
+    ' ---- the band lookup's edges ----
+
+    <Fact>
+    Public Sub ClaimSearch_TakesLargestBandNotAboveYears()
+        AddRewards()
+        AddMember(201, "丁度五年", 7, #4/1/2011#, #3/31/2016#, 5, 0)     ' exactly the smallest band → 150
+        AddMember(202, "四年", 7, #5/1/2011#, #3/31/2016#, 4, 11)        ' below the smallest band: left out
+        AddMember(203, "十四年", 3, #5/1/2001#, #3/31/2016#, 14, 11)     ' between 10 and 15 → 300
+        AddMember(204, "二十五年", 3, #4/1/1991#, #3/31/2016#, 25, 0)    ' above the largest band → 500
+        Dim f = Open("frm4010請求作成")
+        f.cmd_検索.PerformClick()
+        Assert.Equal("検索件数 3件です。", f.lbl_メッセージ.Text)
+        Dim grid As DataGridView = f.pfgrd_請求
+        Dim amounts = grid.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells("団員番号").Value), Function(r) CInt(r.Cells("請求金額").Value))
+        Assert.Equal(150, amounts("000201"))
+        Assert.Equal(300, amounts("000203"))
+        Assert.Equal(500, amounts("000204"))
+        Assert.False(amounts.ContainsKey("000202"))
+    End Sub
+
+    <Fact>
+    Public Sub ClaimSearch_StopsWhenTheYearHasNoAmounts()
+        AddRewards()
+        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)
+        AddMember(301, "翌年度", 7, #4/1/2008#, #3/31/2017#, 9, 0)       ' 2016 has no amounts
+        Dim f = Open("frm4010請求作成")
+        f.cmd_検索.PerformClick()
+        Assert.Equal("団員番号:000301 の退職報償金コードが存在しません。確認して下さい。", f.lbl_メッセージ.Text)
+        Assert.Equal(0, f.pfgrd_請求.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub DifferenceClaim_WithoutAmountsForTheYearStops()
+        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
+        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+            "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
+        Dim f = Open("frm4040請求差額")
+        f._imtxt_団員番号_0.Text = "101"
+        f.cmd_検索.PerformClick()
+        f.pfgrd_差額.Rows(0).Selected = True
+        f.cmd_選択.PerformClick()
+        f.imdte_請求年月日.Value = #9/1/2016#
+        f.imdte_証明年月日.Value = #9/1/2016#
+        f.cmd_請求書.PerformClick()
+        Assert.Equal("該当する退職報償金コードは存在しません。登録して下さい。", f.lbl_メッセージ.Text)
+        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_請求書")))
+    End Sub
+End Class
