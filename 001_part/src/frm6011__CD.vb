@@ -730,7 +730,7 @@ Partial Friend Class frm6011初期CD
 	End Sub
 
 	'*****テキストボックスのテキストが変更されたら
-	Private Sub imtxt_氏名_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub imtxt_氏名_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imtxt_氏名.TextChanged
 		Try
 			
 			
@@ -899,7 +899,7 @@ Partial Friend Class frm6011初期CD
 	End Sub
 
 	'*****テキストボックスのテキストが変更されたら
-	Private Sub imtxt_役職名_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub imtxt_役職名_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imtxt_役職名.TextChanged
 		Try
 			
 			
@@ -912,7 +912,7 @@ Partial Friend Class frm6011初期CD
 	End Sub
 
 	'*****テキストボックスのテキストが変更されたら
-	Private Sub imtxt_請求団体電話番号_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs)
+	Private Sub imtxt_請求団体電話番号_Change(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles imtxt_請求団体電話番号.TextChanged
 		Try
 			
 			

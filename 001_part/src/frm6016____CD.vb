@@ -13,7 +13,7 @@ Friend Class frm6016除算理由CD
     '
     Private Sub frm6016除算理由CD_KeyDown(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         Try
-            If gs_ハードコピー処理(eventArgs) = True Then Exit Sub
+            Call gs_ハードコピー処理(eventArgs)
         Catch ex As System.Exception
             gs_システムエラー処理(Me.lbl_処理名.Text, ex.TargetSite.Name, False, "")
         End Try
