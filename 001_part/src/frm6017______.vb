@@ -611,7 +611,7 @@ Friend Class frm6017住所一括変換
 					
 					For intCounter = 1 To flngチェック件数
 						
-						PrintLine(fn, f一括変換団員(intCounter).str団員番号 & "／" & Left(f一括変換団員(intCounter).strカナ氏名 & "                         ", 25) & "／" & f一括変換団員(intCounter).str住所1)
+						PrintLine(fn, f一括変換団員(intCounter).str団員番号 & "／" & Strings.Left(f一括変換団員(intCounter).strカナ氏名 & "                         ", 25) & "／" & f一括変換団員(intCounter).str住所1)
 						PrintLine(fn, "                                   " & f一括変換団員(intCounter).str住所2)
 						
 					Next intCounter
