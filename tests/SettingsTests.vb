@@ -26,8 +26,8 @@ Public Class SettingsTests
         f.imtxt_団体名.Text = "試験市" : f.imtxt_消防団名.Text = "試験消防団"
         f.imnum_条例定員数.Value = 120 : f.imtxt_ファイル名.Text = ファイル名
         f.cmd_登録.PerformClick()
+        Assert.Equal("消防団を追加しました。", f.lbl_メッセージ.Text)
         f.Dispose()
-        Assert.Contains("消防団を追加しました。", 操作.表示)
 
         ' frm0010's selection: compaction (it also makes <exe>\backup), then the globals.
         If Dao共通 Is Nothing Then Dao共通 = New Microsoft.Office.Interop.Access.Dao.DBEngine()
@@ -212,6 +212,7 @@ Public Class SettingsTests
         Assert.Equal("副部長補", 取得("SELECT 階級名 FROM T_階級コード WHERE 階級コード = 8").Rows(0)(0))
 
         行選択(f.pfgrd_階級, "コード", "03")
+        f.cmd_選択.PerformClick()
         f.cmd_削除.PerformClick()
         Assert.Equal("コード1～7は削除できません。", f.lbl_メッセージ.Text)
 
@@ -306,7 +307,7 @@ Public Class SettingsTests
         Dim f = メニューから開く(Of frm6015退職報償金CD)(4)
         f.imdte_算定年度.Value = #4/1/2024#
         f.cmd_表示.PerformClick()
-        For Each band In {New Integer() {5, 150}, {10, 300}, {20, 500}}
+        For Each band In {({5, 150}), ({10, 300}), ({20, 500})}
             f.cmd_新規.PerformClick()
             f.cbo_階級.SelectedIndex = f.cbo_階級.Items.Cast(Of String)().ToList().FindIndex(Function(s) s.StartsWith("5:"))
             f.imNum_勤務年数.Value = band(0) : f.imNum_金額.Value = band(1)

@@ -581,7 +581,7 @@ Friend Class frm6017住所一括変換
 			
 			Dim strMSG As String
 			
-			WkFile = My.Application.Info.DirectoryPath & "\Backup\住所一括変換警告メッセージ.txt"
+			WkFile = My.Application.Info.DirectoryPath & "\backup\住所一括変換警告メッセージ.txt"
 			
 			strMSG = "ご注意！別途表示されるテキストファイルを参照してください。"
 			MsgBox(strMSG, MsgBoxStyle.Exclamation, "新退職報償金システム")
