@@ -1,0 +1,127 @@
+Imports System.Diagnostics
+Imports System.Reflection
+
+''' <summary>
+''' The start (issue 2) and the screen hard copy (issue 11): the login form's startup check, run as the
+''' program itself in its own process (it ends the process), and Ctrl+P on the login form through
+''' gs_ハードコピー処理 to the printer stand-in (CUPS, cups-pdf), with the error path when there is no printer.
+''' </summary>
+Public Class StartTests
+    Implements IDisposable
+
+    Private Shared ReadOnly ExeDir As String = Path.GetDirectoryName(GetType(請求システム.MdbAccess).Assembly.Location)
+    Private Const PdfDir As String = "/var/spool/cups-pdf/root"
+    Private ReadOnly _boxes As New List(Of String)
+    Private WithEvents _timer As New Timer With {.Interval = 50}
+
+    Public Sub New()
+        Printer("")
+        _timer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Stop()
+        Printer("")
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            f.Dispose()
+        Next
+    End Sub
+
+    ''' <summary>Closes each message box that shows and keeps its text.</summary>
+    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                _boxes.Add(CStr(fi.GetValue(f)))
+                f.DialogResult = DialogResult.OK
+            End If
+        Next
+    End Sub
+
+    Private Shared Sub Printer(arg As String)
+        Dim script = Path.GetFullPath(Path.Combine(ExeDir, "..", "..", "..", "..", "stubs", "printer", "setup-printer.sh"))
+        Using p = Process.Start(New ProcessStartInfo("bash", """" & script & """ " & arg) With {.UseShellExecute = False})
+            p.WaitForExit()
+        End Using
+    End Sub
+
+    Private Shared Function Xdotool(args As String) As String
+        Using p = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim s = p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+            Return s
+        End Using
+    End Function
+
+    Private Shared Function PdfCount() As Integer
+        Return If(Directory.Exists(PdfDir), Directory.GetFiles(PdfDir, "*.pdf").Length, 0)
+    End Function
+
+    <Fact>
+    Public Sub Login_without_password_db_shows_its_message_and_ends()
+        ' The exe's folder without password\password.accdb.
+        Dim dir = Path.Combine(Path.GetTempPath(), "start_without_password")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(ExeDir)
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+        Next
+        Directory.CreateDirectory(Path.Combine(dir, "default"))
+        File.Copy(Path.Combine(ExeDir, "default", "default.accdb"), Path.Combine(dir, "default", "default.accdb"))
+
+        Dim psi As New ProcessStartInfo("mono", "請求システム.exe") With {.WorkingDirectory = dir, .UseShellExecute = False, .RedirectStandardError = True}
+        Using p = Process.Start(psi)
+            p.StandardError.ReadToEndAsync()
+            ' The message box shows (the login form itself never does); OK ends the program.
+            Dim shown = ""
+            For i = 1 To 100
+                shown = Xdotool("search --onlyvisible --name .+ getwindowname %@")
+                If shown.Contains("OK") Then Exit For
+                Threading.Thread.Sleep(200)
+            Next
+            Assert.Contains("新退職報償金システム", shown)
+            Assert.DoesNotContain("ｷｬﾝｾﾙ", shown)
+            Assert.DoesNotContain("メインメニュー", shown)
+            Xdotool("key Return")
+            Assert.True(p.WaitForExit(20000), "the program did not end")
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CtrlP_on_the_login_prints_the_screen_and_other_keys_do_not()
+        Dim frm As New 請求システム.frm9999パスワード
+        frm.Show()
+        Application.DoEvents()
+        Dim before = PdfCount()
+        Dim onKeyDown = GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance)
+        onKeyDown.Invoke(frm, {New KeyEventArgs(Keys.P Or Keys.Shift Or Keys.Control)})
+        onKeyDown.Invoke(frm, {New KeyEventArgs(Keys.P)})
+        onKeyDown.Invoke(frm, {New KeyEventArgs(Keys.P Or Keys.Control)})
+        For i = 1 To 100
+            If PdfCount() > before Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Threading.Thread.Sleep(2000)
+        Assert.Equal(before + 1, PdfCount())
+        Assert.Empty(_boxes)
+        frm.Dispose()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub CtrlP_without_a_printer_shows_the_system_error_and_logs_it()
+        Dim log = Path.Combine(ExeDir, "LOG", "ErrorLog.txt")
+        If File.Exists(log) Then File.Delete(log)
+        Printer("stop")
+        Dim frm As New 請求システム.frm9999パスワード
+        frm.Show()
+        Application.DoEvents()
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {New KeyEventArgs(Keys.P Or Keys.Control)})
+        Assert.Single(_boxes)
+        Assert.Contains("システム管理者に連絡して下さい。", _boxes(0))
+        Assert.Contains("パスワード", _boxes(0))
+        Assert.Contains("パスワード", File.ReadAllText(log, Text.Encoding.GetEncoding("Shift_JIS")))
+        frm.Dispose()
+        Application.DoEvents()
+    End Sub
+End Class
