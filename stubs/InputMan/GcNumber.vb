@@ -55,16 +55,13 @@ Namespace Global.GrapeCity.Win.Editors
             Value = 0D
         End Sub
 
+        ''' <summary>Group separators as the integer part gives them while focused, as the display fields (if any)
+        ''' give them otherwise.</summary>
         Private Sub ShowValue()
             If m_DisplayFields Is Nothing Then Return
-            If Focused Then
-                ShowText(m_Value.ToString(Globalization.CultureInfo.InvariantCulture))
-                Return
-            End If
-            ' Group separators when the display (or the integer part) has group sizes other than {0}.
             Dim sizes As Integer() = Fields.IntegerPart.GroupSizes
             Dim shown = m_DisplayFields.OfType(Of NumberIntegerPartDisplayField)().FirstOrDefault()
-            If shown IsNot Nothing Then sizes = shown.GroupSizes
+            If shown IsNot Nothing AndAlso Not Focused Then sizes = shown.GroupSizes
             Dim nf As New Globalization.NumberFormatInfo()
             nf.NumberGroupSizes = If(sizes, New Integer() {0})
             nf.NumberDecimalDigits = Fields.DecimalPart.MaxDigits
