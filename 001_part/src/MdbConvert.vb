@@ -576,6 +576,7 @@ Public Class MdbConvert
         strBackUpFilePath = db.DBPath & "backup\" & System.IO.Path.GetFileNameWithoutExtension(strSelectDbPath) & "_" & VB6Format(Now, "yyyyMMddHHmmss") & System.IO.Path.GetExtension(strSelectDbPath)
 
         '更新前のバックアップ作成
+        System.IO.Directory.CreateDirectory(db.DBPath & "backup")
         System.IO.File.Copy(strSelectDbPath, strBackUpFilePath)
 
         ' Conversion reads the backup copy, so the file the user picked is never opened. The
