@@ -132,12 +132,6 @@ Namespace SqliteOleDb
                     p.DbType = DbType.Binary
                 End If
             Next
-            If Environment.GetEnvironmentVariable("OLEDB_TRACE") <> "" Then
-                Console.Error.WriteLine(_inner.CommandText)
-                For Each p As SqliteParameter In _inner.Parameters
-                    Console.Error.WriteLine("  " & p.ParameterName & " " & p.DbType.ToString() & " = " & If(p.Value Is Nothing, "(nothing)", p.Value.ToString()))
-                Next
-            End If
             Return _inner
         End Function
 
