@@ -115,14 +115,15 @@ Public Class ListsTests
         Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList()
     End Function
 
-    ''' <summary>The texts of the pages in the viewer the screen opened; the viewer is closed afterwards.</summary>
-    Private Shared Function Pages() As List(Of String)
-        Dim v = Application.OpenForms.OfType(Of Report.frmViewer)().Single()
-        Try
-            Return DirectCast(v.Controls("Viewer1"), Viewer).Document.Pages.Select(Function(p) p.ToString()).ToList()
-        Finally
+    ''' <summary>The texts of the pages in the viewers the screen opened (one viewer a report type), in order; the viewers are closed.</summary>
+    Private Shared Function Pages(Optional titles As List(Of String) = Nothing) As List(Of String)
+        Dim result As New List(Of String)
+        For Each v In Application.OpenForms.OfType(Of Report.frmViewer)().ToList()
+            If titles IsNot Nothing Then titles.Add(v.Text)
+            result.AddRange(DirectCast(v.Controls("Viewer1"), Viewer).Document.Pages.Select(Function(p) p.ToString()))
             v.Dispose()
-        End Try
+        Next
+        Return result
     End Function
 
     ''' <summary>The lines of the one CSV file whose name holds the given title (Shift_JIS, as the program writes it).</summary>
@@ -217,6 +218,134 @@ Public Class ListsTests
         Assert.Contains("ｽｽﾞｷ ﾊﾅｺ", page)
         Assert.Contains("令和2年3月31日", page)
         Assert.Contains("分団長", page)
+        Assert.Empty(_boxes)
+    End Sub
+
+    ''' <summary>frm3012's search on a base date with the given status (0 在職者, 1 退職者, 2 全て) over 団員番号 1-3; the names found.</summary>
+    Private Shared Function Search3012(f As Form, baseDate As Date, status As Integer) As List(Of String)
+        Click(f, "cmd_クリア")
+        DirectCast(Ctl(f, "imdte_基準日"), GrapeCity.Win.Editors.GcDateTime).Value = baseDate
+        DirectCast(Ctl(f, "_opt_状態_" & status), RadioButton).Checked = True
+        Check(f, "_chk_検索_0")
+        DirectCast(Ctl(f, "_imtxt_団員番号_0"), Control).Text = "1"
+        DirectCast(Ctl(f, "_imtxt_団員番号_1"), Control).Text = "3"
+        Click(f, "cmd_検索")
+        Return Column(Grid(f, "pfgrd_個人別名簿"), "氏名")
+    End Function
+
+    <Fact>
+    Public Sub Job16_SerialList_CsvHoldsTheSelectedMembers()
+        Dim f = Open("frm3012名簿一連")
+        Assert.Equal({"山田　太郎", "佐藤　次郎", "鈴木　花子"}, Search3012(f, #4/1/2020#, 2))   ' sorted by 所属部門 first
+        Click(f, "cmd_全選択")
+        Click(f, "cmd_ファイル出力")
+        Assert.Equal("処理が終了しました。", Msg(f))
+        Dim lines = Csv("_消防団員名簿（一連式）")
+        Assert.StartsWith("""基準日"",""出力対象""", lines(0))
+        Assert.EndsWith("""テスト市"",""テスト消防団"",2,100,""""", lines(1))   ' 実員数: A and C serve on the base date
+        Dim rows = lines.Skip(4).ToList()
+        ' B: one row for the retirement; C: one for the first period's retirement, one for the present service; A: one.
+        Assert.Equal(4, rows.Count)
+        Assert.Contains(rows, Function(r) r.Contains("""鈴木　花子""") AndAlso r.Contains("令和2年3月31日") AndAlso r.Contains("""02-01-01"""))
+        Assert.Equal(2, rows.Where(Function(r) r.Contains("""佐藤　次郎""")).Count())
+        Assert.Contains(rows, Function(r) r.Contains("""山田　太郎""") AndAlso r.Contains("""部長"""))
+        Assert.Contains(Csv("_勤務情報"), Function(r) r.StartsWith("""3"",""ｻﾄｳ ｼﾞﾛｳ"",6,""班長""") AndAlso r.Contains("""再入団"",平成22年4月1日"))
+        Assert.Contains(Csv("_表彰情報"), Function(r) r.Contains("""団長表彰"""))
+        Assert.Empty(_boxes.Where(Function(b) b <> "処理を開始してもよろしいですか？"))
+    End Sub
+
+    <Fact>
+    Public Sub Rule_PeriodBoundary_ServingThroughTheLastDay()
+        Dim f = Open("frm3012名簿一連")
+        ' B's period ends on 2020/3/31: on that day B still serves, from the next day B is retired.
+        Assert.Contains("鈴木　花子", Search3012(f, #3/31/2020#, 0))
+        Assert.DoesNotContain("鈴木　花子", Search3012(f, #3/31/2020#, 1))
+        Assert.DoesNotContain("鈴木　花子", Search3012(f, #4/1/2020#, 0))
+        Assert.Equal({"鈴木　花子"}, Search3012(f, #4/1/2020#, 1))
+        ' C's first period (to 2005/3/31) counts as retired between the periods, not after re-entry.
+        Assert.Contains("佐藤　次郎", Search3012(f, #4/1/2007#, 1))
+        Assert.DoesNotContain("佐藤　次郎", Search3012(f, #4/1/2010#, 1))
+    End Sub
+
+    ''' <summary>A claim for B as screen 4010 writes it: T_請求書, B's sheet (page 1, one period); the payment row comes later, on screen 2023).</summary>
+    Private Sub ClaimForB(Optional certifier As String = "123456")
+        Add("T_請求書", "識別コード", "1", "請求書番号", 1, "作成年月日", #5/1/2020#, "請求年月日", #5/10/2020#, "証明年月日", #5/1/2020#,
+            "請求金額合計", 869, "請求人数合計", 1, "差額請求フラグ", False, "請求団体コード", "123456", "調書証明団体コード", certifier,
+            "名称", "テスト市", "役職名", "テスト市長", "氏名", "市長　一郎", "所在地1", "テスト市本町1-1", "責任者役職", "消防長",
+            "責任者氏名", "消防　次郎", "請求郵便番号", "100-0001", "請求所在地1", "テスト市本町1-1", "請求団体名称", "テスト市長", "申告書作成年度", "2020")
+        Add("T_個人別調書団員", "請求書番号", 1, "内部番号", B, "団員総ページ", 1, "団員ページ", 1, "通しページ", 1, "団員番号", 2,
+            "団体名", "テスト市", "消防団名", "テスト消防団", "所属", "第二分団第一部", "氏名カナ", "ｽｽﾞｷ ﾊﾅｺ", "氏名漢字", "鈴木　花子",
+            "生年月日", #6/1/1960#, "退職年度", 2019, "退職年月日", #3/31/2020#, "請求基礎階級コード", 3, "請求基礎階級名", "分団長",
+            "請求基礎勤務年数", 30, "請求基礎勤務月数", 0, "請求額", 869, "請求年月日", #5/10/2020#, "号", 0, "差額請求フラグ", False,
+            "既支給額", 0, "差額金額", 0, "勤務年数計", 30, "勤務月数計", 0, "除算年数計", 0, "除算月数計", 0,
+            "郵便番号", "100-0001", "住所1", "テスト市本町2-2", "申告書自勤務期間", #4/1/1990#, "申告書至勤務期間", #3/31/2020#)
+        Add("T_個人別調書勤務", "内部番号", B, "団員ページ", 1, "基礎階級コード1", 3, "再入団フラグ1", False, "自勤務期間1", #4/1/1990#,
+            "至勤務期間1", #3/31/2020#, "準則外階級チェック1", False, "勤務年数1", 30, "勤務月数1", 0)
+        Add("T_個人別調書除算", "内部番号", B, "団員ページ", 1)
+    End Sub
+
+    ''' <summary>Opens a re-print screen, ticks every member and presses 印刷 (index 1), as the clerk does.</summary>
+    Private Shared Function Reprint(name As String, gridName As String) As Form
+        Dim f = Open(name)
+        Assert.Equal({"000002"}, Column(Grid(f, gridName), "団員番号"))
+        Click(f, "cmd_全選択")
+        Click(f, "_cmd_印刷_1")
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub Job17_PersonalSheetReprint_Type2()
+        Assert.Equal("請求データが作成されていません。作成後、処理を行って下さい。", Msg(Open("frm3013個人別調書")))
+        DefaultForm("frm3013個人別調書").Dispose()
+        ClaimForB()
+        Reprint("frm3013個人別調書", "pfgrd_個人別調書")
+        Dim page = Pages().Single()
+        Assert.Contains("鈴木　花子", page)
+        Assert.Contains("令和2年3月31日", page)
+        Assert.Contains("平成2年4月1日", page)
+        Assert.Contains("869", page)
+        Assert.Empty(_boxes)
+    End Sub
+
+    <Fact>
+    Public Sub Job18_ClaimReprint_Types3And4And6()
+        ClaimForB("654321")
+        Dim f = Open("frm3014請求書")
+        Click(f, "_cmd_印刷_1")
+        ' 請求書 and, as the certifying body differs, 請求書組合.
+        Dim titles As New List(Of String)
+        Dim pages3 = Pages(titles)
+        Assert.Equal({"テスト消防団_請求書", "テスト消防団_請求書組合"}, titles)
+        Assert.Equal(2, pages3.Count)
+        Assert.All(pages3, Sub(p) Assert.Contains("869", p))
+        DirectCast(Ctl(f, "_opt_出力_1"), RadioButton).Checked = True
+        Click(f, "_cmd_印刷_1")
+        Dim page6 = Pages().Single()
+        Assert.Contains("鈴木　花子", page6)
+        Assert.Contains("869", page6)
+        Assert.Empty(_boxes)
+    End Sub
+
+    <Fact>
+    Public Sub Job21_RetirementIncomeDeclaration_Type5()
+        ClaimForB()
+        Reprint("frm3017退職所得受給申告書", "pfgrd_受給申告書")
+        Dim page = Pages().Single()
+        Assert.Contains("鈴木　花子", page)
+        Assert.Contains("テスト市本町1-1", page)
+        Assert.Empty(_boxes)
+    End Sub
+
+    <Fact>
+    Public Sub Job22_WithholdingSlip_Type7()
+        ClaimForB()
+        Reprint("frm3018源泉徴収票", "pfgrd_源泉徴収票")
+        Dim page = Pages().Single()
+        ' Two identical slips on the page: 支払金額 = 請求額 869 (千円) × 1000; 控除 = 800 + 70 × (30 − 20) 万円.
+        Assert.Equal(2, page.Split({vbCrLf}, StringSplitOptions.None).Count(Function(l) l = "869000"))
+        Assert.Contains(vbCrLf & "1500" & vbCrLf, page)
+        Assert.Contains("鈴木　花子", page)
+        Assert.Contains("平成2年4月1日", page)   ' 就職年月日: the first period, as nothing was paid before
         Assert.Empty(_boxes)
     End Sub
 
