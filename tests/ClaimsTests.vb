@@ -13,13 +13,19 @@ Public Class ClaimsTests
     Private ReadOnly _boxes As New List(Of String)
     Private _answer As DialogResult = DialogResult.Yes
     Private WithEvents _timer As New Timer With {.Interval = 50}
-    Private ReadOnly _forms As New List(Of Form)
 
     Public Sub New()
         Dim db As New 請求システム.MdbAccess
         File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        ' The rows screen 6020 writes (billing body = certifying body) and one department (screen 6012).
+        Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "パスワード", "      ",
+            "請求団体名称", "テスト市消防団", "請求郵便番号", "100-0001", "請求所在地1", "東京都千代田区", "電話番号", "03-0000-0000",
+            "直接支給フラグ", False, "更新年月日", Today)
+        Add("T_所属コード", "消防団コード", 1, "所属コード", "010101", "所属名", "第一分団")
         SetGlobal("gstr消防団DB名称", DbName)
+        SetGlobal("gstrファイル名", DbName)
         SetGlobal("gstr消防団名", "テスト消防団")
+        SetGlobal("gstr消防団コード", "1")
         _timer.Start()
     End Sub
 
@@ -28,8 +34,9 @@ Public Class ClaimsTests
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
-        SetGlobal("gstr消防団DB名称", Nothing)
-        SetGlobal("gstr消防団名", Nothing)
+        For Each g In {"gstr消防団DB名称", "gstrファイル名", "gstr消防団名", "gstr消防団コード"}
+            SetGlobal(g, Nothing)
+        Next
     End Sub
 
     ' ---- helpers ----
@@ -41,21 +48,19 @@ Public Class ClaimsTests
     ''' <summary>Answers every message box with _answer and records its text.</summary>
     Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
-                _boxes.Add(String.Join(" ", f.Controls.Cast(Of Control).Select(Function(c) c.Text)))
-                Dim b = AllControls(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = _answer)
-                If b IsNot Nothing Then b.PerformClick() Else f.DialogResult = _answer
+            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
+                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
+                f.DialogResult = _answer
+                Return
             End If
         Next
     End Sub
 
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
-    ''' <summary>Opens a form as frm1000 does (its default instance, Show).</summary>
-    Private Function Open(name As String) As Object
-        Dim f As Form = DirectCast(Activator.CreateInstance(Prog.GetType("請求システム." & name)), Form)
+    ''' <summary>Opens a form as frm1000 does: its default instance (My.Forms), shown.</summary>
+    Private Shared Function Open(name As String) As Object
+        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim f = DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
         f.Show()
         Application.DoEvents()
         Return f
@@ -106,21 +111,22 @@ Public Class ClaimsTests
         Next
     End Sub
 
-    ''' <summary>A retired member with one service period and a claim-target row.</summary>
-    Private Shared Sub AddMember(no As Integer, name As String, rank As Integer, from As Date, till As Date,
-                                 years As Integer, months As Integer, Optional target As Boolean = True)
-        Dim brigade = Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0)
-        Dim dept = Query("SELECT 所属コード FROM T_所属コード").Rows(0)(0)
-        Add("T_団員", "内部番号", no, "団員番号", no, "氏名", name, "カナ氏名", "ﾃｽﾄ", "生年月日", #1/2/1970#,
-            "所属コード", dept, "消防団コード", brigade, "郵便番号", "100-0001", "住所1", "東京都千代田区")
-        Add("T_勤務情報", "内部番号", no, "自勤務期間", from, "至勤務期間", till, "階級コード", rank,
+    ''' <summary>A retired member with one service period and a claim-target row; returns its 内部番号
+    ''' (an autonumber).</summary>
+    Private Shared Function AddMember(no As Integer, name As String, rank As Integer, from As Date, till As Date,
+                                      years As Integer, months As Integer, Optional target As Boolean = True) As Integer
+        Add("T_団員", "団員番号", no, "氏名", name, "カナ氏名", "ﾃｽﾄ", "生年月日", #1/2/1970#,
+            "所属コード", "010101", "消防団コード", 1, "郵便番号", "100-0001", "住所1", "東京都千代田区")
+        Dim id = CInt(Query("SELECT 内部番号 FROM T_団員 WHERE 団員番号 = " & no).Rows(0)(0))
+        Add("T_勤務情報", "内部番号", id, "自勤務期間", from, "至勤務期間", till, "階級コード", rank,
             "退職事由コード", 1, "退職フラグ", True, "再入団フラグ", False)
         If target Then
-            Add("T_請求対象者", "内部番号", no, "団員番号", no, "請求基礎階級コード", rank,
-                "退職年度", If(till.Month >= 4, till.Year, till.Year - 1), "所属部門コード", dept,
+            Add("T_請求対象者", "内部番号", id, "団員番号", no, "請求基礎階級コード", rank,
+                "退職年度", If(till.Month >= 4, till.Year, till.Year - 1), "所属部門コード", "010101",
                 "請求基礎勤務年", years, "請求基礎勤務月", months)
         End If
-    End Sub
+        Return id
+    End Function
 
     Private Shared Function Scalar(sql As String) As Object
         Return Query(sql).Rows(0)(0)
@@ -131,8 +137,8 @@ Public Class ClaimsTests
     <Fact>
     Public Sub ClaimCreation_WritesClaimAndSheetsAndRemovesTargets()
         AddRewards()
-        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)     ' band 15 → 400
-        AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0)         ' band 5 → 150
+        Dim a = AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)     ' band 15 → 400
+        Dim b = AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0)         ' band 5 → 150
         Dim f = Open("frm4010請求作成")
         f.cmd_検索.PerformClick()
         Assert.Equal("検索件数 2件です。", f.lbl_メッセージ.Text)
@@ -142,7 +148,7 @@ Public Class ClaimsTests
 
         f.cmd_請求データ作成.PerformClick()
         Assert.Equal("処理が終了しました。", f.lbl_メッセージ.Text)
-        Assert.Equal({"処理を開始してもよろしいですか？"}, _boxes.Select(Function(s) s.Trim()).Where(Function(s) s.Length > 0).ToArray())
+        Assert.Equal({"処理を開始してもよろしいですか？"}, _boxes.ToArray())
 
         Dim head = Query("SELECT * FROM T_請求書").Rows
         Assert.Equal(1, head.Count)
@@ -153,7 +159,7 @@ Public Class ClaimsTests
         Dim sheets = Query("SELECT 内部番号, 請求額, 請求基礎勤務年数, 勤務年数計, 勤務月数計 FROM T_個人別調書団員 WHERE 団員ページ = 1 ORDER BY 内部番号").Rows
         Assert.Equal({400, 150}, sheets.Cast(Of DataRow).Select(Function(r) CInt(r("請求額"))).ToArray())
         Assert.Equal({15, 2}, {CInt(sheets(0)("勤務年数計")), CInt(sheets(0)("勤務月数計"))})
-        Dim svc = Query("SELECT 勤務年数1, 勤務月数1 FROM T_個人別調書勤務 WHERE 内部番号 = 102").Rows(0)
+        Dim svc = Query("SELECT 勤務年数1, 勤務月数1 FROM T_個人別調書勤務 WHERE 内部番号 = " & b).Rows(0)
         Assert.Equal({8, 0}, {CInt(svc(0)), CInt(svc(1))})
         Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_請求対象者")))
     End Sub
@@ -161,7 +167,7 @@ Public Class ClaimsTests
     <Fact>
     Public Sub ClaimCancel_RestoresTargetsUnlessPaid()
         AddRewards()
-        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)
+        Dim a = AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2)
         AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0)
         Dim c = Open("frm4010請求作成")
         c.cmd_検索.PerformClick()
@@ -170,7 +176,7 @@ Public Class ClaimsTests
         DirectCast(c, Form).Close()
 
         ' A paid member of this claim blocks the cancel.
-        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+        Add("T_支給情報", "内部番号", a, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
         Dim f = Open("frm4030請求取消")
         Assert.Equal("550", f.lbl_請求金額.Text)
@@ -184,8 +190,8 @@ Public Class ClaimsTests
         Assert.Equal("処理不能件数 0件です。", f.lbl_メッセージ.Text)
         Dim back = Query("SELECT 内部番号, 請求基礎階級コード, 退職年度, 請求基礎勤務年, 請求基礎勤務月 FROM T_請求対象者 ORDER BY 内部番号").Rows
         Assert.Equal(2, back.Count)
-        Assert.Equal({101, 3, 2015, 15, 2}, back(0).ItemArray.Select(Function(v) CInt(v)).ToArray())
-        Assert.Equal({102, 7, 2015, 8, 0}, back(1).ItemArray.Select(Function(v) CInt(v)).ToArray())
+        Assert.Equal({a, 3, 2015, 15, 2}, back(0).ItemArray.Select(Function(v) CInt(v)).ToArray())
+        Assert.Equal({a + 1, 7, 2015, 8, 0}, back(1).ItemArray.Select(Function(v) CInt(v)).ToArray())
         For Each t In {"T_請求書", "T_個人別調書団員", "T_個人別調書勤務", "T_個人別調書除算"}
             Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM " & t)))
         Next
@@ -195,11 +201,11 @@ Public Class ClaimsTests
     Public Sub DifferenceClaim_RecomputesRewardAndWritesOneMemberClaim()
         ' Paid 400 at rank 3 after 15 years 2 months; the 2015 amount for that band is now 450.
         AddRewards(rank3band15:=450)
-        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
-        AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0, target:=False)
-        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+        Dim a = AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
+        Dim b = AddMember(102, "団員二郎", 7, #4/1/2008#, #3/31/2016#, 8, 0, target:=False)
+        Add("T_支給情報", "内部番号", a, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
-        Add("T_支給情報", "内部番号", 102, "自勤務年月日", #4/1/2008#, "明細番号", 1, "請求書番号", 1,
+        Add("T_支給情報", "内部番号", b, "自勤務年月日", #4/1/2008#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 150, "支給金額", 150, "退職報償金支給年月日", #8/1/2016#, "差額請求フラグ", False)
 
         Dim f = Open("frm4040請求差額")
@@ -222,9 +228,9 @@ Public Class ClaimsTests
         Assert.True(CBool(head("差額請求フラグ")))
         Dim sheet = Query("SELECT * FROM T_個人別調書団員").Rows
         Assert.Equal(1, sheet.Count)
-        Assert.Equal({101, 50, 400, 3, 15, 2}, {CInt(sheet(0)("内部番号")), CInt(sheet(0)("請求額")), CInt(sheet(0)("既支給額")),
+        Assert.Equal({a, 50, 400, 3, 15, 2}, {CInt(sheet(0)("内部番号")), CInt(sheet(0)("請求額")), CInt(sheet(0)("既支給額")),
                      CInt(sheet(0)("請求基礎階級コード")), CInt(sheet(0)("請求基礎勤務年数")), CInt(sheet(0)("請求基礎勤務月数"))})
-        Dim pay = Query("SELECT * FROM T_支給情報 WHERE 内部番号 = 101 AND 明細番号 = 2").Rows(0)
+        Dim pay = Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a & " AND 明細番号 = 2").Rows(0)
         Assert.Equal({450, 50}, {CInt(pay("請求金額")), CInt(pay("支給金額"))})
         Assert.True(CBool(pay("差額請求フラグ")))
         Assert.True(IsDBNull(pay("退職報償金支給年月日")))
@@ -275,8 +281,8 @@ Public Class ClaimsTests
 
     <Fact>
     Public Sub DifferenceClaim_WithoutAmountsForTheYearStops()
-        AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
-        Add("T_支給情報", "内部番号", 101, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
+        Dim a = AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
+        Add("T_支給情報", "内部番号", a, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
         Dim f = Open("frm4040請求差額")
         f._imtxt_団員番号_0.Text = "101"
