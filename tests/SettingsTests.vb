@@ -489,6 +489,21 @@ Public Class SettingsTests
         システムエラーなし()
     End Sub
 
+    ' When the backup copy cannot be made, the bulk change stops with the system error and the
+    ' brigade file is left as it was (it used to be deleted in the restore).
+    <Fact>
+    Public Sub 住所一括変換_バックアップできなければファイルはそのまま()
+        団員追加(1, 1, "試験市旧町一丁目", "", "100-0001", False)
+        Directory.Delete(exe & "backup", True)
+        Dim f = メニューから開く(Of frm6017住所一括変換)(6)
+        f._imtxt_住所_0.Text = "旧町" : f._imtxt_住所_1.Text = "新町"
+        f.cmd_処理開始.PerformClick()
+        Assert.Contains(操作.表示, Function(s) s.StartsWith("システム管理者に連絡して下さい。"))
+        Assert.True(File.Exists(exe & gstr消防団DB名称))
+        Assert.Equal("試験市旧町一丁目", 取得("SELECT 住所1 FROM T_団員").Rows(0)(0))
+        Directory.CreateDirectory(exe & "backup")
+    End Sub
+
     ' A bad line or a duplicate line in the CSV rolls the whole import back: the old rows stay, and
     ' the error log names the lines.
     <Fact>

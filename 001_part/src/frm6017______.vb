@@ -551,6 +551,8 @@ Friend Class frm6017住所一括変換
 		Dim MyMDB As New MdbAccess
 		
 		Try
+			' Without the backup copy (the copy itself failed) the brigade file stays as it is.
+			If Not WkFSO.FileExists(My.Application.Info.DirectoryPath & fcstバックアップフォルダ名 & "\" & fstrバックアップファイル名) Then Exit Sub
 			
 			If WkFSO.FileExists(MyMDB.DBPath & gstr消防団DB名称) = True Then
 				WkFSO.DeleteFile(MyMDB.DBPath & gstr消防団DB名称, False)
