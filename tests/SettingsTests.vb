@@ -226,7 +226,7 @@ Public Class SettingsTests
         Dim memo = Directory.GetFiles(exe & "backup", "基準階級_請求対象者*.txt").OrderBy(Function(s) s).Last()
         Assert.Contains("123", File.ReadAllLines(memo, Text.Encoding.GetEncoding("Shift_JIS")).Last())
         Assert.Contains(操作.表示, Function(s) s.Contains("ファイル名：") AndAlso s.Contains("123"))
-        File.Delete(memo)
+        Assert.True(操作.起動を待つ("NOTEPAD\.EXE.*backup[\\/]基準階級_請求対象者"))
         システムエラーなし()
     End Sub
 
@@ -517,6 +517,7 @@ Public Class SettingsTests
         操作.ファイル = csv
         f.cmd_ファイル取込.PerformClick()
         Assert.Contains(操作.表示, Function(s) s.StartsWith("ファイルの取込に失敗しました。"))
+        Assert.True(操作.起動を待つ("backup[\\/]退職報償金一覧CSV取り込みエラー"))
         Dim rows = 取得("SELECT * FROM T_退職報償金コード")
         Assert.Equal(1, rows.Rows.Count)
         Assert.Equal("2023", rows.Rows(0)("算定年度"))
@@ -524,7 +525,7 @@ Public Class SettingsTests
         Dim 内容 = File.ReadAllText(log, Text.Encoding.GetEncoding("Shift_JIS"))
         Assert.Contains("項目2: 階級コードは1～7の数字である必要があります。", 内容)
         Assert.Contains("重複データが存在します。", 内容)
-        File.Delete(log) : File.Delete(csv)
+        File.Delete(csv)
         システムエラーなし()
     End Sub
 End Class
@@ -572,16 +573,37 @@ Friend Class 設定画面操作
         Return Nothing
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        tmr.Stop()
-        tmr.Dispose()
+    ' The programs this process has started (Notepad), as id and command line.
+    Public Function 起動したプログラム() As Dictionary(Of Integer, String)
+        Dim 結果 As New Dictionary(Of Integer, String)
         Dim self = Diagnostics.Process.GetCurrentProcess().Id
         For Each d In Directory.GetDirectories("/proc")
             Dim pid As Integer
             If Not Integer.TryParse(Path.GetFileName(d), pid) Then Continue For
             Try
                 Dim stat = File.ReadAllText(d & "/stat")
-                If CInt(stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1)) = self Then Diagnostics.Process.GetProcessById(pid).Kill()
+                If CInt(stat.Substring(stat.LastIndexOf(")"c) + 2).Split(" "c)(1)) = self Then 結果(pid) = File.ReadAllText(d & "/cmdline").Replace(ChrW(0), " ")
+            Catch ex As Exception
+            End Try
+        Next
+        Return 結果
+    End Function
+
+    ' Whether a program whose command line matches has been started (it may take a moment).
+    Public Function 起動を待つ(pattern As String) As Boolean
+        For i = 1 To 40
+            If 起動したプログラム().Values.Any(Function(c) Text.RegularExpressions.Regex.IsMatch(c, pattern)) Then Return True
+            Threading.Thread.Sleep(50)
+        Next
+        Return False
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tmr.Stop()
+        tmr.Dispose()
+        For Each pid In 起動したプログラム().Keys
+            Try
+                Diagnostics.Process.GetProcessById(pid).Kill()
             Catch ex As Exception
             End Try
         Next

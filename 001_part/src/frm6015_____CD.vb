@@ -1211,7 +1211,7 @@ Friend Class frm6015退職報償金CD
                         MessageBox.Show("ファイルの取込に失敗しました。退職報償金一覧ファイルに誤りがあります。" & vbCrLf & _
                                         "詳細は以下のファイルを参照して下さい。" & vbCrLf & _
                                         "対象ファイル名：" & strエラーLogFile名, "退職報償金一覧")
-                        System.Diagnostics.Process.Start("Notepad", strエラーLogFile名)
+                        System.Diagnostics.Process.Start("Notepad", """" & strエラーLogFile名 & """")
                     Else
                         If System.IO.File.Exists(strエラーLogFile名) Then
                             ' With no errors the log holds only the file name, so it is removed.
