@@ -11,4 +11,16 @@ cd tests/bin/Debug/net48
 # The runner runs from beside Tests.dll: the program's report domain (ReportController's AppDomain "REPORT")
 # takes the default domain's base folder, where Report.dll must be found, as beside the exe.
 cp -u "$(dirname "$RUNNER")"/* .
-xvfb-run -a -s "-screen 0 1280x1024x24" mono ./xunit.console.exe Tests.dll -noshadow -parallel none "$@"
+rm -f results.xml
+# A test that hangs (a dialog nobody answers) must not hold the run: the whole run has 40 minutes.
+set +e
+timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono ./xunit.console.exe Tests.dll -noshadow -parallel none \
+  -xml results.xml "$@" 2>&1 | grep -v -e "Gtk-WARNING" -e "Using the fallback 'C' locale"
+rc=${PIPESTATUS[0]}
+if [ -f results.xml ]; then
+  total=$(grep -o '<assembly [^>]*' results.xml | grep -o ' total="[0-9]*"' | grep -o '[0-9]*')
+  failed=$(grep -o '<assembly [^>]*' results.xml | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')
+  skipped=$(grep -o '<assembly [^>]*' results.xml | grep -o ' skipped="[0-9]*"' | grep -o '[0-9]*')
+  echo "$((total - failed - skipped)) passed, $failed failed, $skipped skipped"
+fi
+exit $rc

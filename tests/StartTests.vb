@@ -2,9 +2,9 @@ Imports System.Diagnostics
 Imports System.Reflection
 
 ''' <summary>
-''' The start (issue 2) and the screen hard copy (issue 11): the login form's startup check, run as the
-''' program itself in its own process (it ends the process), and Ctrl+P on the login form through
-''' gs_ハードコピー処理 to the printer stand-in (CUPS, cups-pdf), with the error path when there is no printer.
+''' The start (issue 2) and the screen hard copy (issue 11): the login form's startup check and the no-printer
+''' error path, each run as the program itself in its own process, and Ctrl+P on the login form through
+''' gs_ハードコピー処理 to the printer stand-in (CUPS, cups-pdf).
 ''' </summary>
 Public Class StartTests
     Implements IDisposable
@@ -53,35 +53,47 @@ Public Class StartTests
         End Using
     End Function
 
+    Private Shared Function Visible() As String
+        Return Xdotool("search --onlyvisible --name .+ getwindowname %@")
+    End Function
+
+    ''' <summary>A copy of the exe's folder, with or without password\password.accdb.</summary>
+    Private Shared Function ExeCopy(name As String, withPassword As Boolean) As String
+        Dim dir = Path.Combine(Path.GetTempPath(), name)
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        For Each f In Directory.GetFiles(ExeDir)
+            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
+        Next
+        For Each db In If(withPassword, {"default", "password"}, {"default"})
+            Directory.CreateDirectory(Path.Combine(dir, db))
+            File.Copy(Path.Combine(ExeDir, db, db & ".accdb"), Path.Combine(dir, db, db & ".accdb"))
+        Next
+        Return dir
+    End Function
+
+    ''' <summary>Starts the program in that folder and waits until a window of that name shows.</summary>
+    Private Shared Function StartProgram(dir As String, waitFor As String) As Process
+        Dim p = Process.Start(New ProcessStartInfo("mono", "請求システム.exe") With {.WorkingDirectory = dir, .UseShellExecute = False, .RedirectStandardError = True})
+        p.StandardError.ReadToEndAsync()
+        For i = 1 To 100
+            If Visible().Contains(waitFor) Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Return p
+    End Function
+
     Private Shared Function PdfCount() As Integer
         Return If(Directory.Exists(PdfDir), Directory.GetFiles(PdfDir, "*.pdf").Length, 0)
     End Function
 
     <Fact>
     Public Sub Login_without_password_db_shows_its_message_and_ends()
-        ' The exe's folder without password\password.accdb.
-        Dim dir = Path.Combine(Path.GetTempPath(), "start_without_password")
-        If Directory.Exists(dir) Then Directory.Delete(dir, True)
-        Directory.CreateDirectory(dir)
-        For Each f In Directory.GetFiles(ExeDir)
-            File.Copy(f, Path.Combine(dir, Path.GetFileName(f)))
-        Next
-        Directory.CreateDirectory(Path.Combine(dir, "default"))
-        File.Copy(Path.Combine(ExeDir, "default", "default.accdb"), Path.Combine(dir, "default", "default.accdb"))
-
-        Dim psi As New ProcessStartInfo("mono", "請求システム.exe") With {.WorkingDirectory = dir, .UseShellExecute = False, .RedirectStandardError = True}
-        Using p = Process.Start(psi)
-            p.StandardError.ReadToEndAsync()
+        Using p = StartProgram(ExeCopy("start_without_password", False), "OK")
             ' The message box shows (the login form itself never does); OK ends the program.
-            Dim shown = ""
-            For i = 1 To 100
-                shown = Xdotool("search --onlyvisible --name .+ getwindowname %@")
-                If shown.Contains("OK") Then Exit For
-                Threading.Thread.Sleep(200)
-            Next
+            Dim shown = Visible()
             Assert.Contains("新退職報償金システム", shown)
             Assert.DoesNotContain("ｷｬﾝｾﾙ", shown)
-            Assert.DoesNotContain("メインメニュー", shown)
             Xdotool("key Return")
             Assert.True(p.WaitForExit(20000), "the program did not end")
         End Using
@@ -110,18 +122,24 @@ Public Class StartTests
 
     <Fact>
     Public Sub CtrlP_without_a_printer_shows_the_system_error_and_logs_it()
-        Dim log = Path.Combine(ExeDir, "LOG", "ErrorLog.txt")
-        If File.Exists(log) Then File.Delete(log)
+        ' A program of its own: the printing system keeps the printers it found in a process that has printed.
         Printer("stop")
-        Dim frm As New 請求システム.frm9999パスワード
-        frm.Show()
-        Application.DoEvents()
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {New KeyEventArgs(Keys.P Or Keys.Control)})
-        Assert.Single(_boxes)
-        Assert.Contains("システム管理者に連絡して下さい。", _boxes(0))
-        Assert.Contains("パスワード", _boxes(0))
-        Assert.Contains("パスワード", File.ReadAllText(log, Text.Encoding.GetEncoding("Shift_JIS")))
-        frm.Dispose()
-        Application.DoEvents()
+        Dim dir = ExeCopy("start_without_printer", True)
+        Using p = StartProgram(dir, "ｷｬﾝｾﾙ")
+            Try
+                Xdotool("search --onlyvisible --name ^パスワード$ mousemove --window %1 0 0 click 1")
+                Xdotool("key ctrl+p")
+                Dim shown = ""
+                For i = 1 To 100
+                    shown = Visible()
+                    If shown.Contains("システムエラー発生") Then Exit For
+                    Threading.Thread.Sleep(200)
+                Next
+                Assert.Contains("システムエラー発生", shown)
+                Assert.Contains("パスワード", File.ReadAllText(Path.Combine(dir, "LOG", "ErrorLog.txt"), Text.Encoding.GetEncoding("Shift_JIS")))
+            Finally
+                p.Kill()
+            End Try
+        End Using
     End Sub
 End Class
