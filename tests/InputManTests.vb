@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Japanese-era dates (issue 3) through the program's own JpnFormat/UnJpnFormat (bas共通処理, which build a date box
-''' from their format strings).
+''' from their format strings) and through a screen's date-range check, with the dates typed as era text.
 ''' </summary>
 Public Class InputManTests
 
@@ -44,6 +44,37 @@ Public Class InputManTests
         Assert.Equal("", Call_("JpnFormat", GetType(Object), DBNull.Value, "yyyy/MM/dd", "ggge年M月d日"))
         ' No era before Meiji: the era fields can't be filled, so the short date is returned.
         Assert.Equal(#1/1/1800#.ToShortDateString(), Call_("JpnFormat", GetType(Date), #1/1/1800#, "yyyy/MM/dd", "ggge年M月d日"))
+    End Sub
+
+    <Fact>
+    Public Sub RetirementDateRange_TypedAsEraText_IsCheckedBeforeTheSearch()
+        ' Screen 3.1 (名簿在職) searching a brigade file (a copy of the template) by retirement date, the range typed
+        ' in era text across the Heisei/Reiwa change.
+        Dim db As New 請求システム.MdbAccess
+        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, "inputman_test.accdb"), True)
+        Dim globals = Prog.GetType("請求システム.bas共通変数")
+        globals.GetField("gstr消防団DB名称").SetValue(Nothing, "inputman_test.accdb")
+        globals.GetField("gstr消防団コード").SetValue(Nothing, "1")
+        Dim f As Object = Activator.CreateInstance(Prog.GetType("請求システム.frm3011名簿在職"))
+        Dim search = Sub() f.GetType().GetMethod("cmd_検索_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
+        Try
+            f._chk_検索_5.CheckState = CheckState.Checked
+            f._imdte_退職年月日_0.Text = "R01/05/01"
+            f._imdte_退職年月日_1.Text = "H31/04/30"
+            Assert.Equal(#5/1/2019#, f._imdte_退職年月日_0.Value)
+            search()
+            Assert.Equal("至年月日は、自年月日以降の日付を入力して下さい。", f.lbl_メッセージ.Text)
+            ' An empty end date takes the start date, and the search runs.
+            f._imdte_退職年月日_1.Value = Nothing
+            search()
+            Assert.Equal(#5/1/2019#, f._imdte_退職年月日_1.Value)
+            Assert.Equal("検索件数 0件です。", f.lbl_メッセージ.Text)
+        Finally
+            f.Dispose()
+            globals.GetField("gstr消防団DB名称").SetValue(Nothing, "")
+            globals.GetField("gstr消防団コード").SetValue(Nothing, "")
+            File.Delete(Path.Combine(db.DBPath, "inputman_test.accdb"))
+        End Try
     End Sub
 
 End Class
