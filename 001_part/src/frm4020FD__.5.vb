@@ -512,9 +512,9 @@ Partial Friend Class frm4020FD作成
         Dim stMessage As String
 
         Try
-            ' The file sits in the Backup folder next to the executable. OpenMode.Output replaces
-            ' the previous run's warnings each time.
-            FilePath = My.Application.Info.DirectoryPath & "\Backup\請求FD･CD作成警告メッセージ.txt"
+            ' The file sits in the backup folder next to the executable (the one MdbAccess makes).
+            ' OpenMode.Output replaces the previous run's warnings each time.
+            FilePath = My.Application.Info.DirectoryPath & "\backup\請求FD･CD作成警告メッセージ.txt"
 
 
             ' This notice appears before the file is written and whatever the three counts are.
