@@ -349,4 +349,89 @@ Public Class ListsTests
         Assert.Empty(_boxes)
     End Sub
 
+    <Fact>
+    Public Sub Job19_SilverCupRecommendation_Csv()
+        Dim f = Open("frm3015名簿推薦")
+        ' Fiscal 2004: C retired on 2005/3/31 but served 10 years, under the 15 the list asks for.
+        DirectCast(Ctl(f, "_imdte_退職年度_0"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2004#
+        Click(f, "cmd_検索")
+        Assert.Equal("検索件数 0件です。", Msg(f))
+        ' Fiscal 2019 (2019/4/1-2020/3/31): B retired on its last day after 30 years.
+        DirectCast(Ctl(f, "_imdte_退職年度_0"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2019#
+        DirectCast(Ctl(f, "_imdte_退職年度_1"), GrapeCity.Win.Editors.GcDateTime).Value = Nothing
+        Click(f, "cmd_検索")
+        Assert.Equal("検索件数 1件です。", Msg(f))
+        Assert.Equal({"鈴木　花子"}, Column(Grid(f, "pfgrd_退職報償者"), "氏名"))
+        Dim wk = Query("SELECT 内部番号, 勤務年, 勤務月, 年齢 FROM T_frm3015WK")
+        Assert.Equal(B, CInt(wk.Rows.Cast(Of DataRow).Single()("内部番号")))
+        Click(f, "cmd_全選択")
+        Click(f, "cmd_ファイル出力")
+        Dim lines = Csv("_退職報償者推薦名簿")
+        Assert.Equal("""平成31年度"",""平成31年度"",""テスト市""", lines(1))
+        Assert.Equal("""テスト消防団"",3,""分団長"",""000002"",""鈴木　花子"",1,""1号"",59,令和2・3,""30・0""", lines(4))
+        Assert.Equal("1,0,1", lines(7))   ' １号計, ２号計, 計
+        Assert.Empty(_boxes.Where(Function(b) b <> "処理を開始してもよろしいですか？"))
+    End Sub
+
+    <Fact>
+    Public Sub Job20_AwardCandidates_Csv()
+        Dim f = Open("frm3016表彰候補者")
+        DirectCast(Ctl(f, "imdte_基準日"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2020#
+        DirectCast(Ctl(f, "_imtxt_勤続年数_0"), Control).Text = "15"
+        Dim cbo = DirectCast(Ctl(f, "cbo_団員"), ComboBox)
+        cbo.SelectedIndex = cbo.Items.Cast(Of Object).ToList().FindIndex(Function(x) x.ToString().StartsWith("0"))
+        Click(f, "cmd_検索")
+        ' Serving on 2020/4/1 with 15 years or more: A (20y1m) and C (10y + 10y1m after re-entry); B retired.
+        Assert.Equal({"山田　太郎", "佐藤　次郎"}, Column(Grid(f, "pfgrd_表彰候補者"), "氏名"))
+        Assert.Equal(2, Query("SELECT COUNT(*) FROM T_frm3016WK WHERE 勤務年 >= 15").Rows(0)(0))
+        Click(f, "cmd_全選択")
+        Click(f, "cmd_ファイル出力")
+        Dim lines = Csv("_表彰別候補者一覧")
+        Assert.Equal("""在職者"",令和2年4月1日,15,99,""すべて"",""""", lines(1))
+        Assert.Equal("""01-01-01"",""第一分団第一部"",5,""部長"",""000001"",""山田　太郎"",""20年1月"",49,""団長表彰""", lines(4))
+        Assert.Equal("""01-01-01"",""第一分団第一部"",6,""班長"",""000003"",""佐藤　次郎"",""20年1月"",45,""""", lines(5))
+        Assert.Equal(6, lines.Length)
+        Assert.Empty(_boxes.Where(Function(b) b <> "処理を開始してもよろしいですか？"))
+    End Sub
+
+    Private Shared Sub SetRange(f As Form, name As String, fromDate As Date, toDate As Date)
+        DirectCast(Ctl(f, name & "0"), GrapeCity.Win.Editors.GcDateTime).Value = fromDate
+        DirectCast(Ctl(f, name & "1"), GrapeCity.Win.Editors.GcDateTime).Value = toDate
+    End Sub
+
+    <Fact>
+    Public Sub Job23_Statistics_SixCsvFiles()
+        Dim f = Open("frm3020統計印刷")
+        Click(f, "cmd_在職出力")
+        Assert.Equal("入力必須項目です。入力して下さい。", Msg(f))
+        For Each n In {"imdte_在職年基準日", "imdte_所属基準日", "imdte_年齢別基準日"}
+            DirectCast(Ctl(f, n), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2020#
+        Next
+        SetRange(f, "_imdte_入団日付_", #4/1/2000#, #3/31/2001#)      ' A joined on 2000/4/1, aged 29, as 団員
+        SetRange(f, "_imdte_退職年月日_", #4/1/2019#, #3/31/2020#)    ' B retired on 2020/3/31 after 30 years, 定年
+        SetRange(f, "_imdte_授与年月日_", #4/1/2014#, #3/31/2015#)    ' A's award on 2015/3/1, then 部長
+        For Each btn In {"cmd_在職出力", "cmd_所属出力", "cmd_新任状況出力", "cmd_退職状況出力", "cmd_年齢別出力", "cmd_表彰状況出力"}
+            Click(f, btn)
+            Assert.Equal("処理が終了しました。", Msg(f))
+        Next
+        ' Serving on 2020/4/1: A (20y1m, 49, 部長) and C (20y1m over two periods, 45, 班長), both in 第一分団, 職業 5, 就業形態 1.
+        Dim years = Csv("_在職年数別消防団員数")
+        Assert.Equal("""第一分団"",2,0,0,0,0,2,0,0", years(4))
+        Assert.Equal("""合計"",2,0,0,0,0,2,0,0", years(6))
+        Assert.StartsWith("""第一分団"",2,0,0,0,0,2,2,0,0,0,0", Csv("_所属部門別職業調")(4))
+        Dim joined = Csv("_新任状況")
+        Assert.Equal("""団員"",1,0,0,1,0,0,0,0,0,0", joined(4))
+        Assert.Equal("""合計"",1,0,0,1,0,0,0,0,0,0", joined(11))
+        Dim retired = Csv("_退職状況")
+        Assert.Equal("""分団長"",1,0,0,0,0,0,0,1", retired(6))
+        Assert.Equal("0,1,0,0,0,0,0,0,0", retired(14))
+        Dim ages = Csv("_年齢別")
+        Assert.Equal("""45歳"",1,0,0,0,0,0,0,1,0,45", ages(32))
+        Assert.Equal("""49歳"",1,0,0,0,0,0,1,0,0,49", ages(36))
+        Assert.Equal("""合計"",2,0,0,0,0,0,1,1,0,94", ages(53))
+        Assert.Equal("""団長表彰"",0,0,0,0,1,0,0", Csv("_表彰状況")(4))
+        Assert.Equal(6, _boxes.Where(Function(x) x.StartsWith("ファイル出力してもよろしいですか？")).Count())
+        Assert.Equal(6, _boxes.Count)
+    End Sub
+
 End Class
