@@ -434,4 +434,35 @@ Public Class ListsTests
         Assert.Equal(6, _boxes.Count)
     End Sub
 
+    <Fact>
+    Public Sub Rule_LatestPeriodPerMember()
+        ' D's periods, the newer one (retired) entered first.
+        Dim code = CStr(Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0))
+        Dim D = Member(code, 4, "高橋　三郎", "ﾀｶﾊｼ ｻﾌﾞﾛｳ", #7/7/1980#, True, "020101", #4/1/2000#)
+        Period(D, 6, #4/1/2012#, #3/31/2019#, True, False, 3)
+        Period(D, 7, #4/1/2000#, #3/31/2012#, False, False)
+        Dim f = Open("frm3011名簿在職")
+        Check(f, "_chk_検索_0")
+        DirectCast(Ctl(f, "_imtxt_団員番号_0"), Control).Text = "4"
+        DirectCast(Ctl(f, "_opt_状態_0"), RadioButton).Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal("検索件数 0件です。", Msg(f))
+        DirectCast(Ctl(f, "_opt_状態_1"), RadioButton).Checked = True
+        Click(f, "cmd_検索")
+        Assert.Equal({"高橋　三郎"}, Column(Grid(f, "pfgrd_個人別名簿"), "氏名"))
+        ' frm3012: the rank of the latest period begun by the base date, and the end of the latest retirement before it.
+        Dim g = Open("frm3012名簿一連")
+        For Each k In {New With {.Day = #4/1/2011#, .Rank = 7, .Left = CObj(DBNull.Value)}, New With {.Day = #4/1/2020#, .Rank = 6, .Left = CObj(#3/31/2019#)}}
+            Click(g, "cmd_クリア")
+            DirectCast(Ctl(g, "imdte_基準日"), GrapeCity.Win.Editors.GcDateTime).Value = k.Day
+            Check(g, "_chk_検索_0")
+            DirectCast(Ctl(g, "_imtxt_団員番号_0"), Control).Text = "4"
+            Click(g, "cmd_検索")
+            Dim wk = Query("SELECT 最終階級コード, 退職年月日 FROM T_frm3012WK").Rows.Cast(Of DataRow).Single()
+            Assert.Equal(k.Rank, CInt(wk("最終階級コード")))
+            Assert.Equal(k.Left, wk("退職年月日"))
+        Next
+        Assert.Empty(_boxes)
+    End Sub
+
 End Class
