@@ -39,7 +39,7 @@ Public Class ListsTests
         Period(A, 5, #4/1/2010#, Nothing, False, False)
         Add("T_表彰情報", "内部番号", A, "表彰コード", 1, "授与年月日", #3/1/2015#)
         B = Member(code, 2, "鈴木　花子", "ｽｽﾞｷ ﾊﾅｺ", #6/1/1960#, False, "020101", #4/1/1990#)
-        Period(B, 3, #4/1/1990#, #3/31/2020#, True, False, 2)
+        Period(B, 3, #4/1/1990#, #3/31/2020#, True, False, 2, "鈴木　一郎")
         C = Member(code, 3, "佐藤　次郎", "ｻﾄｳ ｼﾞﾛｳ", #1/15/1975#, True, "010101", #4/1/1995#)
         Period(C, 7, #4/1/1995#, #3/31/2005#, True, False, 3)
         Period(C, 6, #4/1/2010#, Nothing, False, True)
@@ -171,9 +171,10 @@ Public Class ListsTests
         Return CInt(Query("SELECT MAX(内部番号) FROM T_団員").Rows(0)(0))
     End Function
 
-    Private Shared Sub Period(no As Integer, rank As Integer, fromDate As Date, toDate As Date?, retired As Boolean, reentry As Boolean, Optional cause As Integer = 0)
+    Private Shared Sub Period(no As Integer, rank As Integer, fromDate As Date, toDate As Date?, retired As Boolean, reentry As Boolean, Optional cause As Integer = 0, Optional heir As String = Nothing)
         Add("T_勤務情報", "内部番号", no, "階級コード", rank, "自勤務期間", fromDate, "至勤務期間", toDate, "退職フラグ", retired,
-            "再入団フラグ", reentry, "退職事由コード", If(cause = 0, Nothing, CObj(cause)), "号", 0)
+            "再入団フラグ", reentry, "退職事由コード", If(cause = 0, Nothing, CObj(cause)), "号", 0,
+            "続柄コード1", If(heir Is Nothing, Nothing, CObj(1)), "氏名1", heir)
     End Sub
 
     ' ---- jobs ----
@@ -250,6 +251,8 @@ Public Class ListsTests
         Assert.Equal(2, rows.Where(Function(r) r.Contains("""佐藤　次郎""")).Count())
         Assert.Contains(rows, Function(r) r.Contains("""山田　太郎""") AndAlso r.Contains("""部長"""))
         Assert.Contains(Csv("_勤務情報"), Function(r) r.StartsWith("""3"",""ｻﾄｳ ｼﾞﾛｳ"",6,""班長""") AndAlso r.Contains("""再入団"",平成22年4月1日"))
+        ' The relation joined on 続柄コード１ (full-width digit) and read as 続柄コード1.
+        Assert.Contains(Csv("_勤務情報"), Function(r) r.StartsWith("""2"",""ｽｽﾞｷ ﾊﾅｺ"",3,") AndAlso r.Contains(",1,""配偶者"",""鈴木　一郎"""))
         Assert.Contains(Csv("_表彰情報"), Function(r) r.Contains("""団長表彰"""))
         Assert.Empty(_boxes.Where(Function(b) b <> "処理を開始してもよろしいですか？"))
     End Sub
