@@ -66,6 +66,18 @@ Public Class ClaimsTests
         Return f
     End Function
 
+    ''' <summary>Clicks a grid row: it becomes the current and the selected row.</summary>
+    Private Shared Sub PickRow(grid As DataGridView, i As Integer)
+        grid.CurrentCell = grid.Rows(i).Cells(1)
+        grid.Rows(i).Selected = True
+    End Sub
+
+    ''' <summary>The report previews open now: each viewer's title and its pages' text.</summary>
+    Private Shared Function Previews() As List(Of KeyValuePair(Of String, String))
+        Return Application.OpenForms.OfType(Of Report.frmViewer)().Select(Function(v) New KeyValuePair(Of String, String)(
+            v.Text, String.Join(vbLf, DirectCast(v.Controls("Viewer1"), GrapeCity.ActiveReports.Viewer.Win.Viewer).Document.Pages.Select(Function(p) p.ToString())))).ToList()
+    End Function
+
     Private Shared Function Query(sql As String) As DataTable
         Dim db As New 請求システム.MdbAccess
         db.ConnectCurrentDB(DbName)
@@ -149,6 +161,13 @@ Public Class ClaimsTests
         f.cmd_請求データ作成.PerformClick()
         Assert.Equal("処理が終了しました。", f.lbl_メッセージ.Text)
         Assert.Equal({"処理を開始してもよろしいですか？"}, _boxes.ToArray())
+        Dim shown = Previews()
+        Assert.Equal({"テスト消防団_請求書", "テスト消防団_個人別調書", "テスト消防団_退職所得受給申告書", "テスト消防団_源泉徴収票"}, shown.Select(Function(p) p.Key).ToArray())
+        Assert.Contains("550", shown(0).Value)
+        Assert.Contains("分団長一郎", shown(1).Value)
+        Assert.Contains("400000", shown(3).Value.Replace(",", ""))
+        f.cmd_請求内訳書.PerformClick()
+        Assert.Contains("テスト消防団_退職報償金請求内訳書", Previews().Select(Function(p) p.Key))
 
         Dim head = Query("SELECT * FROM T_請求書").Rows
         Assert.Equal(1, head.Count)
@@ -213,8 +232,7 @@ Public Class ClaimsTests
         f._imtxt_団員番号_1.Text = "102"
         f.cmd_検索.PerformClick()
         Assert.Equal("検索件数 2件です。", f.lbl_メッセージ.Text)
-        f.pfgrd_差額.CurrentCell = f.pfgrd_差額.Rows(0).Cells("団員番号")
-        f.pfgrd_差額.Rows(0).Selected = True
+        PickRow(f.pfgrd_差額, 0)
         f.cmd_選択.PerformClick()
         Assert.Equal(400D, f.imNum_既支給金額.Value)
         f.imdte_請求年月日.Value = #9/1/2016#
@@ -222,6 +240,11 @@ Public Class ClaimsTests
         f.cmd_請求書.PerformClick()
         Assert.Equal(50D, f.imNum_差額.Value)
         Assert.True(f.cmd_請求内訳書.Enabled)
+        Assert.Equal({"処理を開始してもよろしいですか？"}, _boxes.ToArray())
+        Dim shown = Previews()
+        Assert.Equal({"テスト消防団_請求書", "テスト消防団_個人別調書"}, shown.Select(Function(p) p.Key).ToArray())
+        Assert.Contains("差額請求", shown(0).Value)
+        Assert.Contains("差額　50千円", shown(1).Value)
 
         Dim head = Query("SELECT * FROM T_請求書").Rows(0)
         Assert.Equal(50, CInt(head("請求金額合計")))
@@ -239,7 +262,7 @@ Public Class ClaimsTests
         f.cmd_クリア.PerformClick()
         f._imtxt_団員番号_0.Text = "101"
         f.cmd_検索.PerformClick()
-        f.pfgrd_差額.Rows(0).Selected = True
+        PickRow(f.pfgrd_差額, 0)
         f.cmd_選択.PerformClick()
         Assert.Equal(450D, f.imNum_既支給金額.Value)
         f.imdte_請求年月日.Value = #9/2/2016#
@@ -287,7 +310,7 @@ Public Class ClaimsTests
         Dim f = Open("frm4040請求差額")
         f._imtxt_団員番号_0.Text = "101"
         f.cmd_検索.PerformClick()
-        f.pfgrd_差額.Rows(0).Selected = True
+        PickRow(f.pfgrd_差額, 0)
         f.cmd_選択.PerformClick()
         f.imdte_請求年月日.Value = #9/1/2016#
         f.imdte_証明年月日.Value = #9/1/2016#
