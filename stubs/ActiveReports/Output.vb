@@ -12,18 +12,30 @@ Imports GrapeCity.ActiveReports.Document.Section
 Namespace Global.GrapeCity.ActiveReports
 
     Public Module PageRenderer
-        ''' <summary>Draws a page with its top left corner at (originX, originY) pixels, ppi pixels an inch.</summary>
+        ' Japanese fonts of this machine (Debian's fonts-ipafont-mincho / -gothic) for the forms' 明朝 and ゴシック.
+        Private ReadOnly Gothic As String = If(HasFont("IPAGothic"), "IPAGothic", SystemFonts.DefaultFont.FontFamily.Name)
+        Private ReadOnly Mincho As String = If(HasFont("IPAMincho"), "IPAMincho", Gothic)
+
+        Private Function HasFont(name As String) As Boolean
+            Return FontFamily.Families.Any(Function(f) f.Name = name)
+        End Function
+
+        ''' <summary>Draws a page with its top left corner at (originX, originY) in the Graphics' units, ppi units an inch
+        ''' (the screen's pixels, or the printer's 1/100 inch); font sizes are points.</summary>
         Public Sub Draw(g As Graphics, page As Page, originX As Single, originY As Single, ppi As Single)
             g.SmoothingMode = SmoothingMode.AntiAlias
             For Each it In page.Items
                 Dim x = originX + it.Left * ppi, y = originY + it.Top * ppi, w = it.Width * ppi, h = it.Height * ppi
                 Select Case it.Kind
                     Case PageItemKind.Text
-                        Using f As New Font(If(it.Gothic, "IPAGothic", "IPAMincho"), Math.Max(1.0!, it.FontSize * ppi / 72), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Pixel),
+                        Using f As New Font(If(it.Gothic, Gothic, Mincho), Math.Max(1.0!, it.FontSize), If(it.Bold, FontStyle.Bold, FontStyle.Regular), GraphicsUnit.Point),
                               sf As New StringFormat
                             sf.Alignment = CType(it.Align, StringAlignment)
                             If it.Vertical Then sf.FormatFlags = StringFormatFlags.DirectionVertical
-                            g.DrawString(it.Text, f, Brushes.Black, New RectangleF(x, y, Math.Max(w, 1), Math.Max(h, 1)), sf)
+                            sf.FormatFlags = sf.FormatFlags Or StringFormatFlags.NoClip
+                            ' A box lower than the font's line would drop the text: the box grows to the lines it holds.
+                            Dim lineH = f.GetHeight(g) * (it.Text.Split(ChrW(10)).Length + 1)
+                            g.DrawString(it.Text, f, Brushes.Black, New RectangleF(x, y, Math.Max(w, 1), Math.Max(h, lineH)), sf)
                         End Using
                     Case Else
                         Using p As New Pen(Color.Black, Math.Max(1.0!, it.LineWeight * ppi / 96))
@@ -53,7 +65,7 @@ Namespace Global.GrapeCity.ActiveReports
                 Next
                 objs.Add("<< /Type /Catalog /Pages 2 0 R >>")
                 objs.Add("<< /Type /Pages /Kids [" & kids.ToString() & "] /Count " & document.Pages.Count & " >>")
-                objs.Add("<< /Type /Font /Subtype /Type0 /BaseFont /IPAMincho /Encoding /UniJIS-UCS2-H /DescendantFonts [4 0 R] >>")
+                objs.Add("<< /Type /Font /Subtype /Type0 /BaseFont /IPAMincho /Encoding /UniJIS-UCS2-HW-H /DescendantFonts [4 0 R] >>")
                 objs.Add("<< /Type /Font /Subtype /CIDFontType0 /BaseFont /IPAMincho /CIDSystemInfo << /Registry (Adobe) /Ordering (Japan1) /Supplement 2 >> /FontDescriptor 5 0 R /DW 1000 >>")
                 objs.Add("<< /Type /FontDescriptor /FontName /IPAMincho /Flags 6 /FontBBox [0 -141 1000 859] /ItalicAngle 0 /Ascent 859 /Descent -141 /CapHeight 700 /StemV 80 >>")
                 For i = 0 To document.Pages.Count - 1
@@ -103,11 +115,12 @@ Namespace Global.GrapeCity.ActiveReports
                                 If ln = "" Then Continue For
                                 Dim tw = ln.Sum(Function(ch) If(AscW(ch) < 256 OrElse (AscW(ch) >= &HFF61 AndAlso AscW(ch) <= &HFF9F), 0.5!, 1.0!)) * size
                                 Dim tx = x + If(it.Align = 1, (w - tw) / 2, If(it.Align = 2, w - tw, 0))
-                                Dim hex As New StringBuilder
+                                ' A space is a move of half the font size (the font has no glyph for it).
+                                Dim tj As New StringBuilder
                                 For Each ch In ln
-                                    hex.Append(AscW(ch).ToString("X4"))
+                                    tj.Append(If(ch = " "c, " -500 ", "<" & AscW(ch).ToString("X4") & ">"))
                                 Next
-                                sb.AppendFormat("BT /F1 {0} Tf {1} {2} Td <{3}> Tj ET" & vbLf, N(size), N(tx), N(y - size * (li + 1) * 1.1!), hex)
+                                sb.AppendFormat("BT /F1 {0} Tf {1} {2} Td [{3}] TJ ET" & vbLf, N(size), N(tx), N(y - size * (li + 1) * 1.1!), tj)
                             Next
                         Case PageItemKind.Line
                             sb.AppendFormat("{0} w {1} {2} m {3} {4} l S" & vbLf, N(it.LineWeight * 0.75!), N(x), N(y), N(x + w), N(y - hh))
