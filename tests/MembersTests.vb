@@ -364,8 +364,9 @@ Public Class MembersTests
         Click(f, "cmd_検索")
         Assert.Equal("検索件数 1件です。", Msg(f))
         Assert.Equal("消防　二郎", grid.Rows(0).Cells("氏名").Value)
-        ' 所属 and the retired status.
+        ' 団員番号 from/to and the retired status (クリア unlocks the conditions, which stay as set).
         Click(f, "cmd_クリア")
+        C(f, "_chk_検索_2").Checked = False
         C(f, "_chk_検索_0").Checked = True
         C(f, "_imtxt_団員番号_0").Text = "1"
         C(f, "_imtxt_団員番号_1").Text = "2"
