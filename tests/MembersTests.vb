@@ -243,6 +243,7 @@ Public Class MembersTests
         SetGlobal("gstr内部番号", a)
         f = Open("frm2010個人情報")
         Assert.Equal("消防　一郎", C(f, "imtxt_氏名").Text)
+        Assert.Equal("000001", C(f, "imtxt_団員番号").Text)
         Click(f, "_cmd_移動_1")
         Assert.Equal("消防　二郎", C(f, "imtxt_氏名").Text)
         Click(f, "_cmd_移動_1")
@@ -250,7 +251,9 @@ Public Class MembersTests
         C(f, "_imtxt_住所_0").Text = "東京都千代田区"
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
-        Assert.Equal("東京都千代田区", Query("SELECT 住所1 FROM T_団員 WHERE 内部番号 = " & b).Rows(0)(0))
+        Dim changed = Query("SELECT 住所1, 所属コード, 職業コード, 就業形態コード FROM T_団員 WHERE 内部番号 = " & b).Rows(0)
+        Assert.Equal("東京都千代田区", changed("住所1"))
+        Assert.Equal({"010102", "1", "1"}, {changed("所属コード").ToString(), changed("職業コード").ToString(), changed("就業形態コード").ToString()})
 
         ' Find the second member again through 検索 (frm2040) and delete it.
         OnDialog("frm2040検索", Sub(d)

@@ -227,7 +227,7 @@ Partial Friend Class frm2010個人情報
                 For Each objRow In objTbl.Rows
 
                     ' The member number is shown as six digits, so 42 becomes "000042".
-                    imtxt_団員番号.Text = VB6Format(StuffChangingLine(objRow("団員番号").ToString), "000000")
+                    imtxt_団員番号.Text = VB6Format(CLng(StuffChangingLine(objRow("団員番号").ToString)), "000000")
                     imtxt_氏名.Text = objRow("氏名").ToString
 
                     ' True selects the first option. Any other value selects the second.
@@ -419,7 +419,7 @@ Partial Friend Class frm2010個人情報
                         cbo_職業.SelectedIndex = iI
                         ' The stored occupation code is padded to two digits before comparing with
                         ' the first two characters of the item, so 5 becomes "05".
-                        If Strings.Left(cbo_職業.Text, 2) = (VB6Format(StuffChangingLine(objRow("職業コード").ToString), "00")) Then
+                        If Strings.Left(cbo_職業.Text, 2) = (VB6Format(CInt(StuffChangingLine(objRow("職業コード").ToString)), "00")) Then
                             Exit For
                         End If
                     Next
