@@ -272,6 +272,22 @@ Public Class MembersTests
     End Sub
 
     <Fact>
+    Public Sub Job10_PersonalRecord_Preview()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 5, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2020#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
+        Add("T_表彰情報", "内部番号", CInt(a), "表彰コード", 1, "授与年月日", #4/1/2010#, "更新年月日", Today)
+        SetGlobal("gstr内部番号", a)
+        Dim f = Open("frm2010個人情報")
+        Click(f, "cmd_印刷")
+        Dim viewers = Application.OpenForms.OfType(Of Report.frmViewer)().ToList()
+        Dim page = DirectCast(viewers.Single().Controls("Viewer1"), GrapeCity.ActiveReports.Viewer.Win.Viewer).Document.Pages.Single().ToString()
+        For Each s As String In {"消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", "第一分団", "部長", "団長表彰", "令和2年3月31日"}
+            Assert.Contains(s, page)
+        Next
+        NoErrors()
+    End Sub
+
+    <Fact>
     Public Sub Job11_Ranks_PeriodsDeductionPaymentRegisterAndRollback()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         SetGlobal("gstr内部番号", a)
