@@ -49,7 +49,6 @@ Public Class MembersTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         _timer.Stop()
-        Console.WriteLine(String.Join(" | ", _boxes))
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
         Next
