@@ -274,16 +274,27 @@ Public Class ClaimsTests
     ' ---- the band lookup's edges ----
 
     <Fact>
-    Public Sub ClaimSearch_TakesLargestBandNotAboveYears()
+    Public Sub ClaimSearch_SortsAndTakesLargestBandNotAboveYears()
         AddRewards()
         AddMember(201, "丁度五年", 7, #4/1/2011#, #3/31/2016#, 5, 0)     ' exactly the smallest band → 150
         AddMember(202, "四年", 7, #5/1/2011#, #3/31/2016#, 4, 11)        ' below the smallest band: left out
         AddMember(203, "十四年", 3, #5/1/2001#, #3/31/2016#, 14, 11)     ' between 10 and 15 → 300
         AddMember(204, "二十五年", 3, #4/1/1991#, #3/31/2016#, 25, 0)    ' above the largest band → 500
         Dim f = Open("frm4010請求作成")
+        ' Default order: rank, then longer service first.
         f.cmd_検索.PerformClick()
         Assert.Equal("検索件数 3件です。", f.lbl_メッセージ.Text)
         Dim grid As DataGridView = f.pfgrd_請求
+        Assert.Equal({"000204", "000203", "000201"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("団員番号").Value)).ToArray())
+        ' 団員番号 moved to the top of the sort list (▲ four times) orders by member number.
+        f.cmd_クリア.PerformClick()
+        f.lst_ソート.SelectedIndex = 4
+        For i = 1 To 4
+            f._cmd_移動_0.PerformClick()
+        Next
+        Assert.Equal("団員番号", f.lst_ソート.Items(0))
+        f.cmd_検索.PerformClick()
+        Assert.Equal({"000201", "000203", "000204"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("団員番号").Value)).ToArray())
         Dim amounts = grid.Rows.Cast(Of DataGridViewRow).ToDictionary(Function(r) CStr(r.Cells("団員番号").Value), Function(r) CInt(r.Cells("請求金額").Value))
         Assert.Equal(150, amounts("000201"))
         Assert.Equal(300, amounts("000203"))
