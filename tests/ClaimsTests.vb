@@ -140,6 +140,20 @@ Public Class ClaimsTests
         Return id
     End Function
 
+    ''' <summary>Marks the current claim as written to the claim file, as 4020 does (識別コード, 証明年月日).</summary>
+    Private Shared Sub StampClaimFile()
+        Dim db As New 請求システム.MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            Dim head = db.Query("SELECT * FROM T_請求書")
+            head.Rows(0)("識別コード") = "TAIDATAS20"
+            head.Rows(0)("証明年月日") = #9/1/2016#
+            db.SetTable(head, "T_請求書", 0, "")
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
     Private Shared Function Scalar(sql As String) As Object
         Return Query(sql).Rows(0)(0)
     End Function
@@ -174,6 +188,7 @@ Public Class ClaimsTests
         Assert.Equal(550, CInt(head(0)("請求金額合計")))
         Assert.Equal(2, CInt(head(0)("請求人数合計")))
         Assert.True(IsDBNull(head(0)("識別コード")))
+        Assert.False(CBool(head(0)("口座情報フラグ")))       ' read by 4020 as = True: never null
         Assert.Equal(1, CInt(Scalar("SELECT max(請求書番号) FROM T_請求書番号")))
         Dim sheets = Query("SELECT 内部番号, 請求額, 請求基礎勤務年数, 勤務年数計, 勤務月数計 FROM T_個人別調書団員 WHERE 団員ページ = 1 ORDER BY 内部番号").Rows
         Assert.Equal({400, 150}, sheets.Cast(Of DataRow).Select(Function(r) CInt(r("請求額"))).ToArray())
@@ -214,6 +229,25 @@ Public Class ClaimsTests
         For Each t In {"T_請求書", "T_個人別調書団員", "T_個人別調書勤務", "T_個人別調書除算"}
             Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM " & t)))
         Next
+        DirectCast(f, Form).Close()
+
+        ' After the claim file (a certificate date and unpaid T_支給情報 rows, as 4020 writes them): the claim's
+        ' payment rows go too, and the members come back through them.
+        c = Open("frm4010請求作成")
+        c.cmd_検索.PerformClick()
+        c.cmd_全選択.PerformClick()
+        c.cmd_請求データ作成.PerformClick()
+        DirectCast(c, Form).Close()
+        StampClaimFile()
+        For Each m In {({a, #4/1/2000#, 400}), ({a + 1, #4/1/2008#, 150})}
+            Add("T_支給情報", "内部番号", m(0), "自勤務年月日", m(1), "明細番号", 1, "請求書番号", 2, "請求金額", m(2), "差額請求フラグ", False)
+        Next
+        f = Open("frm4030請求取消")
+        f.cmd_取消.PerformClick()
+        Assert.Equal("処理不能件数 0件です。", f.lbl_メッセージ.Text)
+        Assert.Equal(2, CInt(Scalar("SELECT count(*) FROM T_請求対象者")))
+        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_支給情報")))
+        Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_請求書")))
     End Sub
 
     <Fact>
@@ -249,6 +283,7 @@ Public Class ClaimsTests
         Dim head = Query("SELECT * FROM T_請求書").Rows(0)
         Assert.Equal(50, CInt(head("請求金額合計")))
         Assert.True(CBool(head("差額請求フラグ")))
+        Assert.False(CBool(head("口座情報フラグ")))
         Dim sheet = Query("SELECT * FROM T_個人別調書団員").Rows
         Assert.Equal(1, sheet.Count)
         Assert.Equal({a, 50, 400, 3, 15, 2}, {CInt(sheet(0)("内部番号")), CInt(sheet(0)("請求額")), CInt(sheet(0)("既支給額")),
@@ -269,6 +304,46 @@ Public Class ClaimsTests
         f.imdte_証明年月日.Value = #9/2/2016#
         f.cmd_請求書.PerformClick()
         Assert.Equal("差額がありません。", f.lbl_メッセージ.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Sheets_CountAMonthSharedByTwoPeriodsOnce_AlsoAcrossPages()
+        ' Nine yearly periods, each starting in the month the one before ended: every period is 12 months,
+        ' the ninth (slot 1 of page 2) too. 9 years → band 5 (170).
+        Dim id = AddMember(401, "九期間", 7, #4/1/2000#, #3/15/2001#, 9, 0, target:=False)
+        Add("T_請求対象者", "内部番号", id, "団員番号", 401, "請求基礎階級コード", 7, "退職年度", 2008, "所属部門コード", "010101",
+            "請求基礎勤務年", 9, "請求基礎勤務月", 0)
+        For k = 1 To 8
+            Add("T_勤務情報", "内部番号", id, "自勤務期間", New Date(2000 + k, 3, 16), "至勤務期間", If(k = 8, #3/31/2009#, New Date(2001 + k, 3, 15)),
+                "階級コード", 7, "退職事由コード", 1, "退職フラグ", k = 8, "再入団フラグ", False)
+        Next
+        For Each b In {({5, 170}), ({10, 250})}
+            Add("T_退職報償金コード", "算定年度", "2008", "階級コード", 7, "勤務年数", b(0), "退職金額", b(1))
+        Next
+        Dim c = Open("frm4010請求作成")
+        c.cmd_検索.PerformClick()
+        c.cmd_全選択.PerformClick()
+        c.cmd_請求データ作成.PerformClick()
+        Assert.Equal("処理が終了しました。", c.lbl_メッセージ.Text)
+        Dim slots = Function() Query("SELECT 団員ページ, 勤務年数2, 勤務月数2, 勤務年数1, 勤務月数1 FROM T_個人別調書勤務 ORDER BY 団員ページ").Rows
+        Assert.Equal({1, 1, 0}, slots()(0).ItemArray.Take(3).Select(Function(v) CInt(v)).ToArray())
+        Assert.Equal({2, 1, 0}, {CInt(slots()(1)(0)), CInt(slots()(1)(3)), CInt(slots()(1)(4))})
+
+        ' Recorded as paid 150: the difference claim (20) rebuilds the same sheets.
+        StampClaimFile()
+        Add("T_支給情報", "内部番号", id, "自勤務年月日", #3/16/2008#, "明細番号", 1, "請求書番号", 1,
+            "請求金額", 150, "支給金額", 150, "退職報償金支給年月日", #8/1/2009#, "差額請求フラグ", False)
+        Dim f = Open("frm4040請求差額")
+        f._imtxt_団員番号_0.Text = "401"
+        f.cmd_検索.PerformClick()
+        PickRow(f.pfgrd_差額, 0)
+        f.cmd_選択.PerformClick()
+        f.imdte_請求年月日.Value = #9/1/2016#
+        f.imdte_証明年月日.Value = #9/1/2016#
+        f.cmd_請求書.PerformClick()
+        Assert.Equal(20D, f.imNum_差額.Value)
+        Assert.Equal({1, 1, 0}, slots()(0).ItemArray.Take(3).Select(Function(v) CInt(v)).ToArray())
+        Assert.Equal({2, 1, 0}, {CInt(slots()(1)(0)), CInt(slots()(1)(3)), CInt(slots()(1)(4))})
     End Sub
 
     ' ---- the band lookup's edges ----
