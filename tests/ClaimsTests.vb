@@ -11,7 +11,6 @@ Public Class ClaimsTests
     Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
     Private Const DbName As String = "claims_test.accdb"
     Private ReadOnly _boxes As New List(Of String)
-    Private _answer As DialogResult = DialogResult.Yes
     Private WithEvents _timer As New Timer With {.Interval = 50}
 
     Public Sub New()
@@ -45,13 +44,13 @@ Public Class ClaimsTests
         Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
     End Sub
 
-    ''' <summary>Answers every message box with _answer and records its text.</summary>
+    ''' <summary>Answers every message box with Yes and records its text.</summary>
     Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
             If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
                 Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                 _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
-                f.DialogResult = _answer
+                f.DialogResult = DialogResult.Yes
                 Return
             End If
         Next
