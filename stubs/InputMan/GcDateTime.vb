@@ -235,18 +235,18 @@ Namespace Global.GrapeCity.Win.Editors
             Return sb.ToString()
         End Function
 
-        ''' <summary>Reads text written as the Fields describe. Numbers may be separated by the literals (or spaces)
+        ''' <summary>Reads text written as the Fields describe. Numbers may be separated by the literals (or spaces, punctuation)
         ''' or run together in two-digit (year: four-digit) groups. Parts without a field: month and day the first
         ''' of the era year, time 0. Returns Nothing when the text is not a date of the calendar.</summary>
         Friend Function ParseText(ByVal s As String) As Date?
             s = StrConv(If(s, ""), VbStrConv.Narrow, &H411).Trim()
             If s = "" Then Return Nothing
-            ' Split into runs of digits and runs of other characters, dropping the literals and spaces.
+            ' Split into runs of digits and runs of other characters, dropping the literals, spaces and punctuation.
             Dim seps As String = " " & String.Concat(m_Fields.OfType(Of DateLiteralField)().Select(Function(l) l.Text))
             Dim items As New List(Of String)
             Dim cur As String = ""
             For Each c As Char In s
-                If seps.IndexOf(c) >= 0 Then
+                If seps.IndexOf(c) >= 0 OrElse Char.IsPunctuation(c) Then
                     If cur <> "" Then items.Add(cur)
                     cur = ""
                 ElseIf cur <> "" AndAlso Char.IsDigit(c) <> Char.IsDigit(cur(0)) Then
