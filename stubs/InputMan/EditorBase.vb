@@ -32,7 +32,7 @@ Namespace Global.GrapeCity.Win.Editors
         Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
 
-        ''' <summary>Border: Flat and Single draw a line, Popup/Standard/System a 3D border.</summary>
+        ''' <summary>Border: Flat, Popup and Single draw a line, Standard/System a 3D border.</summary>
         Public Property FlatStyle As FlatStyleEx
             Get
                 Return m_FlatStyle
@@ -40,7 +40,7 @@ Namespace Global.GrapeCity.Win.Editors
             Set(ByVal value As FlatStyleEx)
                 m_FlatStyle = value
                 Select Case value
-                    Case FlatStyleEx.Flat, FlatStyleEx.Single
+                    Case FlatStyleEx.Flat, FlatStyleEx.Popup, FlatStyleEx.Single
                         BorderStyle = BorderStyle.FixedSingle
                     Case Else
                         BorderStyle = BorderStyle.Fixed3D
