@@ -328,6 +328,8 @@ Public Class SettingsTests
         Assert.Equal("削除しました。", f.lbl_メッセージ.Text)
         Assert.Equal(2, 取得("SELECT * FROM T_退職報償金コード").Rows.Count)
 
+        Directory.CreateDirectory(exe & "CSV")
+        For Each old In Directory.GetFiles(exe & "CSV", gstr消防団名 & "_退職報償金*.csv") : File.Delete(old) : Next
         f.cmd_ファイル出力.PerformClick()
         Dim csv = Directory.GetFiles(exe & "CSV", gstr消防団名 & "_退職報償金*.csv").Single()
         Dim lines = File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift_JIS"))
