@@ -15,7 +15,7 @@ rm -f results.xml
 # A test that hangs (a dialog nobody answers) must not hold the run: the whole run has 40 minutes.
 set +e
 timeout 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono ./xunit.console.exe Tests.dll -noshadow -parallel none \
-  -xml results.xml "$@" 2>&1 | grep -v -e "Gtk-WARNING" -e "Using the fallback 'C' locale"
+  -xml results.xml "$@" 2>&1 | grep --line-buffered -v -e "Gtk-WARNING" -e "Using the fallback 'C' locale"
 rc=${PIPESTATUS[0]}
 if [ -f results.xml ]; then
   total=$(grep -o '<assembly [^>]*' results.xml | grep -o ' total="[0-9]*"' | grep -o '[0-9]*')
