@@ -228,6 +228,10 @@ Public Class MembersTests
         Assert.Equal("000001", C(f, "imtxt_団員番号").Text)
         Click(f, "cmd_登録")
         Assert.Equal("入力必須項目です。入力して下さい。", Msg(f))
+        C(f, "imtxt_氏名").Text = "消防　一郎"
+        C(f, "imtxt_カナ").Text = "ﾞﾟ"
+        Click(f, "cmd_登録")
+        Assert.Equal("カナ氏名が不正です。正しく入力して下さい。", Msg(f))
         f.Dispose()
 
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
@@ -248,9 +252,20 @@ Public Class MembersTests
         Click(f, "_cmd_移動_1")
         Assert.Equal("最後の団員です。", Msg(f))
         C(f, "_imtxt_住所_0").Text = "東京都千代田区"
+        Click(f, "cmd_メモ詳細")                     ' the memo panel
+        Assert.True(C(f, "fra_メモ詳細").Visible)
+        C(f, "imtxt_メモ2").Text = "メモ続き"
+        Click(f, "cmd_戻る")
+        Click(f, "cmd_口座情報")                     ' the bank account and bereaved-family panel
+        C(f, "imtxt_金融機関コード").Text = "9"
+        C(f, "imtxt_口座番号").Text = "123"
+        C(f, "imtxt_団員遺族代表者名").Text = "消防　花子"
+        Click(f, "cmd_戻る2")
+        Assert.True(C(f, "fra_住所").Visible)
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
-        Dim changed = Query("SELECT 住所1, 所属コード, 職業コード, 就業形態コード FROM T_団員 WHERE 内部番号 = " & b).Rows(0)
+        Dim changed = Query("SELECT 住所1, 所属コード, 職業コード, 就業形態コード, メモ2, 金融機関コード, 口座番号, 団員遺族代表者名 FROM T_団員 WHERE 内部番号 = " & b).Rows(0)
+        Assert.Equal({"メモ続き", "0009", "0000123", "消防　花子"}, {changed("メモ2"), changed("金融機関コード"), changed("口座番号"), changed("団員遺族代表者名")})
         Assert.Equal("東京都千代田区", changed("住所1"))
         Assert.Equal({"010102", "1", "1"}, {changed("所属コード").ToString(), changed("職業コード").ToString(), changed("就業形態コード").ToString()})
 
@@ -312,7 +327,15 @@ Public Class MembersTests
         Assert.Equal("1", C(f, "imtxt_除算年").Text)
         Assert.Equal("17", C(f, "imtxt_基礎勤務年").Text)
         Dim target = Query("SELECT 請求基礎階級コード, 請求基礎勤務年, 請求基礎勤務月 FROM T_請求対象者 WHERE 内部番号 = " & a)
-        Assert.Equal(1, target.Rows.Count)
+        Assert.Equal({"5", "17", "0"}, target.Rows(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
+
+        ' Silver cup: the first retirement's date and 1号, saved by 登録.
+        Pick(f, "cbo_銀杯年月日", "H22/03/31")
+        Pick(f, "cbo_銀杯支給区分", "1号")
+        Click(f, "cmd_登録")
+        Dim cup = Query("SELECT 銀杯支給区分コード, 銀杯年月日 FROM T_団員 WHERE 内部番号 = " & a).Rows(0)
+        Assert.Equal("1", cup(0).ToString())
+        Assert.Equal(#3/31/2010#, CDate(cup(1)).Date)
 
         ' A payment entered in frm2023, then leaving without 登録 restores the member.
         OnDialog("frm2023支給情報", Sub(d)
