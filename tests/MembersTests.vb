@@ -191,13 +191,13 @@ Public Class MembersTests
         Return no
     End Function
 
-    ''' <summary>Sets T_団員.入団年月日 as frm2020's 登録 does from the first service period.</summary>
-    Private Shared Sub SetJoined(no As String, d As Date)
+    ''' <summary>Sets one T_団員 column of a member (e.g. 入団年月日, as frm2020's 登録 does from the first service period).</summary>
+    Private Shared Sub SetMember(no As String, column As String, value As Object)
         Dim db As New 請求システム.MdbAccess
         db.ConnectCurrentDB(DbName)
         Try
             Dim t = db.Query("SELECT * FROM T_団員 WHERE 内部番号 = " & no)
-            t.Rows(0)("入団年月日") = d
+            t.Rows(0)(column) = value
             db.SetTable(t, "T_団員", 0, "")
         Finally
             db.DisConnect()
@@ -359,7 +359,7 @@ Public Class MembersTests
     Public Sub Job12_Awards_AddChangeDelete()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         SetGlobal("gstr内部番号", a)
-        SetJoined(a, #4/1/2000#)
+        SetMember(a, "入団年月日", #4/1/2000#)
         Dim f = Open("frm2030表彰情報")
         Click(f, "cmd_新規")
         Pick(f, "cbo_表彰名", "01")
@@ -387,40 +387,53 @@ Public Class MembersTests
     Public Sub Job13_Search_ConditionsAndStatus()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         Dim b = NewMember("消防　二郎", "ｼｮｳﾎﾞｳ ｼﾞﾛｳ", #5/2/1975#, "01-01-02")
+        ' a: retired 2010, claimed and not yet paid; b: serving, in a deduction since 2020, with a memo.
         Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
         Add("T_勤務情報", "内部番号", CInt(b), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2001#, "退職フラグ", False, "更新年月日", Today)
+        Add("T_支給情報", "内部番号", CInt(a), "自勤務年月日", #4/1/2000#, "明細番号", 1, "支給基礎階級コード", 7, "更新年月日", Today)
+        Add("T_除算情報", "内部番号", CInt(b), "除算理由コード", 1, "自除算年月日", #4/1/2020#, "更新年月日", Today)
+        SetMember(b, "メモ", "連絡先変更")
 
         SetGlobal("gstrFormName", "frm2010個人情報")
         Dim f As Form = DefaultForm("frm2040検索")
         f.Show()
         Application.DoEvents()
-        Dim grid As DataGridView = C(f, "pfgrd_検索")
-        ' No condition.
         Click(f, "cmd_検索")
         Assert.Equal("検索条件を1つ以上入力して下さい。", Msg(f))
-        ' カナ氏名 "ｼﾞﾛｳ" finds the second member only.
-        C(f, "_chk_検索_2").Checked = True
-        C(f, "imtxt_カナ").Text = "ｼﾞﾛｳ"
-        C(f, "_opt_状態_2").Checked = True
-        Click(f, "cmd_検索")
+        ' Each condition alone (status 0 在職者, 1 退職者, 2 全て).
+        Assert.Equal("消防　二郎", Found(f, 2, 2, "imtxt_カナ", "ｼﾞﾛｳ"))
         Assert.Equal("検索件数 1件です。", Msg(f))
-        Assert.Equal("消防　二郎", grid.Rows(0).Cells("氏名").Value)
-        ' 団員番号 from/to and the retired status (クリア unlocks the conditions, which stay as set).
-        Click(f, "cmd_クリア")
-        C(f, "_chk_検索_2").Checked = False
-        C(f, "_chk_検索_0").Checked = True
-        C(f, "_imtxt_団員番号_0").Text = "1"
-        C(f, "_imtxt_団員番号_1").Text = "2"
-        C(f, "_opt_状態_1").Checked = True
-        Click(f, "cmd_検索")
-        Assert.Equal(1, grid.RowCount)
-        Assert.Equal("消防　一郎", grid.Rows(0).Cells("氏名").Value)
+        Assert.Equal("消防　二郎", Found(f, 1, 2, "cbo_所属", "01-01-02"))
+        Assert.Equal("消防　一郎", Found(f, 3, 2))
+        Assert.Equal("消防　二郎", Found(f, 4, 2, "imtxt_メモ", "連絡"))
+        Assert.Equal("消防　一郎", Found(f, 5, 2, "_imdte_退職年月日_0", #1/1/2010#, "_imdte_退職年月日_1", #12/31/2010#))
+        Assert.Equal("消防　二郎", Found(f, 6, 0))
+        Assert.Equal("", Found(f, 6, 1))
+        Assert.Equal("退職者のみを対象として「除算期間中」で検索した時、検索件数は0件です。", Msg(f))
+        Assert.Equal("消防　一郎,消防　二郎", Found(f, 0, 2, "_imtxt_団員番号_0", "1", "_imtxt_団員番号_1", "2"))
+        Assert.Equal("消防　一郎", Found(f, 0, 1, "_imtxt_団員番号_0", "1", "_imtxt_団員番号_1", "2"))
         ' Choosing the row hands the member over.
-        SelectRow(grid, 0)
+        SelectRow(C(f, "pfgrd_検索"), 0)
         Click(f, "cmd_選択")
         Assert.Equal(a, GetGlobal("gstr内部番号"))
         NoErrors()
     End Sub
+
+    ''' <summary>frm2040 with one condition (check box index, then control name/value pairs) and a status; the names found.</summary>
+    Private Shared Function Found(f As Form, check As Integer, status As Integer, ParamArray pairs() As Object) As String
+        Click(f, "cmd_クリア")
+        For i = 0 To 6
+            C(f, "_chk_検索_" & i).Checked = (i = check)
+        Next
+        C(f, "_opt_状態_" & status).Checked = True
+        For i = 0 To pairs.Length - 1 Step 2
+            Dim ctl = C(f, CStr(pairs(i)))
+            If TypeOf ctl Is ComboBox Then Pick(f, CStr(pairs(i)), CStr(pairs(i + 1))) Else If TypeOf pairs(i + 1) Is Date Then ctl.Value = pairs(i + 1) Else ctl.Text = pairs(i + 1)
+        Next
+        Click(f, "cmd_検索")
+        Dim grid As DataGridView = C(f, "pfgrd_検索")
+        Return String.Join(",", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("氏名").Value)))
+    End Function
 
     ' ---- the rules the jobs rest on ----
 
