@@ -6,7 +6,8 @@ Friend Class frm2023支給情報
 
 	''' <summary>
 	''' Keyed by combo index: the start (自勤務期間) and end (至勤務期間) of each retired service period,
-	''' and the rank code of each rank entry.
+	''' and the rank code of each 請求基礎階級 entry (key 0 is its blank entry; the 支給基礎階級 combo has no
+	''' blank, so its index + 1 is the key).
 	''' </summary>
 	Private hash自勤務期間 As Hashtable
 	Private hash至勤務期間 As Hashtable
