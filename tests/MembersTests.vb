@@ -319,7 +319,29 @@ Public Class MembersTests
         Click(f, "_cmd_新規_1")
         ServiceDialog("05", #4/1/2012#, #3/31/2020#, True)
         Click(f, "_cmd_新規_0")
-        Assert.Equal(2, DirectCast(C(f, "pfgrd_勤務情報"), DataGridView).RowCount)
+        Dim service As DataGridView = C(f, "pfgrd_勤務情報")
+        Assert.Equal(2, service.RowCount)
+
+        ' Change: the re-entry period's retirement cause; delete: a second deduction entered by mistake.
+        SelectRow(service, 1)
+        OnDialog("frm2021勤務情報", Sub(d)
+                                    Pick(d, "cbo_退職事由", "02")
+                                    Click(d, "cmd_仮登録")
+                                End Sub)
+        Click(f, "_cmd_選択_0")
+        Assert.Equal(2, CInt(Query("SELECT 退職事由コード FROM T_勤務情報 WHERE 内部番号 = " & a & " AND 再入団フラグ <> 0").Rows(0)(0)))
+        OnDialog("frm2022除算情報", Sub(d)
+                                    C(d, "_imdte_除算期間_0").Value = #4/1/2014#
+                                    C(d, "_imdte_除算期間_1").Value = #9/30/2014#
+                                    Click(d, "cmd_仮登録")
+                                End Sub)
+        Click(f, "_cmd_新規_1")
+        Dim deductions As DataGridView = C(f, "pfgrd_除算情報")
+        Assert.Equal(2, deductions.RowCount)
+        SelectRow(deductions, 1)
+        OnDialog("frm2022除算情報", Sub(d) Click(d, "cmd_削除"))
+        Click(f, "_cmd_選択_1")
+        Assert.Equal(1, deductions.RowCount)
 
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
