@@ -53,7 +53,8 @@ Friend Class frm2023支給情報
 		Dim DBDT As DataTable
 		Dim i As Integer
 
-		DBDT = db.Query("SELECT * FROM T_支給情報 WHERE T_支給情報.内部番号 = " & gstr内部番号)
+		DBDT = db.Query("SELECT * FROM T_支給情報")
+		Call DataTableSql(DBDT, "内部番号 = " & CLng(gstr内部番号), "")
 		idx = -1
 		For i = 0 To DBDT.Rows.Count - 1
 			If CDate(DBDT.Rows(i).Item("自勤務年月日")).Date = fdte自勤務年月日 And CInt(DBDT.Rows(i).Item("明細番号")) = fint明細番号 Then
@@ -416,8 +417,9 @@ Friend Class frm2023支給情報
 				End If
 
 				'退職期間（退職にチェックされた勤務情報）
-				strSQL = "SELECT 自勤務期間,至勤務期間 FROM T_勤務情報 WHERE 内部番号 = " & gstr内部番号 & " AND 退職フラグ <> 0 order by 至勤務期間 "
+				strSQL = "SELECT 内部番号,自勤務期間,至勤務期間 FROM T_勤務情報 WHERE 退職フラグ <> 0"
 				DBDT = db.Query(strSQL)
+				Call DataTableSql(DBDT, "内部番号 = " & CLng(gstr内部番号), "至勤務期間")
 				hash自勤務期間 = New Hashtable
 				hash至勤務期間 = New Hashtable
 				For Each row In DBDT.Rows
@@ -428,8 +430,9 @@ Friend Class frm2023支給情報
 				DBDT.Dispose()
 
 				'階級コード（請求基礎階級は空欄を先頭に置く）
-				strSQL = "SELECT * FROM T_階級コード WHERE 消防団コード = " & gstr消防団コード & " order by 階級コード desc"
+				strSQL = "SELECT * FROM T_階級コード"
 				DBDT = db.Query(strSQL)
+				Call DataTableSql(DBDT, "消防団コード = " & CLng(gstr消防団コード), "階級コード", "DESC")
 				hash階級コード = New Hashtable
 				cbo_請求基礎階級.Items.Add("")
 				hash階級コード.Add(0, System.DBNull.Value)
