@@ -1,5 +1,4 @@
-Imports System.Reflection
-Imports GrapeCity.ActiveReports.Viewer.Win
+Imports 請求システム
 
 ''' <summary>
 ''' Lists and statistics (issue 7): the lists menu (frm3010), the member lists (frm3011, frm3012), the claim
@@ -11,23 +10,20 @@ Imports GrapeCity.ActiveReports.Viewer.Win
 Public Class ListsTests
     Implements IDisposable
 
-    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
     Private Const DbName As String = "lists_test.accdb"
-    Private ReadOnly _boxes As New List(Of String)
-    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _boxes As New MessageBoxes With {.Answer = Function(f) DialogResult.Yes}
     Private ReadOnly _csvDir As String
     Private ReadOnly A, B, C As Integer   ' 内部番号: A serving, B retired 2020/3/31, C retired once and re-entered
 
     Public Sub New()
-        Dim db As New 請求システム.MdbAccess
-        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
-        _csvDir = Path.Combine(db.DBPath, "CSV")
+        NewBrigadeFile(DbName)
+        _csvDir = Path.Combine(New MdbAccess().DBPath, "CSV")
         If Directory.Exists(_csvDir) Then Directory.Delete(_csvDir, True)
         Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "直接支給フラグ", False,
             "請求郵便番号", "100-0001", "請求所在地1", "テスト市本町1-1", "請求団体名称", "テスト市長")
         Dim t = Query("SELECT * FROM T_消防団")
         t.Rows(0)("消防団名") = "テスト消防団" : t.Rows(0)("条例定員数") = 100
-        Dim x = Connected() : x.SetTable(t, "T_消防団", 2, "") : x.DisConnect()
+        Dim x As New MdbAccess : x.ConnectCurrentDB(DbName) : x.SetTable(t, "T_消防団", 2, "") : x.DisConnect()
         Dim code As String = t.Rows(0)("消防団コード").ToString()
         Add("T_所属コード", "消防団コード", code, "所属コード", "010000", "所属名", "第一分団")
         Add("T_所属コード", "消防団コード", code, "所属コード", "010101", "所属名", "第一分団第一部")
@@ -43,65 +39,16 @@ Public Class ListsTests
         C = Member(code, 3, "佐藤　次郎", "ｻﾄｳ ｼﾞﾛｳ", #1/15/1975#, True, "010101", #4/1/1995#)
         Period(C, 7, #4/1/1995#, #3/31/2005#, True, False, 3)
         Period(C, 6, #4/1/2010#, Nothing, False, True)
-        SetGlobal("gstr消防団DB名称", DbName)
-        SetGlobal("gstr消防団名", "テスト消防団")
-        SetGlobal("gstr消防団コード", code)
-        _timer.Start()
+        gstr消防団名 = "テスト消防団"
+        gstr消防団コード = code
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-        For Each g In {"gstr消防団DB名称", "gstr消防団名", "gstr消防団コード"}
-            SetGlobal(g, Nothing)
-        Next
+        _boxes.Dispose()
+        CloseAll()
     End Sub
 
     ' ---- helpers ----
-
-    Private Shared Sub SetGlobal(name As String, value As Object)
-        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
-    End Sub
-
-    ''' <summary>Answers every message box Yes and keeps its text.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
-                f.DialogResult = DialogResult.Yes
-                Return
-            End If
-        Next
-    End Sub
-
-    Private Shared Function DefaultForm(name As String) As Form
-        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
-    End Function
-
-    ''' <summary>The form's default instance, opened with Show as frm1000/frm3010 open it.</summary>
-    Private Shared Function Open(name As String) As Form
-        Dim f As Form = DefaultForm(name)
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    Private Shared Function Ctl(f As Form, name As String) As Object
-        Return f.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Sub Click(f As Form, name As String)
-        DirectCast(Ctl(f, name), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
-
-    Private Shared Function Msg(f As Form) As String
-        Return DirectCast(Ctl(f, "lbl_メッセージ"), Label).Text
-    End Function
 
     Private Shared Sub Check(f As Form, name As String)
         DirectCast(Ctl(f, name), CheckBox).Checked = True
@@ -111,16 +58,12 @@ Public Class ListsTests
         Return DirectCast(Ctl(f, name), DataGridView)
     End Function
 
-    Private Shared Function Column(g As DataGridView, col As String) As List(Of String)
-        Return g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(col).Value)).ToList()
-    End Function
-
     ''' <summary>The texts of the pages in the viewers the screen opened (one viewer a report type), in order; the viewers are closed.</summary>
     Private Shared Function Pages(Optional titles As List(Of String) = Nothing) As List(Of String)
         Dim result As New List(Of String)
         For Each v In Application.OpenForms.OfType(Of Report.frmViewer)().ToList()
             If titles IsNot Nothing Then titles.Add(v.Text)
-            result.AddRange(DirectCast(v.Controls("Viewer1"), Viewer).Document.Pages.Select(Function(p) p.ToString()))
+            result.AddRange(PageTexts(v))
             v.Dispose()
         Next
         Return result
@@ -132,37 +75,6 @@ Public Class ListsTests
         Assert.Single(files)
         Return File.ReadAllLines(files(0), Text.Encoding.GetEncoding(932))
     End Function
-
-    Private Shared Function Connected() As 請求システム.MdbAccess
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Return db
-    End Function
-
-    Private Shared Function Query(sql As String) As DataTable
-        Dim db = Connected()
-        Try
-            Return db.Query(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Function
-
-    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
-    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
-        Dim db = Connected()
-        Try
-            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
-            Dim r = t.NewRow()
-            For i = 0 To pairs.Length - 1 Step 2
-                r(CStr(pairs(i))) = If(pairs(i + 1), DBNull.Value)
-            Next
-            t.Rows.Add(r)
-            db.SetTable(t, table, 1, "")
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
 
     Private Shared Function Member(code As String, no As Integer, name As String, kana As String, born As Date, male As Boolean, section As String, joined As Date) As Integer
         Add("T_団員", "消防団コード", code, "団員番号", no, "氏名", name, "カナ氏名", kana, "検索カナ氏名", kana, "性別", male,
