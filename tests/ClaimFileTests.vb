@@ -1,5 +1,6 @@
 Imports System.Reflection
 Imports System.Text
+Imports 請求システム
 
 ''' <summary>
 ''' Claim data file (issue 9): frm4020FD作成 writes the encrypted claim file to &lt;exe&gt;\data or to the
@@ -10,89 +11,27 @@ Imports System.Text
 Public Class ClaimFileTests
     Implements IDisposable
 
-    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
     Private Shared ReadOnly SJis As Encoding = Encoding.GetEncoding("Shift_JIS")
     Private Const DbName As String = "claimfile_test.accdb"
-    Private ReadOnly _boxes As New List(Of String)
-    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _boxes As New MessageBoxes
     Private ReadOnly _app As String = New 請求システム.MdbAccess().DBPath
     Private ReadOnly _till As Date = New Date(Today.Year, Today.Month, 1).AddMonths(-2).AddDays(-1)
 
     Public Sub New()
-        File.Copy(Path.Combine(_app, "default", "default.accdb"), Path.Combine(_app, DbName), True)
-        SetGlobal("gstr消防団DB名称", DbName)
-        SetGlobal("gstr消防団名", "テスト消防団")
+        NewBrigadeFile(DbName)
+        gstr消防団名 = "テスト消防団"
         For Each d In {"A:", Path.Combine(_app, "data")}
             If Directory.Exists(d) Then Directory.Delete(d, True)
         Next
-        _timer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
+        _boxes.Dispose()
+        CloseAll()
         If Directory.Exists("A:") Then Directory.Delete("A:", True)
-        SetGlobal("gstr消防団DB名称", Nothing)
-        SetGlobal("gstr消防団名", Nothing)
     End Sub
 
     ' ---- helpers ----
-
-    Private Shared Sub SetGlobal(name As String, value As Object)
-        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
-    End Sub
-
-    ''' <summary>Answers every message box with Yes (or OK) and records its text.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.Modal AndAlso f.GetType().Name.Contains("MessageBox") Then
-                _boxes.Add(String.Join(" ", AllControls(f).Select(Function(c) c.Text)))
-                Dim b = AllControls(f).OfType(Of Button).FirstOrDefault(Function(x) x.DialogResult = DialogResult.Yes OrElse x.DialogResult = DialogResult.OK)
-                If b IsNot Nothing Then b.PerformClick() Else f.DialogResult = DialogResult.Yes
-            End If
-        Next
-    End Sub
-
-    Private Shared Function AllControls(c As Control) As IEnumerable(Of Control)
-        Return c.Controls.Cast(Of Control).SelectMany(Function(x) {x}.Concat(AllControls(x)))
-    End Function
-
-    ''' <summary>Opens a form as frm1000 does (its default instance, Show).</summary>
-    Private Shared Function Open(name As String) As Object
-        Dim f As Form = DirectCast(Activator.CreateInstance(Prog.GetType("請求システム." & name)), Form)
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
-    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
-            Dim r = t.NewRow()
-            For i = 0 To pairs.Length - 1 Step 2
-                r(CStr(pairs(i))) = pairs(i + 1)
-            Next
-            t.Rows.Add(r)
-            db.SetTable(t, table, 1, "")
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
-
-    Private Shared Function Scalar(sql As String) As Object
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Return db.Query(sql).Rows(0)(0)
-        Finally
-            db.DisConnect()
-        End Try
-    End Function
 
     ''' <summary>
     ''' A brigade body (billing and certifying codes equal or not), reward amounts, two retired
@@ -139,7 +78,7 @@ Public Class ClaimFileTests
     ''' <summary>The plain records of an encrypted claim file, decrypted through clsCryptFile.</summary>
     Private Function Decrypt(file As String) As Byte()
         Dim plain As String = Path.Combine(_app, "decrypt_test.txt")
-        Dim crypt As Object = Activator.CreateInstance(Prog.GetType("請求システム.clsCryptFile"))
+        Dim crypt As Object = New clsCryptFile()
         crypt.InFile = file
         crypt.OutFile = plain
         crypt.Password = "<ENCRYPTION_PASSWORD>"
@@ -246,7 +185,7 @@ Public Class ClaimFileTests
         Dim back As String = Path.Combine(_app, "crypt_back.txt")
         Dim data = SJis.GetBytes(String.Concat(Enumerable.Repeat("TAIDATAS20請求データ", 300)))
         IO.File.WriteAllBytes(plain, data)
-        Dim crypt As Object = Activator.CreateInstance(Prog.GetType("請求システム.clsCryptFile"))
+        Dim crypt As Object = New clsCryptFile()
         crypt.InFile = plain : crypt.OutFile = enc : crypt.Password = "<ENCRYPTION_PASSWORD>"
         Assert.True(crypt.Encrypt())
         Dim cipher = IO.File.ReadAllBytes(enc)

@@ -1,5 +1,4 @@
 Imports System.Reflection
-Imports GrapeCity.ActiveReports.Viewer.Win
 
 ''' <summary>
 ''' Report types 1-9 through ReportAccess, as ReportController calls it, with a DataSet read from the program's
@@ -31,9 +30,8 @@ Public Class ReportTests
         Assert.Equal(1, New Report.ReportAccess().PreviewFromDS(type, ds, "", sendNum, sendDate, "甲市"))
         Dim f = Application.OpenForms.OfType(Of Report.frmViewer)().Single()
         Try
-            Dim v = DirectCast(f.Controls("Viewer1"), Viewer)
             Assert.StartsWith("甲市_", f.Text)
-            Return v.Document.Pages.Select(Function(p) p.ToString()).ToList()
+            Return PageTexts(f)
         Finally
             f.Close()
             f.Dispose()

@@ -11,31 +11,16 @@ Public Class StartTests
 
     Private Shared ReadOnly ExeDir As String = Path.GetDirectoryName(GetType(請求システム.MdbAccess).Assembly.Location)
     Private Const PdfDir As String = "/var/spool/cups-pdf/root"
-    Private ReadOnly _boxes As New List(Of String)
-    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _boxes As New MessageBoxes With {.Answer = Function(f) DialogResult.OK}
 
     Public Sub New()
         Printer("")
-        _timer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
+        _boxes.Dispose()
         Printer("")
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-    End Sub
-
-    ''' <summary>Closes each message box that shows and keeps its text.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                _boxes.Add(CStr(fi.GetValue(f)))
-                f.DialogResult = DialogResult.OK
-            End If
-        Next
+        CloseAll()
     End Sub
 
     Private Shared Sub Printer(arg As String)
