@@ -1,4 +1,5 @@
 Imports System.Reflection
+Imports 請求システム
 
 ''' <summary>
 ''' Member screens (issue 6): personal info (frm2010), ranks and periods (frm2020 with frm2021/2022/2023),
@@ -11,16 +12,14 @@ Public Class MembersTests
 
     Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
     Private Const DbName As String = "members_test.accdb"
-    Private ReadOnly _boxes As New List(Of String)
-    Private ReadOnly _answers As New Queue(Of DialogResult)
+    Private WithEvents _boxes As New MessageBoxes With {.Answer = Function(f) DialogResult.Yes}
     Private ReadOnly _steps As New Queue(Of KeyValuePair(Of String, Action(Of Object)))
-    Private WithEvents _timer As New Timer With {.Interval = 50}
     Private _modal As Form
     Private _modalSince As Date
 
     Public Sub New()
-        Dim db As New 請求システム.MdbAccess
-        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        NewBrigadeFile(DbName)
+        Dim db As New MdbAccess
         ' The rows screen 6020 writes, and the code rows screens 6013/6014 would add.
         Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "パスワード", "      ", "直接支給フラグ", False, "更新年月日", Today)
         Dim code As String = ""
@@ -38,49 +37,23 @@ Public Class MembersTests
         Add("T_所属コード", "消防団コード", code, "所属コード", "010101", "所属名", "第一分団")
         Add("T_所属コード", "消防団コード", code, "所属コード", "010102", "所属名", "第二分団")
         Add("T_表彰コード", "消防団コード", code, "表彰コード", 1, "表彰名", "団長表彰")
-        SetGlobal("gstr消防団DB名称", DbName)
-        SetGlobal("gstrファイル名", DbName)
-        SetGlobal("gstr消防団名", "テスト消防団")
-        SetGlobal("gstr消防団コード", code)
-        SetGlobal("gstr内部番号", "")
-        SetGlobal("gbln個人新規", False)
-        _timer.Start()
+        gstr消防団DB名称 = DbName
+        gstrファイル名 = DbName
+        gstr消防団名 = "テスト消防団"
+        gstr消防団コード = code
+        gstr内部番号 = ""
+        gbln個人新規 = False
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-        For Each g In {"gstr消防団DB名称", "gstrファイル名", "gstr消防団名", "gstr消防団コード", "gstr内部番号"}
-            SetGlobal(g, Nothing)
-        Next
-        For Each g In {"gbln個人新規", "gbln変更", "gbln仮登録", "gbln勤務除算変更"}
-            SetGlobal(g, False)
-        Next
+        _boxes.Dispose()
+        CloseAll()
     End Sub
 
     ' ---- helpers ----
 
-    Private Shared Sub SetGlobal(name As String, value As Object)
-        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
-    End Sub
-
-    Private Shared Function GetGlobal(name As String) As Object
-        Return Prog.GetType("請求システム.bas共通変数").GetField(name).GetValue(Nothing)
-    End Function
-
-    ''' <summary>Answers message boxes (queued answers, else Yes) and runs the queued steps on the dialogs they name.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
-                Dim answer = If(_answers.Count > 0, _answers.Dequeue(), DialogResult.Yes)
-                f.DialogResult = answer
-                Return
-            End If
-        Next
+    ''' <summary>Between message boxes (answered Yes): runs the queued steps on the dialogs they name.</summary>
+    Private Sub _boxes_Idle() Handles _boxes.Idle
         ' A dialog that nothing drives is closed after 10 s, and the test sees it in _boxes.
         Dim modal = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
         If modal Is Nothing OrElse modal IsNot _modal Then
@@ -104,25 +77,9 @@ Public Class MembersTests
         _steps.Enqueue(New KeyValuePair(Of String, Action(Of Object))(name, act))
     End Sub
 
-    ''' <summary>The form's default instance (My.Forms), opened with Show as frm1000 opens it.</summary>
-    Private Shared Function Open(name As String) As Object
-        Dim f As Form = DefaultForm(name)
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    Private Shared Function DefaultForm(name As String) As Form
-        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Return DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
-    End Function
-
-    Private Shared Function C(f As Object, name As String) As Object
-        Return DirectCast(f, Form).Controls.Find(name, True)(0)
-    End Function
-
+    ''' <summary>A click without pumping messages: the queued dialog steps run only from the timer.</summary>
     Private Shared Sub Click(f As Object, name As String)
-        DirectCast(C(f, name), Button).PerformClick()
+        DirectCast(Ctl(f, name), Button).PerformClick()
     End Sub
 
     ''' <summary>Selects a grid row as a click does (current cell and selection).</summary>
@@ -136,55 +93,24 @@ Public Class MembersTests
         Assert.DoesNotContain(_boxes, Function(x) x.Contains("システム管理者") OrElse x.StartsWith("(left open)"))
     End Sub
 
-    Private Shared Function Msg(f As Object) As String
-        Return C(f, "lbl_メッセージ").Text
-    End Function
-
     ''' <summary>Selects the combo item that starts with the given text.</summary>
     Private Shared Sub Pick(f As Object, name As String, start As String)
-        Dim cb As ComboBox = C(f, name)
+        Dim cb As ComboBox = Ctl(f, name)
         cb.SelectedIndex = cb.Items.Cast(Of Object).ToList().FindIndex(Function(x) x.ToString().StartsWith(start))
-    End Sub
-
-    Private Shared Function Query(sql As String) As DataTable
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Return db.Query(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Function
-
-    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
-    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
-            Dim r = t.NewRow()
-            For i = 0 To pairs.Length - 1 Step 2
-                r(CStr(pairs(i))) = pairs(i + 1)
-            Next
-            t.Rows.Add(r)
-            db.SetTable(t, table, 1, "")
-        Finally
-            db.DisConnect()
-        End Try
     End Sub
 
     ''' <summary>Registers a member on frm2010 as a clerk does (新規, fields, 登録) and returns its 内部番号.</summary>
     Private Function NewMember(name As String, kana As String, born As Date, section As String) As String
         Dim f = Open("frm2010個人情報")
         Click(f, "cmd_新規")
-        C(f, "imtxt_氏名").Text = name
-        C(f, "imtxt_カナ").Text = kana
-        C(f, "imdte_生年月日").Value = born
+        Ctl(f, "imtxt_氏名").Text = name
+        Ctl(f, "imtxt_カナ").Text = kana
+        Ctl(f, "imdte_生年月日").Value = born
         Pick(f, "cbo_所属", section)
         Pick(f, "cbo_職業", "01")
         Pick(f, "cbo_就業形態", "1")
         Click(f, "cmd_登録")          ' 登録してもよろしいですか？ → Yes; 階級情報も登録して下さい。 → OK; frm2020 opens
-        Dim no = CStr(GetGlobal("gstr内部番号"))
+        Dim no = CStr(gstr内部番号)
         For Each x As Form In Application.OpenForms.Cast(Of Form).ToList()
             x.Dispose()
         Next
@@ -208,11 +134,11 @@ Public Class MembersTests
     Private Sub ServiceDialog(rank As String, fromDate As Date, toDate As Date?, reentry As Boolean)
         OnDialog("frm2021勤務情報", Sub(d)
                                     Pick(d, "cbo_階級", rank)
-                                    C(d, "_imdte_勤務期間_0").Value = fromDate
-                                    C(d, "_imdte_勤務期間_1").Value = toDate
-                                    C(d, "_chk_状態_0").Checked = reentry
+                                    Ctl(d, "_imdte_勤務期間_0").Value = fromDate
+                                    Ctl(d, "_imdte_勤務期間_1").Value = toDate
+                                    Ctl(d, "_chk_状態_0").Checked = reentry
                                     If toDate IsNot Nothing Then
-                                        C(d, "_chk_状態_1").Checked = True
+                                        Ctl(d, "_chk_状態_1").Checked = True
                                         Pick(d, "cbo_退職事由", "01")
                                     End If
                                     Click(d, "cmd_仮登録")
@@ -225,11 +151,11 @@ Public Class MembersTests
     Public Sub Job09_PersonalInfo_NewCheckRegisterMoveChangeDelete()
         Dim f = Open("frm2010個人情報")
         Click(f, "cmd_新規")
-        Assert.Equal("000001", C(f, "imtxt_団員番号").Text)
+        Assert.Equal("000001", Ctl(f, "imtxt_団員番号").Text)
         Click(f, "cmd_登録")
         Assert.Equal("入力必須項目です。入力して下さい。", Msg(f))
-        C(f, "imtxt_氏名").Text = "消防　一郎"
-        C(f, "imtxt_カナ").Text = "ﾞﾟ"
+        Ctl(f, "imtxt_氏名").Text = "消防　一郎"
+        Ctl(f, "imtxt_カナ").Text = "ﾞﾟ"
         Click(f, "cmd_登録")
         Assert.Equal("カナ氏名が不正です。正しく入力して下さい。", Msg(f))
         f.Dispose()
@@ -243,25 +169,25 @@ Public Class MembersTests
         Assert.Equal("010102", rows.Rows(1)("所属コード"))
 
         ' Open the first, move to the next, change the address and register.
-        SetGlobal("gstr内部番号", a)
+        gstr内部番号 = a
         f = Open("frm2010個人情報")
-        Assert.Equal("消防　一郎", C(f, "imtxt_氏名").Text)
-        Assert.Equal("000001", C(f, "imtxt_団員番号").Text)
+        Assert.Equal("消防　一郎", Ctl(f, "imtxt_氏名").Text)
+        Assert.Equal("000001", Ctl(f, "imtxt_団員番号").Text)
         Click(f, "_cmd_移動_1")
-        Assert.Equal("消防　二郎", C(f, "imtxt_氏名").Text)
+        Assert.Equal("消防　二郎", Ctl(f, "imtxt_氏名").Text)
         Click(f, "_cmd_移動_1")
         Assert.Equal("最後の団員です。", Msg(f))
-        C(f, "_imtxt_住所_0").Text = "東京都千代田区"
+        Ctl(f, "_imtxt_住所_0").Text = "東京都千代田区"
         Click(f, "cmd_メモ詳細")                     ' the memo panel
-        Assert.True(C(f, "fra_メモ詳細").Visible)
-        C(f, "imtxt_メモ2").Text = "メモ続き"
+        Assert.True(Ctl(f, "fra_メモ詳細").Visible)
+        Ctl(f, "imtxt_メモ2").Text = "メモ続き"
         Click(f, "cmd_戻る")
         Click(f, "cmd_口座情報")                     ' the bank account and bereaved-family panel
-        C(f, "imtxt_金融機関コード").Text = "9"
-        C(f, "imtxt_口座番号").Text = "123"
-        C(f, "imtxt_団員遺族代表者名").Text = "消防　花子"
+        Ctl(f, "imtxt_金融機関コード").Text = "9"
+        Ctl(f, "imtxt_口座番号").Text = "123"
+        Ctl(f, "imtxt_団員遺族代表者名").Text = "消防　花子"
         Click(f, "cmd_戻る2")
-        Assert.True(C(f, "fra_住所").Visible)
+        Assert.True(Ctl(f, "fra_住所").Visible)
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
         Dim changed = Query("SELECT 住所1, 所属コード, 職業コード, 就業形態コード, メモ2, 金融機関コード, 口座番号, 団員遺族代表者名 FROM T_団員 WHERE 内部番号 = " & b).Rows(0)
@@ -271,14 +197,14 @@ Public Class MembersTests
 
         ' Find the second member again through 検索 (frm2040) and delete it.
         OnDialog("frm2040検索", Sub(d)
-                                  C(d, "_chk_検索_2").Checked = True
-                                  C(d, "imtxt_カナ").Text = "ｼﾞﾛｳ"
+                                  Ctl(d, "_chk_検索_2").Checked = True
+                                  Ctl(d, "imtxt_カナ").Text = "ｼﾞﾛｳ"
                                   Click(d, "cmd_検索")
-                                  SelectRow(C(d, "pfgrd_検索"), 0)
+                                  SelectRow(Ctl(d, "pfgrd_検索"), 0)
                                   Click(d, "cmd_選択")
                               End Sub)
         Click(f, "cmd_検索")
-        Assert.Equal(b, GetGlobal("gstr内部番号"))
+        Assert.Equal(b, gstr内部番号)
         Click(f, "cmd_削除")
         Assert.Equal("削除しました。", Msg(f))
         Assert.Equal(1, Query("SELECT * FROM T_団員").Rows.Count)
@@ -290,7 +216,7 @@ Public Class MembersTests
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 5, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2020#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
         Add("T_表彰情報", "内部番号", CInt(a), "表彰コード", 1, "授与年月日", #4/1/2010#, "更新年月日", Today)
-        SetGlobal("gstr内部番号", a)
+        gstr内部番号 = a
         Dim f = Open("frm2010個人情報")
         Click(f, "cmd_印刷")
         Dim viewers = Application.OpenForms.OfType(Of Report.frmViewer)().ToList()
@@ -304,22 +230,22 @@ Public Class MembersTests
     <Fact>
     Public Sub Job11_Ranks_PeriodsDeductionPaymentRegisterAndRollback()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
-        SetGlobal("gstr内部番号", a)
+        gstr内部番号 = a
         Dim f = Open("frm2020階級情報")
 
         ' Service 2000/04/01–2010/03/31 (rank 7, retired), deduction 2005/04/01–2006/03/31, re-entry 2012/04/01–2020/03/31 (rank 5).
         ServiceDialog("07", #4/1/2000#, #3/31/2010#, False)
         Click(f, "_cmd_新規_0")
         OnDialog("frm2022除算情報", Sub(d)
-                                    C(d, "_imdte_除算期間_0").Value = #4/1/2005#
-                                    C(d, "_imdte_除算期間_1").Value = #3/31/2006#
+                                    Ctl(d, "_imdte_除算期間_0").Value = #4/1/2005#
+                                    Ctl(d, "_imdte_除算期間_1").Value = #3/31/2006#
                                     Pick(d, "cbo_除算理由", "01")
                                     Click(d, "cmd_仮登録")
                                 End Sub)
         Click(f, "_cmd_新規_1")
         ServiceDialog("05", #4/1/2012#, #3/31/2020#, True)
         Click(f, "_cmd_新規_0")
-        Dim service As DataGridView = C(f, "pfgrd_勤務情報")
+        Dim service As DataGridView = Ctl(f, "pfgrd_勤務情報")
         Assert.Equal(2, service.RowCount)
 
         ' Change: the re-entry period's retirement cause; delete: a second deduction entered by mistake.
@@ -331,12 +257,12 @@ Public Class MembersTests
         Click(f, "_cmd_選択_0")
         Assert.Equal(2, CInt(Query("SELECT 退職事由コード FROM T_勤務情報 WHERE 内部番号 = " & a & " AND 再入団フラグ <> 0").Rows(0)(0)))
         OnDialog("frm2022除算情報", Sub(d)
-                                    C(d, "_imdte_除算期間_0").Value = #4/1/2014#
-                                    C(d, "_imdte_除算期間_1").Value = #9/30/2014#
+                                    Ctl(d, "_imdte_除算期間_0").Value = #4/1/2014#
+                                    Ctl(d, "_imdte_除算期間_1").Value = #9/30/2014#
                                     Click(d, "cmd_仮登録")
                                 End Sub)
         Click(f, "_cmd_新規_1")
-        Dim deductions As DataGridView = C(f, "pfgrd_除算情報")
+        Dim deductions As DataGridView = Ctl(f, "pfgrd_除算情報")
         Assert.Equal(2, deductions.RowCount)
         SelectRow(deductions, 1)
         OnDialog("frm2022除算情報", Sub(d) Click(d, "cmd_削除"))
@@ -345,9 +271,9 @@ Public Class MembersTests
 
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
-        Assert.Equal("18", C(f, "imtxt_勤務年").Text)
-        Assert.Equal("1", C(f, "imtxt_除算年").Text)
-        Assert.Equal("17", C(f, "imtxt_基礎勤務年").Text)
+        Assert.Equal("18", Ctl(f, "imtxt_勤務年").Text)
+        Assert.Equal("1", Ctl(f, "imtxt_除算年").Text)
+        Assert.Equal("17", Ctl(f, "imtxt_基礎勤務年").Text)
         Dim target = Query("SELECT 請求基礎階級コード, 請求基礎勤務年, 請求基礎勤務月 FROM T_請求対象者 WHERE 内部番号 = " & a)
         Assert.Equal({"5", "17", "0"}, target.Rows(0).ItemArray.Select(Function(x) x.ToString()).ToArray())
 
@@ -361,15 +287,15 @@ Public Class MembersTests
 
         ' A payment entered in frm2023, then leaving without 登録 restores the member.
         OnDialog("frm2023支給情報", Sub(d)
-                                    C(d, "_imdte_支給年月日").Value = #6/1/2020#
+                                    Ctl(d, "_imdte_支給年月日").Value = #6/1/2020#
                                     Pick(d, "cbo_支給基礎階級", "05")
-                                    C(d, "imtxt_支給年数").Text = "17"
-                                    C(d, "imtxt_支給月数").Text = "0"
-                                    C(d, "imtxt_支給金額").Text = "300000"
+                                    Ctl(d, "imtxt_支給年数").Text = "17"
+                                    Ctl(d, "imtxt_支給月数").Text = "0"
+                                    Ctl(d, "imtxt_支給金額").Text = "300000"
                                     Click(d, "cmd_仮登録")
                                 End Sub)
         Click(f, "_cmd_新規_2")
-        Assert.Equal(1, DirectCast(C(f, "pfgrd_支給情報"), DataGridView).RowCount)
+        Assert.Equal(1, DirectCast(Ctl(f, "pfgrd_支給情報"), DataGridView).RowCount)
         Assert.Equal(1, Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a).Rows.Count)
         Click(f, "_cmd_戻る_98")      ' 現在までの仮登録内容を登録しなくてもよろしいですか？ → Yes
         Assert.Equal(0, Query("SELECT * FROM T_支給情報 WHERE 内部番号 = " & a).Rows.Count)
@@ -380,20 +306,20 @@ Public Class MembersTests
     <Fact>
     Public Sub Job12_Awards_AddChangeDelete()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
-        SetGlobal("gstr内部番号", a)
+        gstr内部番号 = a
         SetMember(a, "入団年月日", #4/1/2000#)
         Dim f = Open("frm2030表彰情報")
         Click(f, "cmd_新規")
         Pick(f, "cbo_表彰名", "01")
-        C(f, "imdte_授与年月日").Value = #4/1/2010#
+        Ctl(f, "imdte_授与年月日").Value = #4/1/2010#
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
-        Dim grid As DataGridView = C(f, "pfgrd_表彰")
+        Dim grid As DataGridView = Ctl(f, "pfgrd_表彰")
         Assert.Equal(1, grid.RowCount)
 
         SelectRow(grid, 0)
         Click(f, "cmd_選択")
-        C(f, "imdte_授与年月日").Value = #4/1/2011#
+        Ctl(f, "imdte_授与年月日").Value = #4/1/2011#
         Click(f, "cmd_登録")
         Assert.Equal(#4/1/2011#, CDate(Query("SELECT 授与年月日 FROM T_表彰情報").Rows(0)(0)).Date)
 
@@ -416,7 +342,7 @@ Public Class MembersTests
         Add("T_除算情報", "内部番号", CInt(b), "除算理由コード", 1, "自除算年月日", #4/1/2020#, "更新年月日", Today)
         SetMember(b, "メモ", "連絡先変更")
 
-        SetGlobal("gstrFormName", "frm2010個人情報")
+        gstrFormName = "frm2010個人情報"
         Dim f As Form = DefaultForm("frm2040検索")
         f.Show()
         Application.DoEvents()
@@ -435,9 +361,9 @@ Public Class MembersTests
         Assert.Equal("消防　一郎,消防　二郎", Found(f, 0, 2, "_imtxt_団員番号_0", "1", "_imtxt_団員番号_1", "2"))
         Assert.Equal("消防　一郎", Found(f, 0, 1, "_imtxt_団員番号_0", "1", "_imtxt_団員番号_1", "2"))
         ' Choosing the row hands the member over.
-        SelectRow(C(f, "pfgrd_検索"), 0)
+        SelectRow(Ctl(f, "pfgrd_検索"), 0)
         Click(f, "cmd_選択")
-        Assert.Equal(a, GetGlobal("gstr内部番号"))
+        Assert.Equal(a, gstr内部番号)
         NoErrors()
     End Sub
 
@@ -445,15 +371,15 @@ Public Class MembersTests
     Private Shared Function Found(f As Form, check As Integer, status As Integer, ParamArray pairs() As Object) As String
         Click(f, "cmd_クリア")
         For i = 0 To 6
-            C(f, "_chk_検索_" & i).Checked = (i = check)
+            Ctl(f, "_chk_検索_" & i).Checked = (i = check)
         Next
-        C(f, "_opt_状態_" & status).Checked = True
+        Ctl(f, "_opt_状態_" & status).Checked = True
         For i = 0 To pairs.Length - 1 Step 2
-            Dim ctl = C(f, CStr(pairs(i)))
-            If TypeOf ctl Is ComboBox Then Pick(f, CStr(pairs(i)), CStr(pairs(i + 1))) Else If TypeOf pairs(i + 1) Is Date Then ctl.Value = pairs(i + 1) Else ctl.Text = pairs(i + 1)
+            Dim c = Ctl(f, CStr(pairs(i)))
+            If TypeOf c Is ComboBox Then Pick(f, CStr(pairs(i)), CStr(pairs(i + 1))) Else If TypeOf pairs(i + 1) Is Date Then c.Value = pairs(i + 1) Else c.Text = pairs(i + 1)
         Next
         Click(f, "cmd_検索")
-        Dim grid As DataGridView = C(f, "pfgrd_検索")
+        Dim grid As DataGridView = Ctl(f, "pfgrd_検索")
         Return String.Join(",", grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("氏名").Value)))
     End Function
 
@@ -478,15 +404,15 @@ Public Class MembersTests
             SetArr("gdte除算自除算年月日", i, If(i = 1, #4/1/2005#, #1/1/1900#))
             SetArr("gdte除算至除算年月日", i, If(i = 1, #3/31/2006#, #1/1/1900#))
         Next
-        SetGlobal("gdte直近支給日", #1/1/1900#)
+        gdte直近支給日 = #1/1/1900#
         Dim ds As New DataSet
         ds.ReadXml(Prog.GetManifestResourceStream("請求システム.WorkDataSet.xsd"), XmlReadMode.ReadSchema)
         Dim common = Prog.GetType("請求システム.bas共通処理")
         common.GetMethod("gs_階級算出作成").Invoke(Nothing, {ds})
-        Assert.Equal(216S, GetGlobal("gint勤務月数"))
-        Assert.Equal(12S, GetGlobal("gint除算月数"))
-        Assert.Equal(204S, GetGlobal("gint退職月数"))
-        Assert.Equal(#3/31/2020#, GetGlobal("gdte最終退職日"))
+        Assert.Equal(216S, gint勤務月数)
+        Assert.Equal(12S, gint除算月数)
+        Assert.Equal(204S, gint退職月数)
+        Assert.Equal(#3/31/2020#, gdte最終退職日)
         Dim db As New 請求システム.MdbAccess
         db.ConnectCurrentDB(DbName)
         Try
@@ -494,7 +420,7 @@ Public Class MembersTests
         Finally
             db.DisConnect()
         End Try
-        Assert.Equal(5S, GetGlobal("gint退職階級"))
+        Assert.Equal(5S, gint退職階級)
         NoErrors()
     End Sub
 
@@ -503,12 +429,12 @@ Public Class MembersTests
     Public Sub Rule_PaymentDialog_RequiredField()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         Add("T_勤務情報", "内部番号", CInt(a), "階級コード", 7, "再入団フラグ", False, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "退職事由コード", 1, "更新年月日", Today)
-        SetGlobal("gstr内部番号", a)
-        SetGlobal("gstr自勤務年月日", "")
+        gstr内部番号 = a
+        gstr自勤務年月日 = ""
         Dim d As Form = DefaultForm("frm2023支給情報")
         d.Show()
         Application.DoEvents()
-        C(d, "imtxt_支給年数").Text = "10"
+        Ctl(d, "imtxt_支給年数").Text = "10"
         Click(d, "cmd_仮登録")
         Assert.Equal("支給基礎階級を入力して下さい。", Msg(d))
         Assert.Equal(0, Query("SELECT * FROM T_支給情報").Rows.Count)
