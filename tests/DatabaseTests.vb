@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 請求システム
 
 ''' <summary>
@@ -10,15 +9,14 @@ Imports 請求システム
 Public Class DatabaseTests
     Implements IDisposable
 
-    Private Shared ReadOnly Prog As Assembly = GetType(MdbAccess).Assembly
     Private ReadOnly _db As New MdbAccess
     Private ReadOnly _dir As String = _db.DBPath
     Private ReadOnly _pwdFile As String = Path.Combine(_dir, "password", "password.accdb")
     Private ReadOnly _pwdSaved As Byte()
     Private ReadOnly _aside As String = Path.Combine(Path.GetTempPath(), "dbtests_aside")
     Private ReadOnly _made As New List(Of String)
-    Private ReadOnly _boxes As New List(Of String)
-    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _boxes As New MessageBoxes With {
+        .Answer = Function(f) If(f.AcceptButton IsNot Nothing AndAlso f.AcceptButton.DialogResult <> DialogResult.None, f.AcceptButton.DialogResult, DialogResult.Yes)}
 
     Public Sub New()
         _pwdSaved = File.ReadAllBytes(_pwdFile)
@@ -27,14 +25,11 @@ Public Class DatabaseTests
         For Each f In Directory.GetFiles(_dir, "*.accdb")
             File.Move(f, Path.Combine(_aside, Path.GetFileName(f)))
         Next
-        _timer.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
+        _boxes.Dispose()
+        CloseAll()
         For Each f In Directory.GetFiles(_dir, "*.accdb").Concat(_made)
             If File.Exists(f) Then File.Delete(f)
         Next
@@ -42,53 +37,9 @@ Public Class DatabaseTests
             File.Move(f, Path.Combine(_dir, Path.GetFileName(f)))
         Next
         File.WriteAllBytes(_pwdFile, _pwdSaved)
-        For Each g In {"gstr消防団DB名称", "gstrファイル名", "gstr消防団名", "gstr消防団コード"}
-            SetGlobal(g, "")
-        Next
-        SetGlobal("glng消防団数", 0)
-        SetGlobal("gbln変更", False)
     End Sub
 
     ' ---- helpers ----
-
-    Private Shared Sub SetGlobal(name As String, value As Object)
-        Dim fi = Prog.GetType("請求システム.bas共通変数").GetField(name)
-        fi.SetValue(Nothing, Convert.ChangeType(value, fi.FieldType))
-    End Sub
-
-    Private Shared Function GetGlobal(name As String) As Object
-        Return Prog.GetType("請求システム.bas共通変数").GetField(name).GetValue(Nothing)
-    End Function
-
-    ''' <summary>Answers every message box with Yes/OK and keeps its text.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
-                f.DialogResult = If(f.AcceptButton IsNot Nothing AndAlso f.AcceptButton.DialogResult <> DialogResult.None, f.AcceptButton.DialogResult, DialogResult.Yes)
-                Return
-            End If
-        Next
-    End Sub
-
-    ''' <summary>The form's default instance (My.Forms), shown as the program shows it.</summary>
-    Private Shared Function Open(name As String) As Form
-        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim f = DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
-
-    Private Shared Function C(f As Form, name As String) As Control
-        Return f.Controls.Find(name, True)(0)
-    End Function
-
-    Private Shared Sub Click(f As Form, name As String)
-        DirectCast(C(f, name), Button).PerformClick()
-        Application.DoEvents()
-    End Sub
 
     Private Shared Function MenuOpen() As Boolean
         Return Application.OpenForms.Cast(Of Form).Any(Function(x) x.Name = "frm1000メインメニュー" OrElse x.GetType().Name = "frm1000メインメニュー")
@@ -107,14 +58,14 @@ Public Class DatabaseTests
     ''' <summary>A brigade file as screen 6020 makes it.</summary>
     Private Sub AddBrigade(fileName As String, brigade As String)
         Dim f = Open("frm6020消防団追加")
-        C(f, "imtxt_請求団体").Text = "123456"
-        C(f, "imtxt_調書証明団体").Text = "654321"
-        C(f, "imtxt_団体名").Text = "テスト市"
-        C(f, "imtxt_消防団名").Text = brigade
-        CType(C(f, "imnum_条例定員数"), Object).Value = 120D
-        C(f, "imtxt_ファイル名").Text = fileName
+        Ctl(f, "imtxt_請求団体").Text = "123456"
+        Ctl(f, "imtxt_調書証明団体").Text = "654321"
+        Ctl(f, "imtxt_団体名").Text = "テスト市"
+        Ctl(f, "imtxt_消防団名").Text = brigade
+        Ctl(f, "imnum_条例定員数").Value = 120D
+        Ctl(f, "imtxt_ファイル名").Text = fileName
         Click(f, "cmd_登録")
-        Assert.Equal("消防団を追加しました。", C(f, "lbl_メッセージ").Text)
+        Assert.Equal("消防団を追加しました。", Msg(f))
         f.Dispose()
     End Sub
 
@@ -124,58 +75,58 @@ Public Class DatabaseTests
     Public Sub Job1_Login_EmptyWrongRight()
         Dim f = Open("frm9999パスワード")
         Click(f, "cmd_OK")
-        Assert.Equal("パスワードを入力して下さい。", C(f, "lbl_メッセージ").Text)
-        C(f, "imtxt_パスワード").Text = "999999"
+        Assert.Equal("パスワードを入力して下さい。", Msg(f))
+        Ctl(f, "imtxt_パスワード").Text = "999999"
         Click(f, "cmd_OK")
-        Assert.Equal("パスワードが違います。", C(f, "lbl_メッセージ").Text)
-        C(f, "imtxt_パスワード").Text = "123456"
+        Assert.Equal("パスワードが違います。", Msg(f))
+        Ctl(f, "imtxt_パスワード").Text = "123456"
         Click(f, "cmd_OK")
         Assert.True(f.IsDisposed)
         Assert.True(MenuOpen())
-        Assert.Equal(0, CInt(GetGlobal("glng消防団数")))
+        Assert.Equal(0, CInt(glng消防団数))
     End Sub
 
     <Fact>
     Public Sub Job1_Login_OneVer1Brigade_IsConvertedAndChosen()
         Dim old = MakeOldBrigade(Path.Combine(_dir, "旧団.accdb"), "100")
         Dim f = Open("frm9999パスワード")
-        C(f, "imtxt_パスワード").Text = "123456"
+        Ctl(f, "imtxt_パスワード").Text = "123456"
         Click(f, "cmd_OK")
         Assert.True(MenuOpen())
-        Assert.Equal("旧団.accdb", GetGlobal("gstr消防団DB名称"))
-        Assert.Equal("旧消防団", GetGlobal("gstr消防団名"))
+        Assert.Equal("旧団.accdb", gstr消防団DB名称)
+        Assert.Equal("旧消防団", gstr消防団名)
         Assert.Equal("200", Q(old, "select バージョン情報 from T_バージョン情報").Rows(0)(0))
         Assert.Equal("山田太郎", Q(old, "select 氏名 from T_団員").Rows(0)(0))
     End Sub
 
     <Fact>
     Public Sub Job2_AddBrigade_TwoFiles()
-        SetGlobal("gstrファイル名", "")
+        gstrファイル名 = ""
         AddBrigade("第一", "第一消防団")
         Dim first = Path.Combine(_dir, "第一.accdb")
         Assert.True(File.Exists(first))
         Assert.Equal("第一消防団", Q(first, "select 消防団名 from T_消防団").Rows(0)(0))
         Assert.Equal("テスト市", Q(first, "select 団体名 from T_団体").Rows(0)(0))
-        Assert.Equal("第一.accdb", GetGlobal("gstr消防団DB名称"))
+        Assert.Equal("第一.accdb", gstr消防団DB名称)
         ' The second is added while the first is chosen (which is compacted then).
         AddBrigade("第二", "第二消防団")
         Assert.Equal("第二消防団", Q(Path.Combine(_dir, "第二.accdb"), "select 消防団名 from T_消防団").Rows(0)(0))
         Assert.Equal(1, Q(first, "select * from T_消防団").Rows.Count)
-        Assert.Equal(2, CInt(GetGlobal("glng消防団数")))
+        Assert.Equal(2, CInt(glng消防団数))
     End Sub
 
     <Fact>
     Public Sub Job3_SelectBrigade()
-        SetGlobal("gstrファイル名", "")
+        gstrファイル名 = ""
         AddBrigade("選択団", "選択消防団")
-        SetGlobal("gstr消防団DB名称", "")
-        SetGlobal("gstr消防団名", "")
+        gstr消防団DB名称 = ""
+        gstr消防団名 = ""
         Dim f = Open("frm0010消防団選択")
-        Dim lst = DirectCast(C(f, "lst_消防団"), ListBox)
+        Dim lst = DirectCast(Ctl(f, "lst_消防団"), ListBox)
         lst.SelectedIndex = lst.Items.IndexOf("選択団")
         Click(f, "cmd_選択")
-        Assert.Equal("選択消防団", GetGlobal("gstr消防団名"))
-        Assert.Equal("選択団.accdb", GetGlobal("gstr消防団DB名称"))
+        Assert.Equal("選択消防団", gstr消防団名)
+        Assert.Equal("選択団.accdb", gstr消防団DB名称)
         Assert.True(MenuOpen())
         Assert.True(File.Exists(Path.Combine(_dir, "backup", "選択団.accdb")))
     End Sub
@@ -201,15 +152,15 @@ Public Class DatabaseTests
     <Fact>
     Public Sub Job5_ChangePassword()
         Dim f = Open("frm8010パスワード変更")
-        C(f, "imtxt_権限確認").Text = "111111"
+        Ctl(f, "imtxt_権限確認").Text = "111111"
         Click(f, "cmd_確認")
-        Assert.Equal("正しいパスワードを入力して下さい。", C(f, "lbl_メッセージ").Text)
-        C(f, "imtxt_権限確認").Text = "123456"
+        Assert.Equal("正しいパスワードを入力して下さい。", Msg(f))
+        Ctl(f, "imtxt_権限確認").Text = "123456"
         Click(f, "cmd_確認")
-        C(f, "_imtxt_変更後_0").Text = "abc789"
-        C(f, "_imtxt_変更後_1").Text = "abc789"
+        Ctl(f, "_imtxt_変更後_0").Text = "abc789"
+        Ctl(f, "_imtxt_変更後_1").Text = "abc789"
         Click(f, "cmd_登録")
-        Assert.Equal("登録しました。", C(f, "lbl_メッセージ").Text)
+        Assert.Equal("登録しました。", Msg(f))
         ' The login's own query: the new one (in any case) is found, the old one no longer.
         Dim db As New MdbAccess
         db.ConnectCurrentDB("password\password.accdb")
@@ -223,15 +174,15 @@ Public Class DatabaseTests
 
     <Fact>
     Public Sub Job6_CopyWithNewPassword()
-        SetGlobal("gstrファイル名", "")
+        gstrファイル名 = ""
         AddBrigade("複写団", "複写消防団")
         Dim target = Path.Combine(_aside, "複写.accdb")
         _made.Add(target)
         Dim f = Open("frm7010退避復元")
-        C(f, "GcCopyPath").Text = target
-        C(f, "cmd_処理開始").Enabled = True
-        C(f, "imtxt_パスワード").Text = "Kp3x9q"
-        C(f, "imtxt_パスワード確認").Text = "Kp3x9q"
+        Ctl(f, "GcCopyPath").Text = target
+        Ctl(f, "cmd_処理開始").Enabled = True
+        Ctl(f, "imtxt_パスワード").Text = "Kp3x9q"
+        Ctl(f, "imtxt_パスワード確認").Text = "Kp3x9q"
         Click(f, "cmd_処理開始")
         Assert.Contains(_boxes, Function(b) b.Contains("Kp3x9q"))
         Dim ok As New SqliteOleDb.OleDbConnection("Data Source=" & target & ";Jet OLEDB:Database Password=Kp3x9q")
