@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports 請求システム
 
 ' Tests of the settings screens (frm6010–frm6018, issue 10). Each test runs on a brigade file made
@@ -33,56 +32,26 @@ Public Class SettingsTests
         If Dao共通 Is Nothing Then Dao共通 = New Microsoft.Office.Interop.Access.Dao.DBEngine()
         Dim db As New MdbAccess()
         db.CompactDB(Dao共通, exe & ファイル名 & ".accdb")
-        Dim dt = 取得("SELECT * FROM T_消防団", ファイル名 & ".accdb")
+        Dim dt = Query("SELECT * FROM T_消防団", ファイル名 & ".accdb")
         gstr消防団名 = dt.Rows(0)("消防団名") : gstr消防団コード = dt.Rows(0)("消防団コード")
         gstrファイル名 = ファイル名 & ".accdb" : gstr消防団DB名称 = ファイル名 & ".accdb"
-        操作.表示.Clear()
+        操作.Clear()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-            f.Dispose()
-        Next
+        CloseAll()
         操作.Dispose()
-        gbln変更 = False : gstrファイル名 = "" : gstr消防団DB名称 = "" : gstr消防団コード = "" : gstr消防団名 = ""
         If File.Exists(exe & ファイル名 & ".accdb") Then File.Delete(exe & ファイル名 & ".accdb")
     End Sub
 
     ' ---- helpers -------------------------------------------------------------------------------
 
-    Private Shared Function 取得(sql As String, Optional dbName As String = Nothing) As DataTable
-        Dim db As New MdbAccess()
-        db.ConnectCurrentDB(If(dbName, gstr消防団DB名称))
-        Try
-            Return db.Query(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Function
-
-    ' Adds one row through MdbAccess.SetTable, as the screens add theirs.
-    Private Shared Sub 追加(table As String, ParamArray 列と値() As Object)
-        Dim db As New MdbAccess()
-        db.ConnectCurrentDB(gstr消防団DB名称)
-        Try
-            Dim dt = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
-            Dim r = dt.NewRow()
-            For i = 0 To 列と値.Length - 1 Step 2
-                r(CStr(列と値(i))) = 列と値(i + 1)
-            Next
-            dt.Rows.Add(r)
-            db.SetTable(dt, table, 1, "")
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
-
     ' A member with one service period, as the member screens leave them.
     Private Shared Sub 団員追加(内部番号 As Integer, 団員番号 As Integer, 住所1 As String, 住所2 As String, 郵便番号 As String, 退職 As Boolean)
-        追加("T_団員", "内部番号", 内部番号, "団員番号", 団員番号, "消防団コード", CInt(gstr消防団コード),
+        Add("T_団員", "内部番号", 内部番号, "団員番号", 団員番号, "消防団コード", CInt(gstr消防団コード),
              "カナ氏名", "ｼｹﾝ ﾀﾛｳ" & 団員番号, "住所1", 住所1, "住所2", 住所2, "郵便番号", 郵便番号,
              "所属コード", "010101", "職業コード", 13, "就業形態コード", 4)
-        追加("T_勤務情報", "内部番号", 内部番号, "自勤務期間", #4/1/2000#,
+        Add("T_勤務情報", "内部番号", 内部番号, "自勤務期間", #4/1/2000#,
              "至勤務期間", If(退職, #3/31/2020#, #3/31/2030#), "階級コード", 5, "退職フラグ", 退職)
     End Sub
 
@@ -106,12 +75,8 @@ Public Class SettingsTests
         Throw New Xunit.Sdk.XunitException("グリッドに " & 値 & " がありません")
     End Sub
 
-    Private Shared Function 列値(g As DataGridView, 列 As String) As List(Of String)
-        Return g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(列).Value)).ToList()
-    End Function
-
     Private Sub システムエラーなし()
-        Assert.DoesNotContain(操作.表示, Function(s) s.StartsWith("システム管理者に連絡して下さい。"))
+        Assert.DoesNotContain(操作, Function(s) s.StartsWith("システム管理者に連絡して下さい。"))
     End Sub
 
     ' ---- the jobs ------------------------------------------------------------------------------
@@ -142,12 +107,12 @@ Public Class SettingsTests
     Public Sub 消防団訂正_必須チェックと登録()
         Dim f = メニューから開く(Of frm6011初期CD)(0)
         Assert.Equal("試験市", f.imtxt_団体名.Text)
-        Dim パスワード = 取得("SELECT パスワード FROM T_団体").Rows(0)(0)
+        Dim パスワード = Query("SELECT パスワード FROM T_団体").Rows(0)(0)
 
         f.imtxt_団体名.Text = ""
         f.cmd_登録.PerformClick()
         Assert.Equal("未入力です。入力して下さい。", f.lbl_メッセージ.Text)
-        Assert.Empty(操作.表示)
+        Assert.Empty(操作)
 
         f.imtxt_団体名.Text = "新試験市"
         f.imtxt_消防団名.Text = "新試験消防団"
@@ -155,12 +120,12 @@ Public Class SettingsTests
         f.imtxt_氏名.Text = "試験　花子"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Dim 団体 = 取得("SELECT * FROM T_団体")
+        Dim 団体 = Query("SELECT * FROM T_団体")
         Assert.Equal(1, 団体.Rows.Count)
         Assert.Equal("新試験市", 団体.Rows(0)("団体名"))
         Assert.Equal("試験　花子", 団体.Rows(0)("氏名"))
         Assert.Equal(パスワード, 団体.Rows(0)("パスワード"))
-        Dim 団 = 取得("SELECT * FROM T_消防団 WHERE 消防団コード = " & gstr消防団コード)
+        Dim 団 = Query("SELECT * FROM T_消防団 WHERE 消防団コード = " & gstr消防団コード)
         Assert.Equal("新試験消防団", 団.Rows(0)("消防団名"))
         Assert.Equal(95, CInt(団.Rows(0)("条例定員数")))
 
@@ -176,9 +141,9 @@ Public Class SettingsTests
     Public Sub 消防団訂正_氏名だけの変更も確認される()
         Dim f = メニューから開く(Of frm6011初期CD)(0)
         f.imtxt_氏名.Text = "変更"
-        操作.答え.Enqueue(DialogResult.No)
+        操作.Answers.Enqueue(DialogResult.No)
         f.cmd_コードメニュー.PerformClick()
-        Assert.Contains("現在の変更内容を登録しなくてもよろしいですか？", 操作.表示)
+        Assert.Contains("現在の変更内容を登録しなくてもよろしいですか？", 操作)
         Assert.False(f.IsDisposed)
     End Sub
 
@@ -186,10 +151,10 @@ Public Class SettingsTests
     ' and a base-rank change writing the member list to <exe>\backup.
     <Fact>
     Public Sub 階級コード_新規_変更_削除と団員リスト()
-        追加("T_請求対象者", "団員番号", 123, "内部番号", 1, "請求基礎階級コード", 5)
+        Add("T_請求対象者", "団員番号", 123, "内部番号", 1, "請求基礎階級コード", 5)
         Dim f = メニューから開く(Of frm6012階級CD)(1)
         f.cmd_新規.PerformClick()
-        Assert.StartsWith("基準外階級コードの新規登録を行います。", 操作.表示.Last())
+        Assert.StartsWith("基準外階級コードの新規登録を行います。", 操作.Last())
         f.imtxt_コード.Text = "8" : f.imtxt_階級名.Text = "副部長"
         f.cbo_基本階級.SelectedIndex = f.cbo_基本階級.Items.Cast(Of String)().ToList().FindIndex(Function(s) s.StartsWith("5:"))
         f.cmd_登録.PerformClick()
@@ -200,16 +165,16 @@ Public Class SettingsTests
         f.imtxt_コード.Text = "08"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Dim r = 取得("SELECT * FROM T_階級コード WHERE 階級コード = 8").Rows(0)
+        Dim r = Query("SELECT * FROM T_階級コード WHERE 階級コード = 8").Rows(0)
         Assert.Equal("副部長", r("階級名"))
         Assert.Equal(5, CInt(r("基本階級コード")))
-        Assert.Contains("08", 列値(f.pfgrd_階級, "コード"))
+        Assert.Contains("08", Column(f.pfgrd_階級, "コード"))
 
         行選択(f.pfgrd_階級, "コード", "08")
         f.cmd_選択.PerformClick()
         f.imtxt_階級名.Text = "副部長補"
         f.cmd_登録.PerformClick()
-        Assert.Equal("副部長補", 取得("SELECT 階級名 FROM T_階級コード WHERE 階級コード = 8").Rows(0)(0))
+        Assert.Equal("副部長補", Query("SELECT 階級名 FROM T_階級コード WHERE 階級コード = 8").Rows(0)(0))
 
         行選択(f.pfgrd_階級, "コード", "03")
         f.cmd_選択.PerformClick()
@@ -222,10 +187,10 @@ Public Class SettingsTests
         f.cbo_使用区分.Text = "無"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Assert.False(CBool(取得("SELECT 使用区分フラグ FROM T_階級コード WHERE 階級コード = 4").Rows(0)(0)))
+        Assert.False(CBool(Query("SELECT 使用区分フラグ FROM T_階級コード WHERE 階級コード = 4").Rows(0)(0)))
         Dim memo = Directory.GetFiles(exe & "backup", "基準階級_請求対象者*.txt").OrderBy(Function(s) s).Last()
         Assert.Contains("123", File.ReadAllLines(memo, Text.Encoding.GetEncoding("Shift_JIS")).Last())
-        Assert.Contains(操作.表示, Function(s) s.Contains("ファイル名：") AndAlso s.Contains("123"))
+        Assert.Contains(操作, Function(s) s.Contains("ファイル名：") AndAlso s.Contains("123"))
         Assert.True(操作.起動を待つ("NOTEPAD\.EXE.*backup[\\/]基準階級_請求対象者"))
         システムエラーなし()
     End Sub
@@ -238,17 +203,17 @@ Public Class SettingsTests
         f.imtxt_コード.Text = "5" : f.imtxt_表彰名.Text = "市長表彰"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Assert.Contains("05", 列値(f.pfgrd_表彰, "コード"))
+        Assert.Contains("05", Column(f.pfgrd_表彰, "コード"))
         行選択(f.pfgrd_表彰, "コード", "05")
         f.cmd_選択.PerformClick()
         f.imtxt_表彰名.Text = "知事表彰"
         f.cmd_登録.PerformClick()
-        Assert.Equal("知事表彰", 取得("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 5 AND 消防団コード = " & gstr消防団コード).Rows(0)(0))
+        Assert.Equal("知事表彰", Query("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 5 AND 消防団コード = " & gstr消防団コード).Rows(0)(0))
         行選択(f.pfgrd_表彰, "コード", "05")
         f.cmd_選択.PerformClick()
         f.cmd_削除.PerformClick()
         Assert.Equal("削除しました。", f.lbl_メッセージ.Text)
-        Assert.Equal(0, 取得("SELECT * FROM T_表彰コード WHERE 表彰コード = 5").Rows.Count)
+        Assert.Equal(0, Query("SELECT * FROM T_表彰コード WHERE 表彰コード = 5").Rows.Count)
         システムエラーなし()
     End Sub
 
@@ -261,18 +226,18 @@ Public Class SettingsTests
         f.imtxt_所属部門名.Text = "第一分団"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Assert.Contains("01-02-03", 列値(f.pfgrd_所属, "コード"))
+        Assert.Contains("01-02-03", Column(f.pfgrd_所属, "コード"))
         行選択(f.pfgrd_所属, "コード", "01-02-03")
         f.cmd_選択.PerformClick()
         f.imtxt_所属部門名.Text = "第二分団"
         f.cmd_登録.PerformClick()
         Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
-        Assert.Equal("第二分団", 取得("SELECT 所属名 FROM T_所属コード WHERE 所属コード = '010203'").Rows(0)(0))
+        Assert.Equal("第二分団", Query("SELECT 所属名 FROM T_所属コード WHERE 所属コード = '010203'").Rows(0)(0))
         行選択(f.pfgrd_所属, "コード", "01-02-03")
         f.cmd_選択.PerformClick()
         f.cmd_削除.PerformClick()
         Assert.Equal("削除しました。", f.lbl_メッセージ.Text)
-        Assert.Equal(0, 取得("SELECT * FROM T_所属コード WHERE 所属コード = '010203'").Rows.Count)
+        Assert.Equal(0, Query("SELECT * FROM T_所属コード WHERE 所属コード = '010203'").Rows.Count)
         システムエラーなし()
     End Sub
 
@@ -291,12 +256,12 @@ Public Class SettingsTests
         f.cmd_選択.PerformClick()
         f.imtxt_除算理由.Text = "長期休職"
         f.cmd_登録.PerformClick()
-        Assert.Equal("長期休職", 取得("SELECT 除算理由名 FROM T_除算理由コード WHERE 除算理由コード = 3").Rows(0)(0))
+        Assert.Equal("長期休職", Query("SELECT 除算理由名 FROM T_除算理由コード WHERE 除算理由コード = 3").Rows(0)(0))
         行選択(f.pfgrd_除算理由, "コード", "03")
         f.cmd_選択.PerformClick()
         f.cmd_削除.PerformClick()
         Assert.Equal("削除しました。", f.lbl_メッセージ.Text)
-        Assert.Equal(0, 取得("SELECT * FROM T_除算理由コード WHERE 除算理由コード = 3").Rows.Count)
+        Assert.Equal(0, Query("SELECT * FROM T_除算理由コード WHERE 除算理由コード = 3").Rows.Count)
         システムエラーなし()
     End Sub
 
@@ -320,13 +285,13 @@ Public Class SettingsTests
         f.cmd_選択.PerformClick()
         f.imNum_金額.Value = 320
         f.cmd_登録.PerformClick()
-        Assert.Equal(320, CInt(取得("SELECT 退職金額 FROM T_退職報償金コード WHERE 算定年度 = '2024' AND 勤務年数 = 10").Rows(0)(0)))
+        Assert.Equal(320, CInt(Query("SELECT 退職金額 FROM T_退職報償金コード WHERE 算定年度 = '2024' AND 勤務年数 = 10").Rows(0)(0)))
 
         行選択(f.pfgrd_退職, "勤務年数", "20")
         f.cmd_選択.PerformClick()
         f.cmd_削除.PerformClick()
         Assert.Equal("削除しました。", f.lbl_メッセージ.Text)
-        Assert.Equal(2, 取得("SELECT * FROM T_退職報償金コード").Rows.Count)
+        Assert.Equal(2, Query("SELECT * FROM T_退職報償金コード").Rows.Count)
 
         Directory.CreateDirectory(exe & "CSV")
         For Each old In Directory.GetFiles(exe & "CSV", gstr消防団名 & "_退職報償金*.csv") : File.Delete(old) : Next
@@ -343,7 +308,7 @@ Public Class SettingsTests
         操作.ファイル = csv
         f.cmd_ファイル取込.PerformClick()
         Assert.Equal("ファイル取込を完了しました。", f.lbl_メッセージ.Text)
-        Dim rows = 取得("SELECT 算定年度, 階級コード, 勤務年数, 退職金額 FROM T_退職報償金コード ORDER BY 算定年度, 勤務年数")
+        Dim rows = Query("SELECT 算定年度, 階級コード, 勤務年数, 退職金額 FROM T_退職報償金コード ORDER BY 算定年度, 勤務年数")
         Assert.Equal(3, rows.Rows.Count)
         Assert.Equal("2025", rows.Rows(2)("算定年度"))
         Assert.Equal(900, CInt(rows.Rows(2)("退職金額")))
@@ -362,9 +327,9 @@ Public Class SettingsTests
         f._opt対象者_1.Checked = True : f._opt住所_0.Checked = True
         f._imtxt_住所_0.Text = "旧町" : f._imtxt_住所_1.Text = "新しい町名"
         f.cmd_処理開始.PerformClick()
-        Assert.Contains(操作.表示, Function(s) s.StartsWith("各団員に登録されている住所情報について「旧町」を全て「新しい町名」に置換えます。"))
-        Assert.Contains(操作.表示, Function(s) s.StartsWith("処理が終了しました。"))
-        Dim 住所 = 取得("SELECT 内部番号, 住所1 FROM T_団員 ORDER BY 内部番号")
+        Assert.Contains(操作, Function(s) s.StartsWith("各団員に登録されている住所情報について「旧町」を全て「新しい町名」に置換えます。"))
+        Assert.Contains(操作, Function(s) s.StartsWith("処理が終了しました。"))
+        Dim 住所 = Query("SELECT 内部番号, 住所1 FROM T_団員 ORDER BY 内部番号")
         Assert.Equal("試験市新しい町名一丁目", 住所.Rows(0)("住所1"))
         Assert.Equal("試験市旧町二丁目", 住所.Rows(1)("住所1"))
         Assert.Equal("試験市旧町三丁目四番五号六七八九十一", 住所.Rows(2)("住所1"))
@@ -376,7 +341,7 @@ Public Class SettingsTests
         f._imtxt_郵便番号上_0.Text = "100" : f._imtxt_郵便番号下_0.Text = "0001"
         f._imtxt_郵便番号上_1.Text = "200" : f._imtxt_郵便番号下_1.Text = "0002"
         f.cmd_処理開始.PerformClick()
-        Dim 郵便 = 取得("SELECT 郵便番号 FROM T_団員 ORDER BY 内部番号")
+        Dim 郵便 = Query("SELECT 郵便番号 FROM T_団員 ORDER BY 内部番号")
         Assert.Equal({"200-0002", "200-0002", "100-0002"}, 郵便.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).ToArray())
         システムエラーなし()
     End Sub
@@ -391,10 +356,10 @@ Public Class SettingsTests
         db.Execute("DELETE FROM T_就業形態コード")
         db.DisConnect()
         For i = 1 To 18
-            追加("T_職業コード", "職業コード", i, "職業名", "旧職業" & i)
+            Add("T_職業コード", "職業コード", i, "職業名", "旧職業" & i)
         Next
         For i = 1 To 7
-            追加("T_就業形態コード", "就業形態コード", i, "就業形態名", "旧形態" & i)
+            Add("T_就業形態コード", "就業形態コード", i, "就業形態名", "旧形態" & i)
         Next
         団員追加(1, 1, "試験市", "", "100-0001", False)
 
@@ -404,10 +369,10 @@ Public Class SettingsTests
         f.cmd_就業形態コード一括変換.PerformClick()
         Assert.False(f.cmd_職業コード一括変換.Enabled)
         Assert.False(f.cmd_就業形態コード一括変換.Enabled)
-        Assert.Equal(5, 取得("SELECT * FROM T_職業コード").Rows.Count)
-        Assert.Equal("公務（国家公務員）", 取得("SELECT 職業名 FROM T_職業コード WHERE 職業コード = 1").Rows(0)(0))
-        Assert.Equal(5, 取得("SELECT * FROM T_就業形態コード").Rows.Count)
-        Dim m = 取得("SELECT 職業コード, 就業形態コード FROM T_団員").Rows(0)
+        Assert.Equal(5, Query("SELECT * FROM T_職業コード").Rows.Count)
+        Assert.Equal("公務（国家公務員）", Query("SELECT 職業名 FROM T_職業コード WHERE 職業コード = 1").Rows(0)(0))
+        Assert.Equal(5, Query("SELECT * FROM T_就業形態コード").Rows.Count)
+        Dim m = Query("SELECT 職業コード, 就業形態コード FROM T_団員").Rows(0)
         Assert.Equal(1, CInt(m("職業コード")))
         Assert.Equal(3, CInt(m("就業形態コード")))
         Assert.NotEmpty(Directory.GetFiles(exe & "backup", "*職業コード変換前_" & gstr消防団DB名称))
@@ -426,7 +391,7 @@ Public Class SettingsTests
         Assert.Equal("コードが重複しています。他の番号にして下さい。", 階級.lbl_メッセージ.Text)
         階級.cmd_コードメニュー.PerformClick()
 
-        追加("T_表彰コード", "消防団コード", CInt(gstr消防団コード), "表彰コード", 1, "表彰名", "既存")
+        Add("T_表彰コード", "消防団コード", CInt(gstr消防団コード), "表彰コード", 1, "表彰名", "既存")
         Dim 表彰 = メニューから開く(Of frm6013表彰CD)(2)
         表彰.cmd_新規.PerformClick()
         表彰.imtxt_コード.Text = "1" : 表彰.imtxt_表彰名.Text = "重複"
@@ -434,7 +399,7 @@ Public Class SettingsTests
         Assert.Equal("コードが重複しています。他の番号にして下さい。", 表彰.lbl_メッセージ.Text)
         表彰.cmd_コードメニュー.PerformClick()
 
-        追加("T_所属コード", "消防団コード", CInt(gstr消防団コード), "所属コード", "010101", "所属名", "既存")
+        Add("T_所属コード", "消防団コード", CInt(gstr消防団コード), "所属コード", "010101", "所属名", "既存")
         Dim 所属 = メニューから開く(Of frm6014所属部門CD)(3)
         所属.cmd_新規.PerformClick()
         所属.imtxt_コード1.Text = "01" : 所属.imtxt_コード2.Text = "01" : 所属.imtxt_コード3.Text = "01" : 所属.imtxt_所属部門名.Text = "重複"
@@ -448,23 +413,23 @@ Public Class SettingsTests
         除算.cmd_登録.PerformClick()
         Assert.Equal("コードが重複しています。他の番号にして下さい。", 除算.lbl_メッセージ.Text)
 
-        Assert.Equal("既存", 取得("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 1").Rows(0)(0))
-        Assert.Equal(0, 取得("SELECT * FROM T_階級コード WHERE 階級名 = '重複'").Rows.Count)
-        Assert.Equal(0, 取得("SELECT * FROM T_除算理由コード WHERE 除算理由名 = '重複'").Rows.Count)
+        Assert.Equal("既存", Query("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 1").Rows(0)(0))
+        Assert.Equal(0, Query("SELECT * FROM T_階級コード WHERE 階級名 = '重複'").Rows.Count)
+        Assert.Equal(0, Query("SELECT * FROM T_除算理由コード WHERE 除算理由名 = '重複'").Rows.Count)
         システムエラーなし()
     End Sub
 
     ' A code that a member's record uses cannot be deleted (rank, award, section, deduction reason).
     <Fact>
     Public Sub 使用中コードは削除できない()
-        追加("T_階級コード", "消防団コード", CInt(gstr消防団コード), "階級コード", 8, "階級名", "副部長", "基本階級コード", 5, "使用区分フラグ", True)
-        追加("T_表彰コード", "消防団コード", CInt(gstr消防団コード), "表彰コード", 3, "表彰名", "市長表彰")
-        追加("T_所属コード", "消防団コード", CInt(gstr消防団コード), "所属コード", "010101", "所属名", "第一分団")
-        追加("T_除算理由コード", "消防団コード", CInt(gstr消防団コード), "除算理由コード", 4, "除算理由名", "休職")
+        Add("T_階級コード", "消防団コード", CInt(gstr消防団コード), "階級コード", 8, "階級名", "副部長", "基本階級コード", 5, "使用区分フラグ", True)
+        Add("T_表彰コード", "消防団コード", CInt(gstr消防団コード), "表彰コード", 3, "表彰名", "市長表彰")
+        Add("T_所属コード", "消防団コード", CInt(gstr消防団コード), "所属コード", "010101", "所属名", "第一分団")
+        Add("T_除算理由コード", "消防団コード", CInt(gstr消防団コード), "除算理由コード", 4, "除算理由名", "休職")
         団員追加(1, 1, "試験市", "", "100-0001", False)
-        追加("T_勤務情報", "内部番号", 1, "自勤務期間", #4/1/2030#, "至勤務期間", #3/31/2031#, "階級コード", 8, "退職フラグ", False)
-        追加("T_表彰情報", "内部番号", 1, "表彰コード", 3, "授与年月日", #4/1/2010#)
-        追加("T_除算情報", "内部番号", 1, "除算理由コード", 4, "自除算年月日", #4/1/2005#, "至除算年月日", #3/31/2006#)
+        Add("T_勤務情報", "内部番号", 1, "自勤務期間", #4/1/2030#, "至勤務期間", #3/31/2031#, "階級コード", 8, "退職フラグ", False)
+        Add("T_表彰情報", "内部番号", 1, "表彰コード", 3, "授与年月日", #4/1/2010#)
+        Add("T_除算情報", "内部番号", 1, "除算理由コード", 4, "自除算年月日", #4/1/2005#, "至除算年月日", #3/31/2006#)
         Const 使用中 As String = "選択コードは現在使用中の為、削除できません。"
 
         Dim 階級 = メニューから開く(Of frm6012階級CD)(1)
@@ -483,11 +448,11 @@ Public Class SettingsTests
         行選択(除算.pfgrd_除算理由, "コード", "04") : 除算.cmd_選択.PerformClick() : 除算.cmd_削除.PerformClick()
         Assert.StartsWith(使用中, 除算.lbl_メッセージ.Text)
 
-        Assert.Equal(1, 取得("SELECT * FROM T_階級コード WHERE 階級コード = 8").Rows.Count)
-        Assert.Equal(1, 取得("SELECT * FROM T_表彰コード WHERE 表彰コード = 3").Rows.Count)
-        Assert.Equal(1, 取得("SELECT * FROM T_所属コード WHERE 所属コード = '010101'").Rows.Count)
-        Assert.Equal(1, 取得("SELECT * FROM T_除算理由コード WHERE 除算理由コード = 4").Rows.Count)
-        Assert.DoesNotContain("削除してもよろしいですか？", 操作.表示)
+        Assert.Equal(1, Query("SELECT * FROM T_階級コード WHERE 階級コード = 8").Rows.Count)
+        Assert.Equal(1, Query("SELECT * FROM T_表彰コード WHERE 表彰コード = 3").Rows.Count)
+        Assert.Equal(1, Query("SELECT * FROM T_所属コード WHERE 所属コード = '010101'").Rows.Count)
+        Assert.Equal(1, Query("SELECT * FROM T_除算理由コード WHERE 除算理由コード = 4").Rows.Count)
+        Assert.DoesNotContain("削除してもよろしいですか？", 操作)
         システムエラーなし()
     End Sub
 
@@ -500,9 +465,9 @@ Public Class SettingsTests
         Dim f = メニューから開く(Of frm6017住所一括変換)(6)
         f._imtxt_住所_0.Text = "旧町" : f._imtxt_住所_1.Text = "新町"
         f.cmd_処理開始.PerformClick()
-        Assert.Contains(操作.表示, Function(s) s.StartsWith("システム管理者に連絡して下さい。"))
+        Assert.Contains(操作, Function(s) s.StartsWith("システム管理者に連絡して下さい。"))
         Assert.True(File.Exists(exe & gstr消防団DB名称))
-        Assert.Equal("試験市旧町一丁目", 取得("SELECT 住所1 FROM T_団員").Rows(0)(0))
+        Assert.Equal("試験市旧町一丁目", Query("SELECT 住所1 FROM T_団員").Rows(0)(0))
         Directory.CreateDirectory(exe & "backup")
     End Sub
 
@@ -510,7 +475,7 @@ Public Class SettingsTests
     ' the error log names the lines.
     <Fact>
     Public Sub 退職報償金CSV取込_誤りがあればロールバック()
-        追加("T_退職報償金コード", "算定年度", "2023", "階級コード", 5, "勤務年数", 5, "退職金額", 100)
+        Add("T_退職報償金コード", "算定年度", "2023", "階級コード", 5, "勤務年数", 5, "退職金額", 100)
         Dim csv = Path.Combine(exe, "取込試験.csv")
         File.WriteAllLines(csv, {"""退職年度"",""階級コード"",""階級名"",""勤務年数(以上)"",""勤務年数(未満)"",""支払額""",
                                  "2024,5,""班長"",5,10,150", "2024,8,""班長"",10,,300", "2024,5,""班長"",5,10,160"},
@@ -518,9 +483,9 @@ Public Class SettingsTests
         Dim f = メニューから開く(Of frm6015退職報償金CD)(4)
         操作.ファイル = csv
         f.cmd_ファイル取込.PerformClick()
-        Assert.Contains(操作.表示, Function(s) s.StartsWith("ファイルの取込に失敗しました。"))
+        Assert.Contains(操作, Function(s) s.StartsWith("ファイルの取込に失敗しました。"))
         Assert.True(操作.起動を待つ("backup[\\/]退職報償金一覧CSV取り込みエラー"))
-        Dim rows = 取得("SELECT * FROM T_退職報償金コード")
+        Dim rows = Query("SELECT * FROM T_退職報償金コード")
         Assert.Equal(1, rows.Rows.Count)
         Assert.Equal("2023", rows.Rows(0)("算定年度"))
         Dim log = Directory.GetFiles(exe & "backup", "退職報償金一覧CSV取り込みエラー*.txt").OrderBy(Function(s) s).Last()
@@ -532,48 +497,24 @@ Public Class SettingsTests
     End Sub
 End Class
 
-' Plays the user at the modal boxes the screens open: a timer on the test's thread keeps running
-' inside their message loops, records each message box's text and answers it (Yes or OK unless an
-' answer is queued), types ファイル into a file dialog and presses its open button. Notepad windows
-' that the screens start (children of this process) are closed at the end.
+' Plays the user at the modal boxes the screens open: the message boxes as MessageBoxes answers them,
+' and a file dialog: types ファイル into it and presses its open button. Notepad windows that the
+' screens start (children of this process) are closed at the end.
 Friend Class 設定画面操作
-    Implements IDisposable
+    Inherits MessageBoxes
 
-    Public ReadOnly 表示 As New List(Of String)
-    Public ReadOnly 答え As New Queue(Of DialogResult)
     Public ファイル As String
-    Private WithEvents tmr As New Timer With {.Interval = 50}
 
-    Public Sub New()
-        tmr.Start()
-    End Sub
-
-    Private Sub 応答(sender As Object, e As EventArgs) Handles tmr.Tick
+    Private Sub 応答() Handles Me.Idle
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Not f.Visible OrElse f.Tag IsNot Nothing Then Continue For
-            If f.GetType().Name = "MessageBoxForm" Then
+            If f.Visible AndAlso f.Tag Is Nothing AndAlso f.GetType().Name = "DialogForm" Then
                 f.Tag = "答"
-                表示.Add(CStr(値(f, "msgbox_text")))
-                Dim 既定 = If(CType(値(f, "msgbox_buttons"), MessageBoxButtons) = MessageBoxButtons.OK, DialogResult.OK, DialogResult.Yes)
-                f.DialogResult = If(答え.Count > 0, 答え.Dequeue(), 既定)
-            ElseIf f.GetType().Name = "DialogForm" Then
-                f.Tag = "答"
-                Dim dlg = 値(f, "owner")
-                CType(値(dlg, "fileNameComboBox"), ComboBox).Text = ファイル
-                CType(値(dlg, "openSaveButton"), Button).PerformClick()
+                Dim dlg = Field(f, "owner")
+                CType(Field(dlg, "fileNameComboBox"), ComboBox).Text = ファイル
+                CType(Field(dlg, "openSaveButton"), Button).PerformClick()
             End If
         Next
     End Sub
-
-    Private Shared Function 値(o As Object, name As String) As Object
-        Dim t = o.GetType()
-        Do While t IsNot Nothing
-            Dim fi = t.GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance)
-            If fi IsNot Nothing Then Return fi.GetValue(o)
-            t = t.BaseType
-        Loop
-        Return Nothing
-    End Function
 
     ' The programs this process has started (Notepad), as id and command line.
     Public Function 起動したプログラム() As Dictionary(Of Integer, String)
@@ -600,9 +541,8 @@ Friend Class 設定画面操作
         Return False
     End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        tmr.Stop()
-        tmr.Dispose()
+    Public Overrides Sub Dispose()
+        MyBase.Dispose()
         For Each pid In 起動したプログラム().Keys
             Try
                 Diagnostics.Process.GetProcessById(pid).Kill()
