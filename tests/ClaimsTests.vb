@@ -1,4 +1,4 @@
-Imports System.Reflection
+Imports 請求システム
 
 ''' <summary>
 ''' Claims (issue 8): claim creation (frm4010), claim cancel (frm4030) and difference claim
@@ -8,62 +8,27 @@ Imports System.Reflection
 Public Class ClaimsTests
     Implements IDisposable
 
-    Private Shared ReadOnly Prog As Assembly = GetType(請求システム.MdbAccess).Assembly
     Private Const DbName As String = "claims_test.accdb"
-    Private ReadOnly _boxes As New List(Of String)
-    Private WithEvents _timer As New Timer With {.Interval = 50}
+    Private ReadOnly _boxes As New MessageBoxes With {.Answer = Function(f) DialogResult.Yes}
 
     Public Sub New()
-        Dim db As New 請求システム.MdbAccess
-        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, DbName), True)
+        NewBrigadeFile(DbName)
         ' The rows screen 6020 writes (billing body = certifying body) and one department (screen 6012).
         Add("T_団体", "団体名", "テスト市", "請求団体コード", "123456", "調書証明団体コード", "123456", "パスワード", "      ",
             "請求団体名称", "テスト市消防団", "請求郵便番号", "100-0001", "請求所在地1", "東京都千代田区", "電話番号", "03-0000-0000",
             "直接支給フラグ", False, "更新年月日", Today)
         Add("T_所属コード", "消防団コード", 1, "所属コード", "010101", "所属名", "第一分団")
-        SetGlobal("gstr消防団DB名称", DbName)
-        SetGlobal("gstrファイル名", DbName)
-        SetGlobal("gstr消防団名", "テスト消防団")
-        SetGlobal("gstr消防団コード", "1")
-        _timer.Start()
+        gstrファイル名 = DbName
+        gstr消防団名 = "テスト消防団"
+        gstr消防団コード = "1"
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        _timer.Stop()
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            f.Dispose()
-        Next
-        For Each g In {"gstr消防団DB名称", "gstrファイル名", "gstr消防団名", "gstr消防団コード"}
-            SetGlobal(g, Nothing)
-        Next
+        _boxes.Dispose()
+        CloseAll()
     End Sub
 
     ' ---- helpers ----
-
-    Private Shared Sub SetGlobal(name As String, value As Object)
-        Prog.GetType("請求システム.bas共通変数").GetField(name).SetValue(Nothing, value)
-    End Sub
-
-    ''' <summary>Answers every message box with Yes and records its text.</summary>
-    Private Sub _timer_Tick(sender As Object, e As EventArgs) Handles _timer.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If f.GetType().Name.Contains("MessageBox") AndAlso f.Visible Then
-                Dim fi = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-                _boxes.Add(If(fi IsNot Nothing, CStr(fi.GetValue(f)), f.Text))
-                f.DialogResult = DialogResult.Yes
-                Return
-            End If
-        Next
-    End Sub
-
-    ''' <summary>Opens a form as frm1000 does: its default instance (My.Forms), shown.</summary>
-    Private Shared Function Open(name As String) As Object
-        Dim myForms = Prog.GetType("請求システム.My.MyProject").GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim f = DirectCast(myForms.GetType().GetProperty(name).GetValue(myForms), Form)
-        f.Show()
-        Application.DoEvents()
-        Return f
-    End Function
 
     ''' <summary>Clicks a grid row: it becomes the current and the selected row.</summary>
     Private Shared Sub PickRow(grid As DataGridView, i As Integer)
@@ -74,45 +39,8 @@ Public Class ClaimsTests
     ''' <summary>The report previews open now: each viewer's title and its pages' text.</summary>
     Private Shared Function Previews() As List(Of KeyValuePair(Of String, String))
         Return Application.OpenForms.OfType(Of Report.frmViewer)().Select(Function(v) New KeyValuePair(Of String, String)(
-            v.Text, String.Join(vbLf, DirectCast(v.Controls("Viewer1"), GrapeCity.ActiveReports.Viewer.Win.Viewer).Document.Pages.Select(Function(p) p.ToString())))).ToList()
+            v.Text, String.Join(vbLf, PageTexts(v)))).ToList()
     End Function
-
-    Private Shared Function Query(sql As String) As DataTable
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Return db.Query(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Function
-
-    ''' <summary>Adds one row through MdbAccess.SetTable (values go in as parameters).</summary>
-    Private Shared Sub Add(table As String, ParamArray pairs() As Object)
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            Dim t = db.Query("SELECT * FROM " & table & " WHERE 1 = 0")
-            Dim r = t.NewRow()
-            For i = 0 To pairs.Length - 1 Step 2
-                r(CStr(pairs(i))) = pairs(i + 1)
-            Next
-            t.Rows.Add(r)
-            db.SetTable(t, table, 1, "")
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
-
-    Private Shared Sub Exec(sql As String)
-        Dim db As New 請求システム.MdbAccess
-        db.ConnectCurrentDB(DbName)
-        Try
-            db.Execute(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
 
     ''' <summary>Reward amounts (千円) for 算定年度 2015: rank 3 and rank 7 by band floor.</summary>
     Private Shared Sub AddRewards(Optional rank3band15 As Integer = 400)
@@ -141,7 +69,7 @@ Public Class ClaimsTests
 
     ''' <summary>Marks the current claim as written to the claim file, as 4020 does (識別コード, 証明年月日).</summary>
     Private Shared Sub StampClaimFile()
-        Dim db As New 請求システム.MdbAccess
+        Dim db As New MdbAccess
         db.ConnectCurrentDB(DbName)
         Try
             Dim head = db.Query("SELECT * FROM T_請求書")
@@ -152,10 +80,6 @@ Public Class ClaimsTests
             db.DisConnect()
         End Try
     End Sub
-
-    Private Shared Function Scalar(sql As String) As Object
-        Return Query(sql).Rows(0)(0)
-    End Function
 
     ' ---- jobs ----
 
