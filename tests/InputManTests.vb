@@ -50,12 +50,9 @@ Public Class InputManTests
     Public Sub RetirementDateRange_TypedAsEraText_IsCheckedBeforeTheSearch()
         ' Screen 3.1 (名簿在職) searching a brigade file (a copy of the template) by retirement date, the range typed
         ' in era text across the Heisei/Reiwa change.
-        Dim db As New 請求システム.MdbAccess
-        File.Copy(Path.Combine(db.DBPath, "default", "default.accdb"), Path.Combine(db.DBPath, "inputman_test.accdb"), True)
-        Dim globals = Prog.GetType("請求システム.bas共通変数")
-        globals.GetField("gstr消防団DB名称").SetValue(Nothing, "inputman_test.accdb")
-        globals.GetField("gstr消防団コード").SetValue(Nothing, "1")
-        Dim f As Object = Activator.CreateInstance(Prog.GetType("請求システム.frm3011名簿在職"))
+        NewBrigadeFile("inputman_test.accdb")
+        請求システム.gstr消防団コード = "1"
+        Dim f As Object = New 請求システム.frm3011名簿在職()
         Dim search = Sub() f.GetType().GetMethod("cmd_検索_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {Nothing, EventArgs.Empty})
         Try
             f._chk_検索_5.CheckState = CheckState.Checked
@@ -71,9 +68,8 @@ Public Class InputManTests
             Assert.Equal("検索件数 0件です。", f.lbl_メッセージ.Text)
         Finally
             f.Dispose()
-            globals.GetField("gstr消防団DB名称").SetValue(Nothing, "")
-            globals.GetField("gstr消防団コード").SetValue(Nothing, "")
-            File.Delete(Path.Combine(db.DBPath, "inputman_test.accdb"))
+            請求システム.gstr消防団DB名称 = "" : 請求システム.gstr消防団コード = ""
+            File.Delete(Path.Combine(New 請求システム.MdbAccess().DBPath, "inputman_test.accdb"))
         End Try
     End Sub
 
