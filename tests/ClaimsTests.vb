@@ -42,6 +42,16 @@ Public Class ClaimsTests
             v.Text, String.Join(vbLf, PageTexts(v)))).ToList()
     End Function
 
+    Private Shared Sub Exec(sql As String)
+        Dim db As New MdbAccess
+        db.ConnectCurrentDB(DbName)
+        Try
+            db.Execute(sql)
+        Finally
+            db.DisConnect()
+        End Try
+    End Sub
+
     ''' <summary>Reward amounts (千円) for 算定年度 2015: rank 3 and rank 7 by band floor.</summary>
     Private Shared Sub AddRewards(Optional rank3band15 As Integer = 400)
         For Each b In {({3, 5, 200}), ({3, 10, 300}), ({3, 15, rank3band15}), ({3, 20, 500}),

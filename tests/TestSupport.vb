@@ -64,16 +64,6 @@ Friend Module TestSupport
         Return Query(sql).Rows(0)(0)
     End Function
 
-    Sub Exec(sql As String)
-        Dim db As New MdbAccess
-        db.ConnectCurrentDB(gstr消防団DB名称)
-        Try
-            db.Execute(sql)
-        Finally
-            db.DisConnect()
-        End Try
-    End Sub
-
     ''' <summary>Adds one row to the current brigade file through MdbAccess.SetTable (values go in as parameters).</summary>
     Sub Add(table As String, ParamArray pairs() As Object)
         Dim db As New MdbAccess
