@@ -179,6 +179,11 @@ Public Class DatabaseTests
         Dim target = Path.Combine(_aside, "複写.accdb")
         _made.Add(target)
         Dim f = Open("frm7010退避復元")
+        ' The file dialog answers with "/": a copy in the exe's own folder is refused.
+        Dim guard = f.GetType().GetMethod("CheckFilePath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.False(guard.Invoke(f, {Path.GetDirectoryName(GetType(MdbAccess).Assembly.Location) & "/複写.accdb"}))
+        Assert.Equal("実行ディレクトリへの保存は出来ません。別ディレクトリを指定して下さい。", Msg(f))
+        Assert.True(guard.Invoke(f, {target}))
         Ctl(f, "GcCopyPath").Text = target
         Ctl(f, "cmd_処理開始").Enabled = True
         Ctl(f, "imtxt_パスワード").Text = "Kp3x9q"

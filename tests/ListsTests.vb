@@ -254,13 +254,15 @@ Public Class ListsTests
     <Fact>
     Public Sub Job22_WithholdingSlip_Type7()
         ClaimForB()
+        ' The claim file (4.2) has written the claim's own payment row.
+        Add("T_支給情報", "内部番号", B, "自勤務年月日", #4/1/1990#, "明細番号", 1, "請求書番号", 1, "請求金額", 869, "差額請求フラグ", False)
         Reprint("frm3018源泉徴収票", "pfgrd_源泉徴収票")
         Dim page = Pages().Single()
         ' Two identical slips on the page: 支払金額 = 請求額 869 (千円) × 1000; 控除 = 800 + 70 × (30 − 20) 万円.
         Assert.Equal(2, page.Split({vbCrLf}, StringSplitOptions.None).Count(Function(l) l = "869000"))
         Assert.Contains(vbCrLf & "1500" & vbCrLf, page)
         Assert.Contains("鈴木　花子", page)
-        Assert.Contains("平成2年4月1日", page)   ' 就職年月日: the first period, as nothing was paid before
+        Assert.Contains("平成2年4月1日", page)   ' 就職年月日: the start date the claim kept
         Assert.Empty(_boxes)
     End Sub
 
@@ -333,13 +335,20 @@ Public Class ListsTests
         Dim years = Csv("_在職年数別消防団員数")
         Assert.Equal("""第一分団"",2,0,0,0,0,2,0,0", years(4))
         Assert.Equal("""合計"",2,0,0,0,0,2,0,0", years(6))
-        Assert.StartsWith("""第一分団"",2,0,0,0,0,2,2,0,0,0,0", Csv("_所属部門別職業調")(4))
+        Dim jobs = Csv("_所属部門別職業調")
+        Assert.Equal("""第一分団"",2,0,0,0,0,2,2,0,0,0,0", jobs(4))   ' 12 fields under 12 headings
+        Assert.Equal("""合計"",2,0,0,0,0,2,2,0,0,0,0", jobs(6))
         Dim joined = Csv("_新任状況")
         Assert.Equal("""団員"",1,0,0,1,0,0,0,0,0,0", joined(4))
         Assert.Equal("""合計"",1,0,0,1,0,0,0,0,0,0", joined(11))
         Dim retired = Csv("_退職状況")
         Assert.Equal("""分団長"",1,0,0,0,0,0,0,1", retired(6))
         Assert.Equal("0,1,0,0,0,0,0,0,0", retired(14))
+        ' The reasons the screens offer (T_退職事由コード) are named as the columns their codes 1-7 are counted in.
+        Dim causes = retired(13).Split(","c).Where(Function(h) Not h.Contains("合計")).ToList()
+        Dim names = Query("SELECT 退職事由コード, 退職事由名 FROM T_退職事由コード").Rows.Cast(Of DataRow).ToList()
+        Assert.Equal(7, names.Count)
+        Assert.All(names, Sub(r) Assert.Equal(causes(CInt(r(0)) - 1), """退職事由（" & CStr(r(1)).Replace("(", "").Replace(")", "") & "）"""))
         Dim ages = Csv("_年齢別")
         Assert.Equal("""45歳"",1,0,0,0,0,0,0,1,0,45", ages(32))
         Assert.Equal("""49歳"",1,0,0,0,0,0,1,0,0,49", ages(36))

@@ -446,7 +446,7 @@ Public Class SettingsTests
         所属.cmd_コードメニュー.PerformClick()
         Dim 除算 = メニューから開く(Of frm6016除算理由CD)(5)
         行選択(除算.pfgrd_除算理由, "コード", "04") : 除算.cmd_選択.PerformClick() : 除算.cmd_削除.PerformClick()
-        Assert.StartsWith(使用中, 除算.lbl_メッセージ.Text)
+        Assert.Equal(使用中 & "除算情報を確認して下さい。", 除算.lbl_メッセージ.Text)
 
         Assert.Equal(1, Query("SELECT * FROM T_階級コード WHERE 階級コード = 8").Rows.Count)
         Assert.Equal(1, Query("SELECT * FROM T_表彰コード WHERE 表彰コード = 3").Rows.Count)

@@ -28,10 +28,11 @@ Friend Class frm7010退避復元
                 If Dao消防団.ConnectCurrentDB(gstr消防団DB名称) = False Then
                     Call gs_システムエラー処理(lbl_処理名.Text, "CheckFilePath", True, "")
                 End If
-                ' Keeps the folder part with its trailing backslash, so "D:\bk\db.accdb" gives
-                ' "D:\bk\". Only that exact folder is blocked, not its subfolders.
-                ExtensionName = strFilePath.Substring(0, strFilePath.LastIndexOf("\") + 1)
-                If String.Compare(ExtensionName, Dao消防団.DBPath, True) = 0 Then
+                ' Keeps the folder part with its trailing separator, so "D:\bk\db.accdb" gives
+                ' "D:\bk\". Both sides are compared with "/" read as "\". Only that exact folder is
+                ' blocked, not its subfolders.
+                ExtensionName = strFilePath.Substring(0, strFilePath.LastIndexOfAny({"\"c, "/"c}) + 1)
+                If String.Compare(ExtensionName.Replace("/", "\"), Dao消防団.DBPath.Replace("/", "\"), True) = 0 Then
                     Call gs_変更灰色(Me)
                     lbl_メッセージ.Text = "実行ディレクトリへの保存は出来ません。別ディレクトリを指定して下さい。"
                     Exit Function

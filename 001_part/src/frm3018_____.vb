@@ -395,6 +395,7 @@ Friend Class frm3018源泉徴収票
         sql = sql & ", T_個人別調書団員.退職年度"
         sql = sql & ", T_個人別調書団員.請求基礎勤務年数"
         sql = sql & ", T_個人別調書団員.請求基礎勤務月数"
+        sql = sql & ", T_個人別調書団員.申告書自勤務期間"
         sql = sql & " FROM"
         sql = sql & "  T_団員"
         sql = sql & ", T_所属コード"
@@ -569,10 +570,9 @@ Friend Class frm3018源泉徴収票
 
             .Item("退職所得控除額") = lng所得控除額
             .Item("勤続年数") = lng勤続年数
-            ' The earliest work record after the latest paid retirement is printed as the hire
-            ' date. With no such record, Rows(0) throws and the outer handler in the print routine
-            ' stops the whole print.
-            .Item("就職年月日") = JpnFormat(dt勤務.Rows(0).Item("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+            ' The hire date is the start date the claim (screen 4.1) kept with the member's sheet,
+            ' so the slip stays the same after the claim's payment rows are written.
+            .Item("就職年月日") = JpnFormat(dt団員.Rows(0).Item("申告書自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
             .Item("退職年月日") = JpnFormat(dt団員.Rows(0).Item("退職年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
             .Item("支払者") = dt団体.Rows(0).Item("請求団体名称")

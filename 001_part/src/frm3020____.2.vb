@@ -505,7 +505,7 @@ Partial Friend Class frm3020統計印刷
 
                     For iRec = 0 To intkinmusha.Length - 1
                         csvLine = csvLine & CStr(intkinmusha(iRec))
-                        If iRec <> intkinmusha.Length Then csvLine = csvLine & mstrDelimit
+                        If iRec <> intkinmusha.Length - 1 Then csvLine = csvLine & mstrDelimit
                     Next
 
                     PrintLine(iFile, csvLine)
@@ -532,7 +532,7 @@ Partial Friend Class frm3020統計印刷
                 '勤務形態別合計員数計
                 For iRec = 0 To intTotalkinmusha.Length - 1
                     csvLine = csvLine & CStr(intTotalkinmusha(iRec))
-                    If iRec <> intTotalkinmusha.Length Then csvLine = csvLine & mstrDelimit
+                    If iRec <> intTotalkinmusha.Length - 1 Then csvLine = csvLine & mstrDelimit
                 Next
                 PrintLine(iFile, csvLine)
 

@@ -68,7 +68,7 @@ Friend Class frm6016除算理由CD
                 ' count(*) always returns one row, so Rows(0) exists even when nothing matches.
                 If tbl.Rows(0)("件数") <> 0 Then
                     Call gs_変更赤色(Me)
-                    lbl_メッセージ.Text = "選択コードは現在使用中の為、削除できません。階級情報を確認して下さい。"
+                    lbl_メッセージ.Text = "選択コードは現在使用中の為、削除できません。除算情報を確認して下さい。"
                     Exit Sub
                 End If
 
