@@ -36,6 +36,19 @@ Public Class ClaimsTests
         grid.Rows(i).Selected = True
     End Sub
 
+    ''' <summary>Screen 4040 as the clerk uses it: the member found by number and chosen, dated 2016/9/1, 請求書 pressed.</summary>
+    Private Shared Function DifferenceClaim(no As String) As Object
+        Dim f = Open("frm4040請求差額")
+        f._imtxt_団員番号_0.Text = no
+        f.cmd_検索.PerformClick()
+        PickRow(f.pfgrd_差額, 0)
+        f.cmd_選択.PerformClick()
+        f.imdte_請求年月日.Value = #9/1/2016#
+        f.imdte_証明年月日.Value = #9/1/2016#
+        f.cmd_請求書.PerformClick()
+        Return f
+    End Function
+
     ''' <summary>The report previews open now: each viewer's title and its pages' text.</summary>
     Private Shared Function Previews() As List(Of KeyValuePair(Of String, String))
         Return Application.OpenForms.OfType(Of Report.frmViewer)().Select(Function(v) New KeyValuePair(Of String, String)(
@@ -266,14 +279,7 @@ Public Class ClaimsTests
         StampClaimFile()
         Add("T_支給情報", "内部番号", id, "自勤務年月日", #3/16/2008#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 150, "支給金額", 150, "退職報償金支給年月日", #8/1/2009#, "差額請求フラグ", False)
-        Dim f = Open("frm4040請求差額")
-        f._imtxt_団員番号_0.Text = "401"
-        f.cmd_検索.PerformClick()
-        PickRow(f.pfgrd_差額, 0)
-        f.cmd_選択.PerformClick()
-        f.imdte_請求年月日.Value = #9/1/2016#
-        f.imdte_証明年月日.Value = #9/1/2016#
-        f.cmd_請求書.PerformClick()
+        Dim f = DifferenceClaim("401")
         Assert.Equal(20D, f.imNum_差額.Value)
         Assert.Equal({1, 1, 0}, slots()(0).ItemArray.Take(3).Select(Function(v) CInt(v)).ToArray())
         Assert.Equal({2, 1, 0}, {CInt(slots()(1)(0)), CInt(slots()(1)(3)), CInt(slots()(1)(4))})
@@ -326,14 +332,7 @@ Public Class ClaimsTests
         Dim a = AddMember(101, "分団長一郎", 3, #4/1/2000#, #5/31/2015#, 15, 2, target:=False)
         Add("T_支給情報", "内部番号", a, "自勤務年月日", #4/1/2000#, "明細番号", 1, "請求書番号", 1,
             "請求金額", 400, "支給金額", 400, "退職報償金支給年月日", #8/1/2015#, "差額請求フラグ", False)
-        Dim f = Open("frm4040請求差額")
-        f._imtxt_団員番号_0.Text = "101"
-        f.cmd_検索.PerformClick()
-        PickRow(f.pfgrd_差額, 0)
-        f.cmd_選択.PerformClick()
-        f.imdte_請求年月日.Value = #9/1/2016#
-        f.imdte_証明年月日.Value = #9/1/2016#
-        f.cmd_請求書.PerformClick()
+        Dim f = DifferenceClaim("101")
         Assert.Equal("該当する退職報償金コードは存在しません。登録して下さい。", f.lbl_メッセージ.Text)
         Assert.Equal(0, CInt(Scalar("SELECT count(*) FROM T_請求書")))
     End Sub

@@ -162,14 +162,8 @@ Public Class DatabaseTests
         Click(f, "cmd_登録")
         Assert.Equal("登録しました。", Msg(f))
         ' The login's own query: the new one (in any case) is found, the old one no longer.
-        Dim db As New MdbAccess
-        db.ConnectCurrentDB("password\password.accdb")
-        Try
-            Assert.Equal(1, db.RowCount("select パスワード from t_パスワード where パスワード = 'ABC789'"))
-            Assert.Equal(0, db.RowCount("select パスワード from t_パスワード where パスワード = '123456'"))
-        Finally
-            db.DisConnect()
-        End Try
+        Assert.Equal(1, Query("select パスワード from t_パスワード where パスワード = 'ABC789'", "password\password.accdb").Rows.Count)
+        Assert.Equal(0, Query("select パスワード from t_パスワード where パスワード = '123456'", "password\password.accdb").Rows.Count)
     End Sub
 
     <Fact>
