@@ -75,6 +75,8 @@ Public NotInheritable Class MdbAccess
             _cn.ConnectionString = String.Format(StrConnectString, strMdbName, StrPassword)
             _cn.Open()
         Catch ex As Exception
+            If _cn IsNot Nothing Then _cn.Dispose()
+            _cn = Nothing
             Throw (ex)
         End Try
 
