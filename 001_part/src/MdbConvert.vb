@@ -154,6 +154,7 @@ Public Class MdbConvert
 
                 If dtTableList Is Nothing Then
                     ' 旧データ取得不可
+                    blnRet = False
                     Return 3
                 End If
 
@@ -275,6 +276,9 @@ Public Class MdbConvert
                 End If
 
             Catch ex As Exception
+                If intTableCount > 0 Then
+                    blnRet = False
+                End If
                 Throw ex
             Finally
                 ' db切断
