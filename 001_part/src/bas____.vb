@@ -596,7 +596,7 @@ Module bas共通処理
                                             L_INT_明細カウント = lngcnt
                                             Do Until lngcnt = dt選択.Rows.Count
                                                 If dt選択.Rows(lngcnt)("区分フラグ") = True Then
-                                                    If VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_D) = "1" Then
+                                                    If VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_D) = "01" Then
                                                         Exit Do
                                                     ElseIf VB6Format(L_DTE_至, FORMAT_YM2) = VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_YM2) Then
                                                         L_INT_月数 = L_INT_月数 - 1
@@ -881,7 +881,7 @@ Module bas共通処理
                                             L_INT_明細カウント = lngcnt
                                             Do Until dt選択.Rows.Count = lngcnt
                                                 If dt選択.Rows(lngcnt)("区分フラグ") = True Then
-                                                    If VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_D) = "1" Then
+                                                    If VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_D) = "01" Then
                                                         Exit Do
                                                     ElseIf VB6Format(L_DTE_至, FORMAT_YM2) = VB6Format(dt選択.Rows(lngcnt)("自"), FORMAT_YM2) Then
                                                         L_INT_月数 = L_INT_月数 - 1
@@ -1079,7 +1079,7 @@ Module bas共通処理
         drow累計 = Nothing
 
         Try
-            dt累計 = ds.Tables("T_累計")
+            dt累計 = ds.Tables("T_累計").Copy()
             dt選択 = ds.Tables("T_階級算出")
             Try
                 '累計算出用テーブル作成
@@ -1267,7 +1267,7 @@ Module bas共通処理
         Const PROCEDURE_NAME As String = "検索カナ氏名"
 
         Try
-            L_INT_文字長 = Len(Trim(cstr_カナ氏名))
+            L_INT_文字長 = Len(cstr_カナ氏名)
             L_INT_カウント = 1
             gstr検索カナ氏名 = ""
 
