@@ -215,9 +215,10 @@ Friend Class clsCryptFile
             Info = New IO.FileInfo(strFilePath)
 
             If (Attr And IO.FileAttributes.ReadOnly) = IO.FileAttributes.ReadOnly Then
-                Return True
-            ElseIf (Info.Attributes And IO.FileAttributes.Hidden) = IO.FileAttributes.Hidden Then
-                Exit Function
+                mblnReadOnly = True
+            End If
+            If (Info.Attributes And IO.FileAttributes.Hidden) = IO.FileAttributes.Hidden Then
+                mblnHidden = True
             End If
 
         Catch ex As Exception
@@ -291,7 +292,7 @@ Friend Class clsCryptFile
             If Not File.Exists(strFileIn) Then
                 Exit Function
             End If
-            StrmIn = New FileStream(strFileIn, FileMode.Open)
+            StrmIn = New FileStream(strFileIn, FileMode.Open, FileAccess.Read)
 
             '
             ' 暗号ファイルの作成
@@ -616,7 +617,7 @@ Friend Class clsCryptFile
             CryptDestroyKey(hKey)
             CryptDestroyHash(hHash)
             CryptReleaseContext(hProv, 0)
-            SetFileAttributes(strFileIn)
+            If File.Exists(strFileIn) Then SetFileAttributes(strFileIn)
             RaiseEvent Crypted()
 
         End Try
