@@ -71,8 +71,10 @@ Friend Class clsGrid
                 e.Handled = True
             ElseIf e.KeyCode = Keys.Space Then
                 ' Space toggles the current row's mark and restyles it at once.
-                subSelectRowsState(Me.CurrentCell.RowIndex)
-                subSelectRowsView(Me.CurrentCell.RowIndex)
+                If Me.CurrentCell IsNot Nothing Then
+                    subSelectRowsState(Me.CurrentCell.RowIndex)
+                    subSelectRowsView(Me.CurrentCell.RowIndex)
+                End If
                 e.Handled = False
             Else
                 e.Handled = False
@@ -107,6 +109,7 @@ Friend Class clsGrid
                     e.Graphics.DrawRectangle(sp, X, Y, W, H)
                 End If
             End If
+            sp.Dispose()
 
         End Sub
 
@@ -115,7 +118,7 @@ Friend Class clsGrid
 
         Protected Sub CurrentCellChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.CurrentCellChanged
 
-            If Me.MultiSelect = False Then
+            If Me.MultiSelect = False AndAlso Me.Rows.Count > 0 Then
                 If Me.SelectedRows.Count = 0 Then
                     Dim rws As System.Windows.Forms.DataGridViewRowCollection = Me.Rows
 
@@ -238,6 +241,7 @@ Friend Class clsGrid
 
         Public Sub subClearItems()
             Me.Rows.Clear()
+            Me.maltRowsState.Clear()
         End Sub
 
 
