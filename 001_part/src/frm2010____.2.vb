@@ -238,7 +238,7 @@ Partial Friend Class frm2010個人情報
                     End If
 
                     imtxt_カナ.Text = objRow("カナ氏名").ToString
-                    imdte_生年月日.Value = If(objRow("生年月日") Is Nothing, はdb仮値2, CType(objRow("生年月日"), Nullable(Of DateTime)))
+                    imdte_生年月日.Value = If(IsDBNullEx(objRow("生年月日")), はdb仮値2, CType(objRow("生年月日"), Nullable(Of DateTime)))
                     ' DateDiff with DateInterval.Year counts year boundaries crossed, not whole
                     ' years lived, so one is taken off while this year's birthday is still ahead.
                     ' Both sides are zero-padded MMdd strings, so comparing them as text orders
