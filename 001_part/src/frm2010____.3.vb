@@ -126,11 +126,11 @@ Partial Friend Class frm2010個人情報
                 Dt団員 = db.Query(strSQL)
 
                 '勤務情報取得
-                strSQL = "SELECT DISTINCT T_勤務情報.*,T_階級コード.階級名,T_退職事由コード.退職事由名,T_続柄コード.続柄名 "
+                strSQL = "SELECT DISTINCT T_勤務情報.*,T_階級コード.階級名,T_退職事由コード.退職事由名,T_続柄コード.続柄名,T_続柄コード2.続柄名 AS 続柄名2 "
                 ' The LEFT JOINs keep periods that have no retirement reason or relation code,
                 ' with those names as DBNull; the retirement scans below rely on this to skip
                 ' them. The INNER JOIN drops any period whose rank code is not in T_階級コード.
-                strSQL = strSQL & "FROM ((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) LEFT JOIN T_続柄コード ON T_勤務情報.続柄コード1 = T_続柄コード.続柄コード) INNER JOIN T_階級コード ON T_勤務情報.階級コード = T_階級コード.階級コード "
+                strSQL = strSQL & "FROM (((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) LEFT JOIN T_続柄コード ON T_勤務情報.続柄コード1 = T_続柄コード.続柄コード) LEFT JOIN T_続柄コード AS T_続柄コード2 ON T_勤務情報.続柄コード2 = T_続柄コード2.続柄コード) INNER JOIN T_階級コード ON T_勤務情報.階級コード = T_階級コード.階級コード "
                 strSQL = strSQL & "WHERE T_勤務情報.内部番号 = " & gstr内部番号 & " "
                 ' Ascending by start date, so the last row is always the latest period.
                 strSQL = strSQL & "ORDER BY T_勤務情報.自勤務期間 "
@@ -168,7 +168,7 @@ Partial Friend Class frm2010個人情報
                     strName1 = (Dt勤務1.Rows(Dt勤務1.Rows.Count - 1).Item("氏名1")).ToString
                 End If
                 If Not bas共通処理.IsDBNullEx(Dt勤務1.Rows(Dt勤務1.Rows.Count - 1).Item("氏名2")) Then
-                    strzoku2 = (Dt勤務1.Rows(Dt勤務1.Rows.Count - 1).Item("続柄名")).ToString
+                    strzoku2 = (Dt勤務1.Rows(Dt勤務1.Rows.Count - 1).Item("続柄名2")).ToString
                     strName2 = (Dt勤務1.Rows(Dt勤務1.Rows.Count - 1).Item("氏名2")).ToString
                 End If
 
@@ -212,7 +212,7 @@ Partial Friend Class frm2010個人情報
                 ' The latest period flagged for re-entry supplies the second join date. If no
                 ' period is flagged, 入団年月日2 stays DBNull.
                 For i = Dt勤務1.Rows.Count - 1 To 0 Step -1
-                    If Dt勤務1.Rows(i).Item("再入団フラグ") = True Then
+                    If Not bas共通処理.IsDBNullEx(Dt勤務1.Rows(i).Item("再入団フラグ")) AndAlso CBool(Dt勤務1.Rows(i).Item("再入団フラグ")) Then
                         strReturndate = JpnFormat(Dt勤務1.Rows(i).Item("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                         Exit For
                     End If
