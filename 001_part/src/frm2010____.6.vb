@@ -1127,7 +1127,7 @@ Partial Friend Class frm2010個人情報
         ' and the system menu's Close are all caught here. The message is swallowed rather than
         ' passed to the base class, so the form stays open. Calls to Me.Close() from code do not
         ' go through this message and still close the form.
-        If m.Msg = 274 And m.WParam.ToInt32 = 61536 Then
+        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And &HFFF0) = 61536 Then
             'Xボタンを押された時の処理
             Call gs_変更灰色(Me)
             ' The explanation is written to the message label instead of a dialog box, so nothing
