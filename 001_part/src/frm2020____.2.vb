@@ -448,8 +448,16 @@ Partial Class frm2020階級情報
                 End If
 
                 ' Shown as six digits with leading zeros, e.g. 123 becomes 000123.
-                Me.imtxt_団員番号.Text = VB6Format(CInt(StuffChangingLine(データセット1.Rows(0).Item("団員番号"))), "000000")
-                Me.imtxt_氏名.Text = CStr(データセット1.Rows(0).Item("氏名"))
+                If IsDBNullEx(データセット1.Rows(0).Item("団員番号")) Then
+                    Me.imtxt_団員番号.Text = ""
+                Else
+                    Me.imtxt_団員番号.Text = VB6Format(CInt(StuffChangingLine(データセット1.Rows(0).Item("団員番号"))), "000000")
+                End If
+                If IsDBNullEx(データセット1.Rows(0).Item("氏名")) Then
+                    Me.imtxt_氏名.Text = ""
+                Else
+                    Me.imtxt_氏名.Text = CStr(データセット1.Rows(0).Item("氏名"))
+                End If
                 If データセット1 IsNot Nothing Then データセット1.Dispose()
                 データセット1 = Nothing
 
