@@ -240,6 +240,9 @@ Partial Friend Class frm2020階級情報
                         Else
                             str識別コード = "select 階級名 FROM T_階級コード WHERE 階級コード = " & gint退職階級
                             objDataTable = db.Query(str識別コード)
+                            If objDataTable.Rows.Count = 0 Then
+                                objDataTable.Rows.Add()
+                            End If
                             ' The rank is shown as "code:name", for example "3:" followed by that
                             ' code's 階級名. Later the code is read back from the first character of
                             ' this text.
