@@ -57,6 +57,7 @@ Partial Friend Class frm2020階級情報
                     fbln銀杯変更 = False
                 Catch ex As Exception
                     Call db.RollBack()
+                    Throw
                 End Try
             End If
 
@@ -311,7 +312,7 @@ Partial Friend Class frm2020階級情報
 		' This blocks the close system command from the title-bar button, Alt+F4 and the system
 		' menu. The form can then close only through its own buttons. All other messages go to the
 		' base handler.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32() = SC_CLOSE) Then
+		If m.Msg = WM_SYSCOMMAND AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 			
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
