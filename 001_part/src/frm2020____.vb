@@ -33,7 +33,9 @@ Partial Class frm2020階級情報
                 ' combo items. A missing key gives Nothing.
                 fstr銀杯年月日 = hash銀杯年月日.Item(cbo_銀杯年月日.SelectedIndex)
             End If
-            fint銀杯支給区分 = hash銀杯支給区分.Item(cbo_銀杯支給区分.SelectedIndex)
+            If cbo_銀杯支給区分.SelectedIndex <> -1 Then
+                fint銀杯支給区分 = hash銀杯支給区分.Item(cbo_銀杯支給区分.SelectedIndex)
+            End If
         Catch ex As Exception
             Throw ex
         End Try
