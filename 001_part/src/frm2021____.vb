@@ -1064,8 +1064,8 @@ Friend Class frm2021勤務情報
         ' WM_SYSCOMMAND with SC_CLOSE, from the title-bar close button or Alt+F4, is swallowed.
         ' The form closes only through its buttons, so the unsaved-changes prompt in cmd_戻る_Click
         ' cannot be bypassed.
-        If (m.Msg = WM_SYSCOMMAND And _
-            m.WParam.ToInt32() = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso _
+            (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 
             gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
