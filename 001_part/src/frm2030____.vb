@@ -736,7 +736,7 @@ Friend Class frm2030表彰情報
                 '団員の表彰検索処理
                 fstrSQL = "SELECT T_表彰情報.表彰コード, T_表彰コード.表彰名,T_表彰情報.授与年月日 "
                 fstrSQL &= "FROM T_表彰情報 INNER JOIN T_表彰コード ON T_表彰情報.表彰コード = T_表彰コード.表彰コード "
-                fstrSQL &= "WHERE T_表彰情報.内部番号 = " & gstr内部番号
+                fstrSQL &= "WHERE T_表彰情報.内部番号 = " & gstr内部番号 & " "
                 fstrSQL &= "AND T_表彰コード.消防団コード = " & gstr消防団コード & " "
                 fstrSQL &= "ORDER BY T_表彰情報.授与年月日, T_表彰情報.表彰コード"
 
@@ -942,7 +942,7 @@ Friend Class frm2030表彰情報
         ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE. Swallowing this message disables the
         ' title-bar close box and Alt+F4, so the form can only be left through the navigation
         ' buttons, which all ask about unsaved edits first.
-        If m.Msg = &H112 And (m.WParam.ToInt32 = &HF060) Then
+        If m.Msg = &H112 AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
 
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
