@@ -406,9 +406,9 @@ Friend Class frm3011名簿在職
                         System.Windows.Forms.Cursor.Current = System.Windows.Forms.Cursors.WaitCursor
 
 
-                        ' The inner joins with the job, employment-type and unit code tables drop
-                        ' a member whose code has no match. rs団員 then has no rows and Rows(0)
-                        ' below throws. The internal number comes from the hidden grid column and
+                        ' The outer joins with the job, employment-type and unit code tables keep
+                        ' a member whose code has no match; the names are then null. The internal
+                        ' number comes from the hidden grid column and
                         ' is inserted into the SQL unquoted.
                         str_SQL = _
                          "SELECT DISTINCT " & _
@@ -440,11 +440,10 @@ Friend Class frm3011名簿在職
                                 "T_団員.メモ10," & _
                                 "T_団員.メモ11," & _
                                 "T_団員.メモ12 " & _
-                       "FROM T_団員,T_職業コード,T_就業形態コード,T_所属コード " & _
-                       "WHERE T_団員.職業コード = T_職業コード.職業コード " & _
-                       "AND T_団員.就業形態コード = T_就業形態コード.就業形態コード " & _
-                       "AND T_団員.所属コード = T_所属コード.所属コード " & _
-                       "AND T_団員.内部番号 = " & pfgrd_個人別名簿.Item("内部番号", int消防団員).Value
+                       "FROM ((T_団員 LEFT JOIN T_職業コード ON T_団員.職業コード = T_職業コード.職業コード) " & _
+                       "LEFT JOIN T_就業形態コード ON T_団員.就業形態コード = T_就業形態コード.就業形態コード) " & _
+                       "LEFT JOIN T_所属コード ON T_団員.所属コード = T_所属コード.所属コード " & _
+                       "WHERE T_団員.内部番号 = " & pfgrd_個人別名簿.Item("内部番号", int消防団員).Value
 
                         rs団員 = MdbAcc.Query(str_SQL)
 
@@ -452,8 +451,8 @@ Friend Class frm3011名簿在職
                         ' The inner join on T_階級コード drops periods with an unknown rank code; the
                         ' outer joins keep periods that have no retirement reason or relation.
                         str_SQL = _
-                        "SELECT DISTINCT T_勤務情報.*,T_階級コード.階級名,T_退職事由コード.退職事由名,T_続柄コード.続柄名 " & _
-                       "FROM ((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) LEFT JOIN T_続柄コード ON T_勤務情報.続柄コード1 = T_続柄コード.続柄コード) INNER JOIN T_階級コード ON T_勤務情報.階級コード = T_階級コード.階級コード " & _
+                        "SELECT DISTINCT T_勤務情報.*,T_階級コード.階級名,T_退職事由コード.退職事由名,T_続柄コード.続柄名,T_続柄コード2.続柄名 AS 続柄2名 " & _
+                       "FROM (((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) LEFT JOIN T_続柄コード ON T_勤務情報.続柄コード1 = T_続柄コード.続柄コード) LEFT JOIN T_続柄コード AS T_続柄コード2 ON T_勤務情報.続柄コード2 = T_続柄コード2.続柄コード) INNER JOIN T_階級コード ON T_勤務情報.階級コード = T_階級コード.階級コード " & _
                                    "WHERE T_勤務情報.内部番号 = " & pfgrd_個人別名簿.Item("内部番号", int消防団員).Value & _
                        " ORDER BY T_勤務情報.自勤務期間 "
 
@@ -486,9 +485,8 @@ Friend Class frm3011名簿在職
                         End If
 
                         If IsDBNullEx(rs勤務情報.Rows(int最終行).Item("氏名2")) = False Then
-                            ' 続柄名 comes from the join on 続柄コード1, so the same name fills both
-                            ' relation slots.
-                            str前2続柄名 = rs勤務情報.Rows(int最終行).Item("続柄名")
+                            ' 続柄2名 comes from the join on 続柄コード2.
+                            str前2続柄名 = rs勤務情報.Rows(int最終行).Item("続柄2名").ToString
                             str後2続柄名 = rs勤務情報.Rows(int最終行).Item("氏名2")
                         End If
 
@@ -1875,7 +1873,7 @@ Friend Class frm3011名簿在職
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
         'Windows定数(WM_SYSCOMMAND = &H112, SC_CLOSE = &HF060)
-        If m.Msg = &H112 And m.WParam.ToInt32 = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 
             ' The close box and the system-menu close both arrive as SC_CLOSE and are swallowed
             ' here, so the screen can be left only through the menu buttons. Every other message
