@@ -798,12 +798,14 @@ Partial Friend Class frm3012名簿一連
                             mySqlStr = "SELECT T_団員.消防団コード,T_団員.団員番号,T_団員.カナ氏名,"
                             mySqlStr = mySqlStr & "T_勤務情報.*, "
                             mySqlStr = mySqlStr & "T_退職事由コード.退職事由名,"
-                            mySqlStr = mySqlStr & "T_続柄コード.続柄名 "
+                            mySqlStr = mySqlStr & "T_続柄コード.続柄名, "
+                            mySqlStr = mySqlStr & "T_続柄コード2.続柄名 AS 続柄名2 "
                             mySqlStr = mySqlStr & "FROM T_団員 INNER JOIN "
-                            mySqlStr = mySqlStr & "((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) "
-                            ' Only 続柄コード１ is joined to the relation code table, so 続柄名 is the name
-                            ' for that code.
+                            mySqlStr = mySqlStr & "(((T_勤務情報 LEFT JOIN T_退職事由コード ON T_勤務情報.退職事由コード = T_退職事由コード.退職事由コード) "
+                            ' 続柄コード１ and 続柄コード２ are each joined to the relation code table, so
+                            ' 続柄名 and 続柄名2 are the names for those codes.
                             mySqlStr = mySqlStr & " LEFT JOIN T_続柄コード ON T_勤務情報.続柄コード１ = T_続柄コード.続柄コード) "
+                            mySqlStr = mySqlStr & " LEFT JOIN T_続柄コード AS T_続柄コード2 ON T_勤務情報.続柄コード２ = T_続柄コード2.続柄コード) "
                             mySqlStr = mySqlStr & "ON T_団員.内部番号 = T_勤務情報.内部番号 "
                             mySqlStr = mySqlStr & "WHERE T_団員.内部番号 = " & pfgrd_個人別名簿("内部番号", i).Value
                             mySqlStr = mySqlStr & " ORDER BY T_勤務情報.自勤務期間"
@@ -894,7 +896,7 @@ Partial Friend Class frm3012名簿一連
                                     If IsDBNullEx(.Item("氏名2")) = True Then
                                         strLine(17) = DQ("")
                                     Else
-                                        strLine(17) = DQ(.Item("続柄名").ToString)
+                                        strLine(17) = DQ(.Item("続柄名2").ToString)
                                     End If
 
                                     '氏名2
