@@ -302,7 +302,7 @@ Partial Friend Class frm3012名簿一連
         ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so only the close command from the title
         ' bar button or system menu is swallowed. The form stays open and a message is shown
         ' instead. Every other message must reach MyBase.WndProc, or the window stops working.
-        If m.Msg = &H112S And m.WParam.ToInt32 = &HF060 Then
+        If m.Msg = &H112S AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             'Xボタンのシステムメニューコマンドを無効にする
             Call gs_変更灰色(Me)
             Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"
