@@ -299,6 +299,9 @@ Friend Class frm3015名簿推薦
 					
 					Call gs_変更赤色(Me)
 					lbl_メッセージ.Text = "検索結果件数が多すぎます。範囲指定を狭めてください。"
+					_imdte_退職年度_0.Enabled = True
+					_imdte_退職年度_1.Enabled = True
+					Fra_ソート.Enabled = True
 					objMdb.RollBack()
 					Exit Sub
 					
@@ -1027,7 +1030,7 @@ Friend Class frm3015名簿推薦
 		
 		' This catches both the title-bar close button and Alt+F4, since both send SC_CLOSE. The
 		' form can only be left through the menu buttons.
-		If m.Msg = WM_SYSCOMMAND And (m.WParam.ToInt32 = SC_CLOSE) Then
+		If m.Msg = WM_SYSCOMMAND AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			
 			' 「閉じる」ボタンが押された時
 			Call gs_変更灰色(Me)
