@@ -387,7 +387,9 @@ Friend Class frm3016表彰候補者
 				'データセット作成
 				m_Stream = m_asm.GetManifestResourceStream("請求システム.WorkDataSet.xsd")
 				' This schema resource is passed to gs_階級算出作成 and gs_請求基礎階級取得 for each member.
-				m_DSet.ReadXml(m_Stream, System.Data.XmlReadMode.ReadSchema)
+				Using m_Stream
+					m_DSet.ReadXml(m_Stream, System.Data.XmlReadMode.ReadSchema)
+				End Using
 
 				'トランザクションを開始
 				DB.BeginTransaction()
@@ -1074,8 +1076,8 @@ Friend Class frm3016表彰候補者
 		Const SC_CLOSE As Integer = &HF060
 
 		'閉じるボタンを押したときの処理をキャンセル
-		If m.Msg = WM_SYSCOMMAND And _
-		   m.WParam.ToInt32() = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso _
+		   (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 
 			Call gs_変更灰色(Me)
 			Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"
