@@ -280,6 +280,7 @@ Partial Friend Class frm3020統計印刷
                             ' reads # date literals as month/day/year, hence the M/d/yyyy format.
                             strSQL = "SELECT T_団員.内部番号,T_団員.所属コード FROM   T_団員,T_勤務情報 " & _
                                                 "WHERE  T_団員.内部番号 = T_勤務情報.内部番号 AND " & _
+                                                "T_団員.消防団コード = " & gstr消防団コード & " AND " & _
                                                 "   #" & VB6Format(imdte_在職年基準日.Value, "M/d/yyyy") & "# >= T_勤務情報.自勤務期間 And " & _
                                                 "((T_勤務情報.至勤務期間 > #" & VB6Format(imdte_在職年基準日.Value, "M/d/yyyy") & "#" & _
                                                 " Or (T_勤務情報.至勤務期間 Is Null) OR (T_勤務情報.至勤務期間 = #" & VB6Format(imdte_在職年基準日.Value, "M/d/yyyy") & "#) and T_勤務情報.退職フラグ = False " & _
@@ -465,7 +466,7 @@ Partial Friend Class frm3020統計印刷
                                 Try
                                     ' 印刷データ作成
                                     Dim intNo As Integer = 0
-                                    Dim intS As Integer = 0
+                                    Dim intS As Integer = -1
 
                                     For intNo = 0 To dtAddRpt.Rows.Count - 1
 
@@ -475,13 +476,15 @@ Partial Friend Class frm3020統計印刷
                                         End If
                                     Next intNo
 
-                                    dtAddRpt.Rows(intS)("未満5") = HyousyouTotal(1)
-                                    dtAddRpt.Rows(intS)("以上5") = HyousyouTotal(2)
-                                    dtAddRpt.Rows(intS)("以上10") = HyousyouTotal(3)
-                                    dtAddRpt.Rows(intS)("以上15") = HyousyouTotal(4)
-                                    dtAddRpt.Rows(intS)("以上20") = HyousyouTotal(5)
-                                    dtAddRpt.Rows(intS)("以上25") = HyousyouTotal(6)
-                                    dtAddRpt.Rows(intS)("以上30") = HyousyouTotal(7)
+                                    If intS >= 0 Then
+                                        dtAddRpt.Rows(intS)("未満5") = HyousyouTotal(1)
+                                        dtAddRpt.Rows(intS)("以上5") = HyousyouTotal(2)
+                                        dtAddRpt.Rows(intS)("以上10") = HyousyouTotal(3)
+                                        dtAddRpt.Rows(intS)("以上15") = HyousyouTotal(4)
+                                        dtAddRpt.Rows(intS)("以上20") = HyousyouTotal(5)
+                                        dtAddRpt.Rows(intS)("以上25") = HyousyouTotal(6)
+                                        dtAddRpt.Rows(intS)("以上30") = HyousyouTotal(7)
+                                    End If
 
                                     ' Counts are cleared after each branch is written, so the next
                                     ' branch starts from zero.
