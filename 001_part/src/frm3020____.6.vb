@@ -186,6 +186,8 @@ Partial Friend Class frm3020統計印刷
                     strSQL = strSQL & "FROM   T_団員,T_勤務情報,T_階級コード "
                     strSQL = strSQL & "WHERE  T_団員.内部番号 = T_勤務情報.内部番号 "
                     strSQL = strSQL & "AND    T_階級コード.階級コード = T_勤務情報.階級コード "
+                    strSQL = strSQL & "AND    T_団員.消防団コード = T_階級コード.消防団コード "
+                    strSQL = strSQL & "AND    T_団員.消防団コード = " & gstr消防団コード & " "
 
                     ' The member number is joined to the end date so that IN keeps only one
                     ' service record per member. That is the latest retirement record whose end
@@ -376,8 +378,8 @@ Partial Friend Class frm3020統計印刷
 
                         Try
                             ' Report rows are matched on 基本階級コード. The first matching row receives
-                            ' the counts, and if none matches the pointer stays 0.
-                            int階級コードポインタ = 0
+                            ' the counts, and if none matches the pointer stays -1 and nothing is written.
+                            int階級コードポインタ = -1
                             For j = 0 To tblReport.Rows.Count - 1
                                 If tblReport.Rows(j).Item("階級コード") = int基本階級コード Then
                                     int階級コードポインタ = j
@@ -386,6 +388,7 @@ Partial Friend Class frm3020統計印刷
                             Next
                             ' These assignments replace the row's values rather than adding to
                             ' them.
+                            If int階級コードポインタ <> -1 Then
                             tblReport.Rows(int階級コードポインタ).Item("未満5") = intカウント(1)
                             tblReport.Rows(int階級コードポインタ).Item("以上5") = intカウント(2)
                             tblReport.Rows(int階級コードポインタ).Item("以上10") = intカウント(3)
@@ -401,6 +404,7 @@ Partial Friend Class frm3020統計印刷
                             tblReport.Rows(int階級コードポインタ).Item("死亡公務") = intカウント退職状況(5)
                             tblReport.Rows(int階級コードポインタ).Item("死亡その他") = intカウント退職状況(6)
                             tblReport.Rows(int階級コードポインタ).Item("整理統合") = intカウント退職状況(7)
+                            End If
 
                         Catch ex As Exception
                             Throw ex
