@@ -186,7 +186,11 @@ Partial Friend Class frm3020統計印刷
                                                "And " & Record_DataTable.Rows(d_Intcount).Item("内部番号") & " = T_勤務情報.内部番号 " &
                                                "And T_勤務情報.階級コード = T_階級コード.階級コード "
                                     saiteki_Table = MDB.Query(g_Strsql)
-                                    g_Strtekiyou = saiteki_Table.Rows(0).Item("基本階級コード")
+                                    If Not saiteki_Table.Rows.Count = 0 Then
+                                        g_Strtekiyou = saiteki_Table.Rows(0).Item("基本階級コード")
+                                    Else
+                                        g_Strtekiyou = "0"
+                                    End If
                                 End If
                             Catch ex As Exception
                                 Throw ex
@@ -326,8 +330,8 @@ Partial Friend Class frm3020統計印刷
         Const WM_SYSCOMMAND As Integer = &H112
         Const SC_CLOSE As Integer = &HF060
 
-        If (m.Msg = WM_SYSCOMMAND) And
-            (m.WParam.ToInt32() = SC_CLOSE) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso
+            ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
             Exit Sub
