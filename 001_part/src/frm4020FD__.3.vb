@@ -119,10 +119,13 @@ Partial Class frm4020FD作成
                 ' variable.
                 Try
                     ' Re-reads the table so the header is built from the values saved just above,
-                    ' not from the form. The header uses Rows(0) while the stamping went to the
-                    ' last row; these are the same row only when T_請求書 holds a single row.
+                    ' not from the form. The header uses Rows(0), which after the earlier rows are
+                    ' dropped from this in-memory copy below is the last row stamped above.
                     strSQL_請求書 = "SELECT T_請求書.* FROM T_請求書"
                     rs_請求書 = DB.Query(strSQL_請求書)
+                    For i = 1 To intMax明細番号
+                        rs_請求書.Rows.RemoveAt(0)
+                    Next
 
                     ' FreeFile gives the next unused Visual Basic file number, released at
                     ' FileClose below.
