@@ -184,8 +184,12 @@ Partial Friend Class frm4020FD作成
             ''請求データ書込（引数：temp_path くり返し発生時は数字追加）
             temp_path = ffstr_請求データ書込(data_path)
             ' An empty return from ffstr_請求データ書込 means the write failed. The controls disabled
-            ' above stay disabled on this path.
+            ' above are enabled again on this path.
             If Trim(temp_path) = "" Then
+                imdte_請求年月日.Enabled = fbln_チェック
+                imdte_証明年月日.Enabled = True
+                Me.cmd_FD作成.Enabled = True
+                Me.cmd_HD作成.Enabled = True
                 Call gs_システムエラー処理(lbl_処理名.Text, "cmd_HD作成_Click", False, "")
                 Exit Sub
             End If
@@ -372,6 +376,10 @@ Partial Friend Class frm4020FD作成
 
             ''請求データ書込（引数：選択ドライブ）
             If Trim(ffstr_請求データ書込(Me.usr_ドライブ.pstr選択ドライブ)) = "" Then
+                imdte_請求年月日.Enabled = fbln_チェック
+                imdte_証明年月日.Enabled = True
+                Me.cmd_HD作成.Enabled = True
+                Me.cmd_FD作成.Enabled = True
                 Exit Sub
             End If
 
@@ -587,9 +595,9 @@ Partial Friend Class frm4020FD作成
         Const WM_SYSCOMMAND As Integer = &H112 'CHANGED 2012/11/20
         Const SC_CLOSE As Integer = &HF060
 
-        ' The And evaluates both comparisons. Any other system command, or any other message, goes
-        ' to the base handler unchanged.
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32 = SC_CLOSE Then ' 閉じるボタン
+        ' Only a system command's parameter is read, with its low four bits masked. Any other system
+        ' command, or any other message, goes to the base handler unchanged.
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then ' 閉じるボタン
             Call gs_変更灰色(Me)
             Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"
         Else
