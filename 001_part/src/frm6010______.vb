@@ -109,7 +109,7 @@ Friend Class frm6010設定メニュー
         ' Alt+F4 and the title-bar close button both arrive as this system command. It is
         ' swallowed rather than passed on, so the form stays open. Me.Close() from the buttons
         ' does not go through this message, so they still close the form.
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32() = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 
