@@ -490,7 +490,7 @@ Partial Friend Class frm6011初期CD
                     imtxt_整理番号.Visible = False
                     lbl_整理番号.Visible = False
 
-                    cmd_次画面.Enabled = False
+                    cmd_次画面.Enabled = True
 
                     'ボタン押下不可
                     cmd_コードメニュー.Visible = False
@@ -929,7 +929,7 @@ Partial Friend Class frm6011初期CD
 		' The title-bar close and Alt+F4 both arrive as SC_CLOSE and are swallowed here. The
 		' screen can only be left through buttons that check for unsaved changes. All other
 		' messages pass through unchanged.
-		If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32() = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			
 			'無効
 			Call gs_変更灰色(Me)
