@@ -1375,11 +1375,11 @@ Friend Class frm6012階級CD
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         Dim msgId As Integer = m.Msg
-        Dim wpr As Integer = m.WParam.ToInt32
+        Dim wpr As Long = m.WParam.ToInt64
         Dim SC_CLOSE As Integer = &HF060
         Dim WM_SYSCOMMAND As Integer = &H112
 
-        If msgId = WM_SYSCOMMAND And wpr = SC_CLOSE Then
+        If msgId = WM_SYSCOMMAND AndAlso (wpr And &HFFF0) = SC_CLOSE Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
         Else
