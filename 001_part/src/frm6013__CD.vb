@@ -486,10 +486,12 @@ Friend Class frm6013表彰CD
             Call gs_変更灰色(Me)
             Me.lbl_メッセージ.Text = ""
 
-            Me.cmd_登録.Enabled = True
-            Me.cmd_削除.Enabled = True
+            If gbln変更 = False Then
+                Me.cmd_登録.Enabled = True
+                Me.cmd_削除.Enabled = True
 
-            Me.imtxt_コード.Enabled = False
+                Me.imtxt_コード.Enabled = False
+            End If
 
             ' This reuses the 選択 logic, including the unsaved-changes prompt and the row check.
             Me.cmd_選択_Click(Me.cmd_選択, e)
@@ -510,7 +512,7 @@ Friend Class frm6013表彰CD
         ' SC_CLOSE. Not passing that message to the base handler leaves the form open, so users
         ' must leave through the menu buttons, which check for unsaved changes. Every other
         ' message must still reach MyBase.WndProc, or the form stops working.
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32 = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt64 And &HFFF0) = SC_CLOSE Then
             'ｸﾛｰｽﾞ命令かチェック
             'WM_SYSCOMMANDでSC_CLOSEなら終了操作
             Call gs_変更灰色(Me)
