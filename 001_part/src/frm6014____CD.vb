@@ -540,7 +540,7 @@ Friend Class frm6014所属部門CD
 						Call gs_システムエラー処理(lbl_処理名.Text, "cmd_登録_Click", True, "")
 					End If
 					
-					strSQL = "SELECT * FROM T_所属コード" & " WHERE" & " 消防団コード = " & gstr消防団コード & "AND 所属コード = " & "'" & MdbAccess.Sanitize(imtxt_コード1.Text) & MdbAccess.Sanitize(imtxt_コード2.Text) & MdbAccess.Sanitize(imtxt_コード3.Text) & "'"
+					strSQL = "SELECT * FROM T_所属コード" & " WHERE" & " 消防団コード = " & gstr消防団コード & " AND 所属コード = " & "'" & MdbAccess.Sanitize(imtxt_コード1.Text) & MdbAccess.Sanitize(imtxt_コード2.Text) & MdbAccess.Sanitize(imtxt_コード3.Text) & "'"
 					
 					'テーブルロック
 					Call MdbAccess.BeginTransaction()
@@ -709,7 +709,7 @@ Friend Class frm6014所属部門CD
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		Const SC_CLOSE As Integer = &HF060
 		' sent by Close menu option or Alt+F4
-		If m.Msg = &H112 And m.WParam.ToInt32() = SC_CLOSE Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 			Return
