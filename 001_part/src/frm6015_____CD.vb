@@ -77,6 +77,7 @@ Friend Class frm6015退職報償金CD
                     strSQL = "SELECT DISTINCT T_退職報償金コード.*,T_階級コード.階級名" _
                           & " FROM T_退職報償金コード,T_階級コード" _
                           & " WHERE T_退職報償金コード.階級コード = T_階級コード.階級コード" _
+                          & " AND T_階級コード.消防団コード = " & MdbData.Sanitize(gstr消防団コード) _
                           & " AND 算定年度 = '" & MdbData.Sanitize(VB6Format(Me.imdte_算定年度.Value, "yyyy")) & "'"
                     Table = MdbData.Query(strSQL)
 
@@ -848,6 +849,7 @@ Friend Class frm6015退職報償金CD
                 ' for the last band of each year and rank.
                 strSQL = "SELECT 算定年度 AS 退職年度, T_退職報償金コード.階級コード AS 階級コード, 階級名, 勤務年数 AS 自勤務年数, """" AS 至勤務年数, 退職金額 AS 支払額" _
                        & " FROM T_退職報償金コード, T_階級コード WHERE T_退職報償金コード.階級コード = T_階級コード.階級コード " _
+                       & " AND T_階級コード.消防団コード = " & MdbData.Sanitize(gstr消防団コード) _
                        & " ORDER BY 算定年度, T_退職報償金コード.階級コード, 勤務年数 "
 
                 dt退職 = MdbData.Query(strSQL)
@@ -1299,7 +1301,7 @@ Friend Class frm6015退職報償金CD
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'WM_SYSCOMMAND     = &H112
         'SC_CLOSE         = &HF060
-        If m.Msg = &H112 And m.WParam.ToInt32 = &HF060 Then
+        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             ' A system close request stops here without reaching the base handler. The form is
             ' left only through the menu buttons, which run the unsaved-changes prompt.
             Call gs_変更灰色(Me)
