@@ -451,7 +451,7 @@ Friend Class frm6016除算理由CD
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
         If m.Msg = &H112 _
-            And m.WParam.ToInt32 = &HF060 Then
+            AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
             '閉じるボタンのメッセージ 
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
