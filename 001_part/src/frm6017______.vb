@@ -250,16 +250,16 @@ Friend Class frm6017住所一括変換
 			
 			blnFlagWarning = False
 			
-			strFind = MyMDB.Sanitize(_imtxt_住所_0.Text)
-			strReplace = MyMDB.Sanitize(_imtxt_住所_1.Text)
+			strFind = _imtxt_住所_0.Text
+			strReplace = _imtxt_住所_1.Text
 			
 			If int住所 = fnum住所.住所 Then
 				
 				'住所１と２に置換え対象データがあったらデータを取得する
 				strSQL住所1Noカナ = "SELECT T_団員.団員番号,T_団員.内部番号,T_団員.団員番号,T_団員.カナ氏名,T_団員.住所1,T_団員.住所2 From T_団員,T_勤務情報"
 				
-				strSQL住所 = " Where ((住所1 like '%" & strFind & "%')"
-				strSQL住所 = strSQL住所 & " OR (住所2 like '%" & strFind & "%'))"
+				strSQL住所 = " Where ((住所1 like '%" & MyMDB.Sanitize(strFind) & "%')"
+				strSQL住所 = strSQL住所 & " OR (住所2 like '%" & MyMDB.Sanitize(strFind) & "%'))"
 				
 				If int対象 = 1 Then
 					'在職者の団員
@@ -642,7 +642,7 @@ Friend Class frm6017住所一括変換
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		'閉じるボタン(X)の制御
-		If m.Msg = &H112 And m.WParam.ToInt32 = &HF060 Then
+		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
 			gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 			Return
