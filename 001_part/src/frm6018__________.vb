@@ -24,7 +24,7 @@ Friend Class frm6018職業就業形態一括変換
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
         ' システムコマンドかどうか調べる
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32 = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' 閉じるボタンがクリックされた場合は何もしない
             Call gs_変更灰色(Me)
             ' The close request is swallowed, so this form can only be left through the two menu
