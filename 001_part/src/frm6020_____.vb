@@ -143,6 +143,7 @@ Partial Class frm6020消防団追加
 		Dim hashEnableList As New Hashtable
 		Dim boolTransactionFlag As Boolean = False
 		Dim boolFormDisabled As Boolean = False 'True: フォーム内コントロール無効化完了
+		Dim boolCommitFlag As Boolean = False 'True: コピーしたデータベースへの登録完了
 		Dim str消防団コード As String
 		Dim objCtl As System.Windows.Forms.Control
         Dim log As New OutputLog
@@ -303,6 +304,7 @@ Partial Class frm6020消防団追加
 				str消防団コード = dtb消防団.Rows(0).Item("消防団コード")
 				
 				sp.Commit()
+				boolCommitFlag = True
 				
 			Catch ex As Exception
 				' The rollback covers only the table writes. The exception is rethrown to the
@@ -332,6 +334,10 @@ Partial Class frm6020消防団追加
 				' A fresh instance keeps sp usable for DBPath and CompactDB below. The outer
 				' Finally disconnects it.
 				sp = New MdbAccess
+				'登録できなかった場合はコピーしたデータベースを削除
+				If Not boolCommitFlag AndAlso System.IO.File.Exists(sp.DBPath & Trim(imtxt_ファイル名.Text) & ".accdb") Then
+					System.IO.File.Delete(sp.DBPath & Trim(imtxt_ファイル名.Text) & ".accdb")
+				End If
 			End Try
 			
 			' This is incremented before the test below, so a count of 1 there means the brigade
@@ -533,7 +539,7 @@ Partial Class frm6020消防団追加
 		'   説明 :
 		'   特殊 :
 		''-------------------------------------------------------------------------------
-		If (m.Msg = &H112) And (m.WParam.ToInt32 = &HF060) Then
+		If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 		Else
