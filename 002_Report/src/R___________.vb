@@ -8,9 +8,9 @@ Imports GrapeCity.ActiveReports
 Public Class R_支給決定通知書_団体
 #Region "メンバー変数領域"
     ''' <summary>
-    ''' Reads every row with no ORDER BY, so the table's own row order decides the grouping.
+    ''' Reads every row ordered by 受付番号, so rows of one notice come together for the grouping.
     ''' </summary>
-    Private strSql As String = "SELECT * FROM T_支給決定通知書"
+    Private strSql As String = "SELECT * FROM T_支給決定通知書 ORDER BY 受付番号"
     Private strDBPath As String
     Private strSendNum As String    '発信番号
     Private strSendDate As String   '発信日
