@@ -134,6 +134,10 @@ Public Class ReportAccess
 
             '次のページに...
             For Each reportType In reportTypes
+                If rpAdd IsNot Nothing Then
+                    rpAdd.Dispose()
+                    rpAdd = Nothing
+                End If
                 rpAdd = makeReport(reportType, ds, strVersion, strSendNum, strSendDate)
                 rpAdd.Document.Name = getReportName(reportType)
                 rpAdd.Document.Printer.PrinterName = ""
@@ -191,8 +195,8 @@ Public Class ReportAccess
                                   Optional ByVal strFireDept As String = "" _
                                  ) As Integer
         Dim rp As SectionReport = Nothing
-        ' The viewer form is created before Try and is not disposed here; it stays alive for the
-        ' preview.
+        ' The viewer form is created before Try and is disposed here only on failure; otherwise it
+        ' stays alive for the preview.
         Dim frmV As New frmViewer
 
         Try
@@ -206,15 +210,19 @@ Public Class ReportAccess
 
             rp.Run()
             frmV.Viewer1.Document = rp.Document
+            Dim rpView As SectionReport = rp
+            AddHandler frmV.FormClosed, Sub() rpView.Dispose()
             ' Show is modeless and returns at once, so Normal is returned while the preview is
             ' still open.
             frmV.Show()
+            rp = Nothing
 
             Return gnumReportError.Normal
 
         Catch ex As Exception
             Dim oclsLog As New OutputLog
             oclsLog.ErrorLog("ReportAccess.PreviewFromDS:" & getReportName(reportType), ex.TargetSite.Name)
+            frmV.Dispose()
             Throw ex
         Finally
             If rp IsNot Nothing Then
@@ -259,6 +267,10 @@ Public Class ReportAccess
 
             '次のページに...
             For Each reportType In reportTypes
+                If rpAdd IsNot Nothing Then
+                    rpAdd.Dispose()
+                    rpAdd = Nothing
+                End If
                 rpAdd = makeReport(reportType, ds, strVersion, strSendNum, strSendDate)
                 rpAdd.Document.Name = getReportName(reportType)
                 rpAdd.Document.Printer.PrinterName = ""
@@ -274,13 +286,17 @@ Public Class ReportAccess
             End If
             ' The viewer shows the combined document, not any single rpAdd.
             frmV.Viewer1.Document = rpOutput.Document
+            Dim rpView As SectionReport = rpOutput
+            AddHandler frmV.FormClosed, Sub() rpView.Dispose()
             frmV.Show()
+            rpOutput = Nothing
 
             Return gnumReportError.Normal
 
         Catch ex As Exception
             Dim oclsLog As New OutputLog
             oclsLog.ErrorLog("ReportAccess.PreviewFromDSMulti:" & getReportName(reportType), ex.TargetSite.Name)
+            frmV.Dispose()
             Throw ex
         Finally
             If rpOutput IsNot Nothing Then
@@ -385,6 +401,10 @@ Public Class ReportAccess
 
             '次のページに...
             For Each reportType In reportTypes
+                If rpAdd IsNot Nothing Then
+                    rpAdd.Dispose()
+                    rpAdd = Nothing
+                End If
                 rpAdd = makeReport(reportType, ds, strVersion, strSendNum, strSendDate)
                 rpAdd.Document.Name = getReportName(reportType)
                 rpAdd.Document.Printer.PrinterName = ""
