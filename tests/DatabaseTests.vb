@@ -150,6 +150,20 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub Job4_ImportOldData_FailingTableLeavesNoFile()
+        Dim src = MakeOldBrigade(Path.Combine(_aside, "不備団.accdb"), "150")
+        _made.Add(src)
+        Dim db As New MdbAccess
+        db.Connect(src)
+        db.Execute("update T_団員 set 団員番号 = null")
+        db.DisConnect()
+        Dim f = Open("frm0010消防団選択")
+        Dim msg As String = ""
+        Assert.ThrowsAny(Of Exception)(Function() New MdbConvert().ConvDB(f, src, "0.1 消防団選択", 0, msg))
+        Assert.False(File.Exists(Path.Combine(_dir, "不備団.accdb")))
+    End Sub
+
+    <Fact>
     Public Sub Job5_ChangePassword()
         Dim f = Open("frm8010パスワード変更")
         Ctl(f, "imtxt_権限確認").Text = "111111"
@@ -263,6 +277,21 @@ Public Class DatabaseTests
             Assert.Equal(1, _db.Execute("DELETE T_勤務情報.内部番号 From T_勤務情報 WHERE 内部番号 = 2"))
             Assert.Equal(1, _db.Execute("DELETE T_勤務情報.* FROM T_勤務情報 WHERE 内部番号 = 1AND 階級コード = 7"))
             Assert.Equal(2, _db.Execute("DELETE * FROM T_勤務情報"))
+        Finally
+            _db.DisConnect()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub Rule_ConnectAgainAfterFailedOpen_Reopens()
+        Dim file = Periods()
+        _db.DisConnect()
+        _db.SetDBPassword(file, _db.GetPassword, "other1")
+        Assert.ThrowsAny(Of Exception)(Sub() _db.Connect(file))
+        _db.SetDBPassword(file, "other1", _db.GetPassword)
+        Try
+            Assert.True(_db.Connect(file))
+            Assert.Equal(1, _db.Execute("DELETE * FROM T_勤務情報 WHERE 内部番号 = 2"))
         Finally
             _db.DisConnect()
         End Try
