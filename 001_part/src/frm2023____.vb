@@ -473,7 +473,7 @@ Friend Class frm2023支給情報
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		' Blocks the system close command so the form can be left only through 戻る, which warns
 		' about unsaved changes.
-		If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32() = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			Call gs_変更灰色(Me)
 			Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 		Else
