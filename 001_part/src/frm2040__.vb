@@ -576,8 +576,8 @@ Friend Class frm2040検索
         Const SC_CLOSE As Integer = &HF060
         ' A title-bar close (SC_CLOSE) is swallowed and only shows a message. The form can be left
         ' only through 戻る or 選択.
-        If (m.Msg = WM_SYSCOMMAND) And _
-           ((m.WParam.ToInt32() = SC_CLOSE)) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso _
+           ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 
