@@ -228,6 +228,27 @@ Public Class MembersTests
     End Sub
 
     <Fact>
+    Public Sub Job09_PersonalInfo_MemberWithoutBirthDateLoads()
+        Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        SetMember(a, "生年月日", DBNull.Value)
+        gstr内部番号 = a
+        Dim f = Open("frm2010個人情報")
+        Assert.Null(Ctl(f, "imdte_生年月日").Value)
+        NoErrors()
+    End Sub
+
+    <Fact>
+    Public Sub Job10_PersonalRecord_PreviewWithoutServicePeriods()
+        gstr内部番号 = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
+        Add("T_表彰情報", "内部番号", CInt(gstr内部番号), "表彰コード", 1, "授与年月日", #4/1/2010#, "更新年月日", Today)
+        Dim f = Open("frm2010個人情報")
+        Click(f, "cmd_印刷")
+        Dim viewer = Application.OpenForms.OfType(Of Report.frmViewer)().Single()
+        Assert.Contains("消防　一郎", DirectCast(viewer.Controls("Viewer1"), GrapeCity.ActiveReports.Viewer.Win.Viewer).Document.Pages.Single().ToString())
+        NoErrors()
+    End Sub
+
+    <Fact>
     Public Sub Job11_Ranks_PeriodsDeductionPaymentRegisterAndRollback()
         Dim a = NewMember("消防　一郎", "ｼｮｳﾎﾞｳ ｲﾁﾛｳ", #4/1/1970#, "01-01-01")
         gstr内部番号 = a
