@@ -78,7 +78,7 @@ Friend Class frm3010名簿等メニュー
 		Const SC_CLOSE As Integer = &HF060
 		' Swallow the close command from the title bar or system menu: it never reaches MyBase, so
 		' the form stays open and only shows the message.
-		If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32 = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 		Else
