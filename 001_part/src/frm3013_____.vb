@@ -906,7 +906,7 @@ Friend Class frm3013個人別調書
         Const SC_CLOSE As Int32 = &HF060
         Const WM_SYSCOMMAND As Int32 = &H112
 
-        If m.Msg = WM_SYSCOMMAND And m.WParam.ToInt32 = SC_CLOSE Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             Call gs_変更灰色((Me))
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
             Exit Sub
