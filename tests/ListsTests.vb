@@ -76,9 +76,9 @@ Public Class ListsTests
         Return File.ReadAllLines(files(0), Text.Encoding.GetEncoding(932))
     End Function
 
-    Private Shared Function Member(code As String, no As Integer, name As String, kana As String, born As Date, male As Boolean, section As String, joined As Date) As Integer
+    Private Shared Function Member(code As String, no As Integer, name As String, kana As String, born As Date, male As Boolean, section As String, joined As Date, Optional job As Integer = 5) As Integer
         Add("T_団員", "消防団コード", code, "団員番号", no, "氏名", name, "カナ氏名", kana, "検索カナ氏名", kana, "性別", male,
-            "生年月日", born, "所属コード", section, "職業コード", 5, "就業形態コード", 1, "入団年月日", joined, "勤務地区分フラグ", True,
+            "生年月日", born, "所属コード", section, "職業コード", job, "就業形態コード", 1, "入団年月日", joined, "勤務地区分フラグ", True,
             "銀杯支給区分コード", 9, "郵便番号", "100-0001", "住所1", "テスト市本町2-" & no, "預金種目", 1)
         Return CInt(Query("SELECT MAX(内部番号) FROM T_団員").Rows(0)(0))
     End Function
@@ -134,6 +134,24 @@ Public Class ListsTests
         Assert.Empty(_boxes)
     End Sub
 
+    <Fact>
+    Public Sub Job15_MembersList_UnknownJobCodeAndSecondRelation()
+        ' D: 職業コード 99 is in no code table; retired with heirs 1 配偶者 and 2 子.
+        Dim D = Member(gstr消防団コード, 4, "高橋　三郎", "ﾀｶﾊｼ ｻﾌﾞﾛｳ", #7/7/1980#, True, "020101", #4/1/2000#, job:=99)
+        Add("T_勤務情報", "内部番号", D, "階級コード", 7, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "再入団フラグ", False,
+            "退職事由コード", 3, "号", 0, "続柄コード1", 1, "氏名1", "高橋　花子", "続柄コード2", 2, "氏名2", "高橋　一郎")
+        Dim f = Open("frm3011名簿在職")
+        Check(f, "_chk_検索_0")
+        DirectCast(Ctl(f, "_imtxt_団員番号_0"), Control).Text = "4"
+        Click(f, "cmd_検索")
+        Click(f, "cmd_全選択")
+        Click(f, "_cmd_印刷_1")
+        Dim page = Pages().Single()
+        Assert.Contains("高橋　一郎", page)
+        Assert.Contains("(子)", page)
+        Assert.Empty(_boxes)
+    End Sub
+
     ''' <summary>frm3012's search on a base date with the given status (0 在職者, 1 退職者, 2 全て) over 団員番号 1-3; the names found.</summary>
     Private Shared Function Search3012(f As Form, baseDate As Date, status As Integer) As List(Of String)
         Click(f, "cmd_クリア")
@@ -167,6 +185,23 @@ Public Class ListsTests
         Assert.Contains(Csv("_勤務情報"), Function(r) r.StartsWith("""2"",""ｽｽﾞｷ ﾊﾅｺ"",3,") AndAlso r.Contains(",1,""配偶者"",""鈴木　一郎"""))
         Assert.Contains(Csv("_表彰情報"), Function(r) r.Contains("""団長表彰"""))
         Assert.Empty(_boxes.Where(Function(b) b <> "処理を開始してもよろしいですか？"))
+    End Sub
+
+    <Fact>
+    Public Sub Job16_SerialList_SecondRelationName()
+        ' D: retired, heirs 1 配偶者 and 2 子.
+        Dim D = Member(gstr消防団コード, 4, "高橋　三郎", "ﾀｶﾊｼ ｻﾌﾞﾛｳ", #7/7/1980#, True, "020101", #4/1/2000#)
+        Add("T_勤務情報", "内部番号", D, "階級コード", 7, "自勤務期間", #4/1/2000#, "至勤務期間", #3/31/2010#, "退職フラグ", True, "再入団フラグ", False,
+            "退職事由コード", 3, "号", 0, "続柄コード1", 1, "氏名1", "高橋　花子", "続柄コード2", 2, "氏名2", "高橋　一郎")
+        Dim f = Open("frm3012名簿一連")
+        DirectCast(Ctl(f, "imdte_基準日"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2020#
+        Check(f, "_chk_検索_0")
+        DirectCast(Ctl(f, "_imtxt_団員番号_0"), Control).Text = "4"
+        Click(f, "cmd_検索")
+        Click(f, "cmd_全選択")
+        Click(f, "cmd_ファイル出力")
+        Assert.Equal("処理が終了しました。", Msg(f))
+        Assert.Contains(Csv("_勤務情報"), Function(r) r.EndsWith(",1,""配偶者"",""高橋　花子"",2,""子"",""高橋　一郎"""))
     End Sub
 
     <Fact>
@@ -356,6 +391,23 @@ Public Class ListsTests
         Assert.Equal("""団長表彰"",0,0,0,0,1,0,0", Csv("_表彰状況")(4))
         Assert.Equal(6, _boxes.Where(Function(x) x.StartsWith("ファイル出力してもよろしいですか？")).Count())
         Assert.Equal(6, _boxes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Job23_Statistics_UnknownBranchAndAwardBeforeService()
+        ' D serves in 所属 03 (no such branch row) and had an award before joining.
+        Dim D = Member(gstr消防団コード, 4, "高橋　三郎", "ﾀｶﾊｼ ｻﾌﾞﾛｳ", #7/7/1980#, True, "030101", #4/1/2015#)
+        Period(D, 7, #4/1/2015#, Nothing, False, False)
+        Add("T_表彰情報", "内部番号", D, "表彰コード", 1, "授与年月日", #3/1/2014#)
+        Dim f = Open("frm3020統計印刷")
+        DirectCast(Ctl(f, "imdte_在職年基準日"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2020#
+        SetRange(f, "_imdte_授与年月日_", #4/1/2013#, #3/31/2014#)
+        For Each btn In {"cmd_在職出力", "cmd_表彰状況出力"}
+            Click(f, btn)
+            Assert.Equal("処理が終了しました。", Msg(f))
+        Next
+        Assert.Equal("""第一分団"",2,0,0,0,0,2,0,0", Csv("_在職年数別消防団員数")(4))
+        Assert.Equal("""団長表彰"",0,0,0,0,0,0,0", Csv("_表彰状況")(4))
     End Sub
 
     <Fact>
