@@ -619,10 +619,9 @@ Partial Friend Class frm4040請求差額
 		Const WM_SYSCOMMAND As Integer = &H112
 		Const SC_CLOSE As Integer = &HF060
 
-		' And is not short-circuiting, so both sides are always evaluated; this is harmless here
-		' because neither side has side effects.
-		If m.Msg = WM_SYSCOMMAND And _
-				m.WParam.ToInt32() = SC_CLOSE Then
+		' Only a system command's parameter is read, with its low four bits masked.
+		If m.Msg = WM_SYSCOMMAND AndAlso _
+				(m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 
 			'閉じるボタンが押された時の処理
 			'何もしない
