@@ -495,6 +495,70 @@ Public Class SettingsTests
         File.Delete(csv)
         システムエラーなし()
     End Sub
+
+    ' A new code typed but not saved, a grid row double-clicked and "No" answered to stay: the code
+    ' box stays open, so 登録 adds the new code.
+    <Fact>
+    Public Sub 表彰コード_ダブルクリックで留まれば新規のまま()
+        Add("T_表彰コード", "消防団コード", CInt(gstr消防団コード), "表彰コード", 1, "表彰名", "既存")
+        Dim f = メニューから開く(Of frm6013表彰CD)(2)
+        f.cmd_新規.PerformClick()
+        f.imtxt_コード.Text = "5" : f.imtxt_表彰名.Text = "市長表彰"
+        行選択(f.pfgrd_表彰, "コード", "01")
+        操作.Answers.Enqueue(DialogResult.No)
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.pfgrd_表彰, {EventArgs.Empty})
+        f.cmd_登録.PerformClick()
+        Assert.Equal("登録しました。", f.lbl_メッセージ.Text)
+        Assert.Equal("市長表彰", Query("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 5").Rows(0)(0))
+        Assert.Equal("既存", Query("SELECT 表彰名 FROM T_表彰コード WHERE 表彰コード = 1").Rows(0)(0))
+        システムエラーなし()
+    End Sub
+
+    ' The file also holds another brigade's ranks: the reward grid and the CSV list each band once,
+    ' with this brigade's rank name.
+    <Fact>
+    Public Sub 退職報償金_他の消防団の階級は重ならない()
+        Add("T_階級コード", "消防団コード", CInt(gstr消防団コード) + 1, "階級コード", 5, "階級名", "他団部長", "基本階級コード", 5, "使用区分フラグ", True)
+        Add("T_退職報償金コード", "算定年度", "2024", "階級コード", 5, "勤務年数", 5, "退職金額", 150)
+        Dim f = メニューから開く(Of frm6015退職報償金CD)(4)
+        f.imdte_算定年度.Value = #4/1/2024#
+        f.cmd_表示.PerformClick()
+        Assert.Equal(1, f.pfgrd_退職.Rows.Count)
+        Assert.DoesNotContain(Column(f.pfgrd_退職, "階級"), Function(c) c.Contains("他団部長"))
+        Directory.CreateDirectory(exe & "CSV")
+        For Each old In Directory.GetFiles(exe & "CSV", gstr消防団名 & "_退職報償金*.csv") : File.Delete(old) : Next
+        f.cmd_ファイル出力.PerformClick()
+        Dim csv = Directory.GetFiles(exe & "CSV", gstr消防団名 & "_退職報償金*.csv").Single()
+        Assert.Equal(2, File.ReadAllLines(csv, Text.Encoding.GetEncoding("Shift_JIS")).Length)
+        File.Delete(csv)
+        システムエラーなし()
+    End Sub
+
+    ' A file with no brigade row opens 6.1.1 in first-run mode: 次画面 leads on to 6.2.
+    <Fact>
+    Public Sub 消防団訂正_消防団未登録なら次画面へ進める()
+        Dim db As New MdbAccess()
+        db.ConnectCurrentDB(gstr消防団DB名称)
+        db.Execute("DELETE FROM T_消防団")
+        db.DisConnect()
+        Dim f = メニューから開く(Of frm6011初期CD)(0)
+        f.cmd_次画面.PerformClick()
+        Application.DoEvents()
+        Assert.IsType(Of frm6020消防団追加)(Application.OpenForms.Cast(Of Form)().Single(Function(o) o.Visible))
+        システムエラーなし()
+    End Sub
+
+    ' A replacement text with an apostrophe is stored as typed.
+    <Fact>
+    Public Sub 住所一括変換_アポストロフィを含む住所()
+        団員追加(1, 1, "試験市旧町一丁目", "", "100-0001", False)
+        Dim f = メニューから開く(Of frm6017住所一括変換)(6)
+        f._opt対象者_1.Checked = True : f._opt住所_0.Checked = True
+        f._imtxt_住所_0.Text = "旧町" : f._imtxt_住所_1.Text = "St.John's町"
+        f.cmd_処理開始.PerformClick()
+        Assert.Equal("試験市St.John's町一丁目", Query("SELECT 住所1 FROM T_団員").Rows(0)(0))
+        システムエラーなし()
+    End Sub
 End Class
 
 ' Plays the user at the modal boxes the screens open: the message boxes as MessageBoxes answers them,
