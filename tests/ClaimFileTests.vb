@@ -202,4 +202,23 @@ Public Class ClaimFileTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub CryptFile_DecryptsAHiddenFile()
+        Dim plain As String = Path.Combine(_app, "crypt_plain.txt")
+        Dim enc As String = Path.Combine(_app, ".crypt_hidden.txt")
+        Dim data = SJis.GetBytes("TAIDATAS20請求データ")
+        IO.File.WriteAllBytes(plain, data)
+        Dim crypt As Object = New clsCryptFile()
+        crypt.InFile = plain : crypt.OutFile = enc : crypt.Password = "<ENCRYPTION_PASSWORD>"
+        Try
+            Assert.True(crypt.Encrypt())
+            ' Under Mono a name starting with a dot is a hidden file.
+            Assert.Equal(FileAttributes.Hidden, IO.File.GetAttributes(enc) And FileAttributes.Hidden)
+            Assert.Equal(data, Decrypt(enc))
+        Finally
+            IO.File.Delete(plain)
+            IO.File.Delete(enc)
+        End Try
+    End Sub
+
 End Class
