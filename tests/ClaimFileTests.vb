@@ -3,7 +3,7 @@ Imports System.Text
 Imports 請求システム
 
 ''' <summary>
-''' Claim data file (issue 9): frm4020FD作成 writes the encrypted claim file to &lt;exe&gt;\data or to the
+''' Claim data file: frm4020FD作成 writes the encrypted claim file to &lt;exe&gt;\data or to the
 ''' removable drive (the folder "A:" in the working folder), frm4050FD確認 decrypts and checks it.
 ''' The claim comes from screen 4010 on a brigade file copied from default\default.accdb, with two
 ''' members retired two months ago (no late-claim warning).

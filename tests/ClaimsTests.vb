@@ -1,7 +1,7 @@
 Imports 請求システム
 
 ''' <summary>
-''' Claims (issue 8): claim creation (frm4010), claim cancel (frm4030) and difference claim
+''' Claims: claim creation (frm4010), claim cancel (frm4030) and difference claim
 ''' (frm4040), driven through the forms as the main menu opens them, on a brigade file copied from
 ''' default\default.accdb with two retired members of different ranks and years.
 ''' </summary>

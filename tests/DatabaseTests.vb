@@ -1,7 +1,7 @@
 Imports 請求システム
 
 ''' <summary>
-''' Database area (issue 4): login (frm9999), adding a brigade (frm6020), choosing one (frm0010), old-data
+''' Database area: login (frm9999), adding a brigade (frm6020), choosing one (frm0010), old-data
 ''' import (MdbConvert.ConvDB), password change (frm8010) and the database copy (frm7010), opened as the
 ''' program opens them (their default instances), on the databases the build makes beside the exe; then the
 ''' SQL and file rules those jobs rest on. Message boxes are answered by a timer on the UI thread.

@@ -1,7 +1,7 @@
 Imports System.Reflection
 
 ''' <summary>
-''' Japanese-era dates (issue 3) through the program's own JpnFormat/UnJpnFormat (bas共通処理, which build a date box
+''' Japanese-era dates through the program's own JpnFormat/UnJpnFormat (bas共通処理, which build a date box
 ''' from their format strings) and through a screen's date-range check, with the dates typed as era text.
 ''' </summary>
 Public Class InputManTests

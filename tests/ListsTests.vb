@@ -1,7 +1,7 @@
 Imports 請求システム
 
 ''' <summary>
-''' Lists and statistics (issue 7): the lists menu (frm3010), the member lists (frm3011, frm3012), the claim
+''' Lists and statistics: the lists menu (frm3010), the member lists (frm3011, frm3012), the claim
 ''' re-prints (frm3013, frm3014, frm3017, frm3018), the recommendation and award-candidate lists (frm3015,
 ''' frm3016) and the statistics (frm3020), opened as frm1000/frm3010 open them (their default instances), on a
 ''' brigade file made as screen 6020 makes one, with members and a claim put in through MdbAccess.

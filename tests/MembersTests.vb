@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports 請求システム
 
 ''' <summary>
-''' Member screens (issue 6): personal info (frm2010), ranks and periods (frm2020 with frm2021/2022/2023),
+''' Member screens: personal info (frm2010), ranks and periods (frm2020 with frm2021/2022/2023),
 ''' awards (frm2030) and search (frm2040), opened as the main menu opens them (their default instances),
 ''' on a brigade file made as screen 6020 makes one (a copy of default\default.accdb with T_団体/T_消防団).
 ''' Modal dialogs and message boxes are driven by a timer on the UI thread.

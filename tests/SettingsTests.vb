@@ -1,6 +1,6 @@
 Imports 請求システム
 
-' Tests of the settings screens (frm6010–frm6018, issue 10). Each test runs on a brigade file made
+' Tests of the settings screens (frm6010–frm6018). Each test runs on a brigade file made
 ' with screen 6020 and selected as frm0010 selects it (compaction, then the globals from T_消防団),
 ' and clicks through the forms as a user would. 設定画面操作 answers the message boxes and the file
 ' dialog the screens open.

@@ -2,7 +2,7 @@ Imports System.Diagnostics
 Imports System.Reflection
 
 ''' <summary>
-''' The start (issue 2) and the screen hard copy (issue 11): the login form's startup check and the no-printer
+''' The start and the screen hard copy: the login form's startup check and the no-printer
 ''' error path, each run as the program itself in its own process, and Ctrl+P on the login form through
 ''' gs_ハードコピー処理 to the printer stand-in (CUPS, cups-pdf).
 ''' </summary>
