@@ -300,7 +300,7 @@ Friend Class frm0010消防団選択
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' ﾒｯｾｰｼﾞがｼｽﾃﾑコマンド(プロパティ)で閉じろの場合は、
         ' 通常と動作を変える
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 

@@ -249,7 +249,7 @@ Friend Class frm1000メインメニュー
 
         ' The message is not passed to MyBase, so the title-bar close button and Alt+F4 never
         ' close this menu; it closes only through its own buttons.
-        If (m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 
             '
             ' ----- (WM_SYSCOMMAND & SC_CLOSE) の場合、閉じるボタンの無効処理

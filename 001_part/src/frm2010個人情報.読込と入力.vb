@@ -1123,11 +1123,11 @@ Partial Friend Class frm2010個人情報
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' Message 274 is WM_SYSCOMMAND and wParam 61536 is SC_CLOSE, so the title-bar X, Alt+F4
+        ' The close commands (WM_SYSCOMMAND, SC_CLOSE) of the title-bar X, Alt+F4
         ' and the system menu's Close are all caught here. The message is swallowed rather than
         ' passed to the base class, so the form stays open. Calls to Me.Close() from code do not
         ' go through this message and still close the form.
-        If m.Msg = 274 AndAlso (m.WParam.ToInt32 And &HFFF0) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             'Xボタンを押された時の処理
             Call gs_変更灰色(Me)
             ' The explanation is written to the message label instead of a dialog box, so nothing

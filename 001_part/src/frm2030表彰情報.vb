@@ -939,10 +939,10 @@ Friend Class frm2030表彰情報
     '   Name    WndProc
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE. Swallowing this message disables the
+        ' Swallowing WM_SYSCOMMAND with SC_CLOSE disables the
         ' title-bar close box and Alt+F4, so the form can only be left through the navigation
         ' buttons, which all ask about unsaved edits first.
-        If m.Msg = &H112 AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+        If m.Msg = WM_SYSCOMMAND AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"

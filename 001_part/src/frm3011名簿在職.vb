@@ -1873,7 +1873,7 @@ Friend Class frm3011名簿在職
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
         'Windows定数(WM_SYSCOMMAND = &H112, SC_CLOSE = &HF060)
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 
             ' The close box and the system-menu close both arrive as SC_CLOSE and are swallowed
             ' here, so the screen can be left only through the menu buttons. Every other message

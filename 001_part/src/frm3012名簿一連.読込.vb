@@ -299,10 +299,10 @@ Partial Friend Class frm3012名簿一連
     ''' <param name="m">Xボタン不可メッセージ表示</param>
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so only the close command from the title
+        ' Only the close command (WM_SYSCOMMAND, SC_CLOSE) from the title
         ' bar button or system menu is swallowed. The form stays open and a message is shown
         ' instead. Every other message must reach MyBase.WndProc, or the window stops working.
-        If m.Msg = &H112S AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             'Xボタンのシステムメニューコマンドを無効にする
             Call gs_変更灰色(Me)
             Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"

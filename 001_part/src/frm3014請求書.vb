@@ -505,10 +505,10 @@ Friend Class frm3014請求書
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' &H112 is WM_SYSCOMMAND and 61536 (&HF060) is SC_CLOSE, so the title-bar close button,
+        ' The close commands (WM_SYSCOMMAND, SC_CLOSE) of the title-bar close button,
         ' the system menu and Alt+F4 are swallowed here and a message is shown instead. The form
         ' can then only be left through the two menu buttons.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = 61536 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
         Else

@@ -419,7 +419,7 @@ Friend Class frm3017退職所得受給申告書
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         ' WM_SYSCOMMAND with SC_CLOSE is swallowed, so the title-bar close, the system menu and
         ' Alt+F4 only show a message. The form is left only through the two menu buttons.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             '閉じるボタンを使用不能にする
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"

@@ -331,9 +331,9 @@ Friend Class frm3018源泉徴収票
     '**********************************************************************************
     Protected Overrides Sub WndProc(ByRef m As Message)
 
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE. Closing from the title bar, the system
+        ' Closing (WM_SYSCOMMAND, SC_CLOSE) from the title bar, the system
         ' menu or Alt+F4 is refused, so the screen is left only through the menu buttons.
-        If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+        If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
             'システムメニューの[閉じる]メニューが選択された場合処理を行わない
             Call gs_変更灰色(Me)                                                    'フォーム上のコントロールを使用不能にする
             Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"                    'メッセージ表示

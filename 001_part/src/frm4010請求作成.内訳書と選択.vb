@@ -359,10 +359,10 @@ Partial Friend Class frm4010請求作成
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 
-        ' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE. Swallowing that pair keeps the title-bar
+        ' Swallowing WM_SYSCOMMAND with SC_CLOSE keeps the title-bar
         ' close and Alt+F4 from closing the form. The user sees a message instead, and every other
         ' window message passes through.
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"
         Else

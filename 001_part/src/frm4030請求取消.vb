@@ -329,7 +329,7 @@ Friend Class frm4030請求取消
 
 		' WM_SYSCOMMAND with SC_CLOSE is swallowed, so the title-bar close button and Alt+F4 do
 		' nothing. The form is left only through the main menu button.
-		If (m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = &HF060) Then
+		If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE) Then
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 		Else

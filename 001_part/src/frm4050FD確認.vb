@@ -594,7 +594,7 @@ Friend Class frm4050FD確認
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'Xボタン(Close)を無効
-        If m.Msg = &H112I AndAlso (m.WParam.ToInt32() And &HFFF0I) = &HF060I Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
             '灰色　変更
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"

@@ -709,7 +709,7 @@ Friend Class frm6014所属部門CD
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		Const SC_CLOSE As Integer = &HF060
 		' sent by Close menu option or Alt+F4
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32() And &HFFF0) = SC_CLOSE Then
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 			Return

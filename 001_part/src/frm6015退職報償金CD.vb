@@ -1301,7 +1301,7 @@ Friend Class frm6015退職報償金CD
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
         'WM_SYSCOMMAND     = &H112
         'SC_CLOSE         = &HF060
-        If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             ' A system close request stops here without reaching the base handler. The form is
             ' left only through the menu buttons, which run the unsaved-changes prompt.
             Call gs_変更灰色(Me)

@@ -445,13 +445,13 @@ Friend Class frm6016除算理由CD
     End Sub
 
     ''' <summary>
-    ''' Message &amp;H112 is WM_SYSCOMMAND and &amp;HF060 is SC_CLOSE. Swallowing it disables the
+    ''' Swallowing WM_SYSCOMMAND with SC_CLOSE disables the
     ''' title-bar close, so users must leave through the menu buttons, which run the unsaved-edit
     ''' check.
     ''' </summary>
     Protected Overrides Sub WndProc(ByRef m As Message)
-        If m.Msg = &H112 _
-            AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+        If m.Msg = WM_SYSCOMMAND _
+            AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
             '閉じるボタンのメッセージ 
             Call gs_変更灰色(Me)
             lbl_メッセージ.Text = "閉じるボタンは使用できません。"

@@ -642,7 +642,7 @@ Friend Class frm6017住所一括変換
 	
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
 		'閉じるボタン(X)の制御
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 			Return

@@ -529,7 +529,7 @@ Partial Class frm6020消防団追加
 	End Function
 	
 	''' <summary>
-	''' &amp;H112 is WM_SYSCOMMAND and &amp;HF060 is SC_CLOSE. Swallowing them blocks the title-bar
+	''' Swallowing WM_SYSCOMMAND with SC_CLOSE blocks the title-bar
 	''' close button and Alt+F4. Me.Close() in code does not go through this message, so the menu
 	''' button still closes the form.
 	''' </summary>
@@ -539,7 +539,7 @@ Partial Class frm6020消防団追加
 		'   説明 :
 		'   特殊 :
 		''-------------------------------------------------------------------------------
-		If (m.Msg = &H112) AndAlso ((m.WParam.ToInt32 And &HFFF0) = &HF060) Then
+		If (m.Msg = WM_SYSCOMMAND) AndAlso ((m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"
 		Else

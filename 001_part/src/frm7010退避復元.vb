@@ -234,9 +234,9 @@ Friend Class frm7010退避復元
 	End Sub
 
 	Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-		' &H112 is WM_SYSCOMMAND and &HF060 is SC_CLOSE, so the title-bar close button and Alt+F4
+		' WM_SYSCOMMAND with SC_CLOSE is swallowed, so the title-bar close button and Alt+F4
 		' do not close the form. It can only be left through the main menu button.
-		If m.Msg = &H112 AndAlso (m.WParam.ToInt32 And &HFFF0) = &HF060 Then
+		If m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE Then
 			'閉じるボタン禁止
 			Call gs_変更灰色(Me)
 			lbl_メッセージ.Text = "閉じるボタンは使用できません。"

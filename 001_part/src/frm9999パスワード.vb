@@ -212,10 +212,10 @@ Public Class frm9999パスワード
     End Function
 
     Protected Overrides Sub WndProc(ByRef m As System.Windows.Forms.Message)
-        ' 274 is WM_SYSCOMMAND and 61536 is SC_CLOSE, so the title-bar close button and Alt+F4 are
+        ' WM_SYSCOMMAND with SC_CLOSE is caught, so the title-bar close button and Alt+F4 are
         ' swallowed here and only a message is shown. The form can still be closed through Cancel
         ' or the code.
-        If (m.Msg = 274 AndAlso (m.WParam.ToInt32 And &HFFF0) = 61536) Then '右上の閉じるボタンを殺す処理
+        If (m.Msg = WM_SYSCOMMAND AndAlso (m.WParam.ToInt32 And &HFFF0) = SC_CLOSE) Then '右上の閉じるボタンを殺す処理
             Call gs_変更灰色(Me)
             Me.lbl_メッセージ.Text = "閉じるボタンは使用できません。"
         Else
