@@ -25,7 +25,7 @@ Partial Friend Class frm3020統計印刷
         ' Indexes 1 to 7 match 基本階級コード 1 to 7, and index 0 is never used.
         Dim 団長(7) As Integer
         Dim 女団長(7) As Integer
-        Dim cmuSumSum_CNTN_association As Integer
+        Dim intLoop As Integer
         Dim cmuSumSumSum_CNTN_association As Integer
 
         Try
@@ -78,17 +78,17 @@ Partial Friend Class frm3020統計印刷
 
                 ' Builds 49 rows with keys 17 to 65. Key 17 is labelled 18歳未満 and gathers everyone
                 ' under 18. Key 65 is labelled 65歳以上.
-                For cmuSumSum_CNTN_association = 17 To 65 Step 1
+                For intLoop = 17 To 65 Step 1
                     dr = dt.NewRow
                     Dim str年齢名 As String
-                    If cmuSumSum_CNTN_association = 17 Then
-                        str年齢名 = (cmuSumSum_CNTN_association + 1).ToString & "歳未満"
-                    ElseIf cmuSumSum_CNTN_association = 65 Then
-                        str年齢名 = cmuSumSum_CNTN_association.ToString & "歳以上"
+                    If intLoop = 17 Then
+                        str年齢名 = (intLoop + 1).ToString & "歳未満"
+                    ElseIf intLoop = 65 Then
+                        str年齢名 = intLoop.ToString & "歳以上"
                     Else
-                        str年齢名 = cmuSumSum_CNTN_association.ToString & "歳"
+                        str年齢名 = intLoop.ToString & "歳"
                     End If
-                    dr.Item("年齢キー") = cmuSumSum_CNTN_association
+                    dr.Item("年齢キー") = intLoop
                     dr.Item("年齢名") = str年齢名
                     dt.Rows.Add(dr)
 
@@ -261,11 +261,11 @@ Partial Friend Class frm3020統計印刷
 
                                 'Where式の作成
                                 cmuSumSumSum_CNTN_association = 0
-                                For cmuSumSum_CNTN_association = 0 To dt.Rows.Count - 1 Step 1
+                                For intLoop = 0 To dt.Rows.Count - 1 Step 1
                                     ' The clamped age is always between 17 and 65, so a matching
                                     ' 年齢キー row exists for every bucket.
-                                    If dt.Rows(cmuSumSum_CNTN_association).Item("年齢キー") = Index3 Then
-                                        cmuSumSumSum_CNTN_association = cmuSumSum_CNTN_association
+                                    If dt.Rows(intLoop).Item("年齢キー") = Index3 Then
+                                        cmuSumSumSum_CNTN_association = intLoop
                                         Exit For
                                     End If
                                 Next
