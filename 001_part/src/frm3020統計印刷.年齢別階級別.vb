@@ -26,7 +26,7 @@ Partial Friend Class frm3020統計印刷
         Dim 団長(7) As Integer
         Dim 女団長(7) As Integer
         Dim intLoop As Integer
-        Dim cmuSumSumSum_CNTN_association As Integer
+        Dim intRow As Integer
 
         Try
             '***** MDBファイルをオープンする *************************************
@@ -102,34 +102,34 @@ Partial Friend Class frm3020統計印刷
 
                     rec = adoMdb.Query(grade)
 
-                    cmuSumSumSum_CNTN_association = 0
-                    Do While dt.Rows.Count <> cmuSumSumSum_CNTN_association
+                    intRow = 0
+                    Do While dt.Rows.Count <> intRow
                         ' Every age row starts at zero, so ages with no members still print with 0
                         ' counts. The header columns are copied onto every row.
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("副団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("分団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("副分団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("部長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("班長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("団員") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("年齢合計") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女副団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女分団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女副分団長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女部長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女班長") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女団員") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("女年齢合計") = 0
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("基準日") = str基準日
+                        dt.Rows(intRow).Item("団長") = 0
+                        dt.Rows(intRow).Item("副団長") = 0
+                        dt.Rows(intRow).Item("分団長") = 0
+                        dt.Rows(intRow).Item("副分団長") = 0
+                        dt.Rows(intRow).Item("部長") = 0
+                        dt.Rows(intRow).Item("班長") = 0
+                        dt.Rows(intRow).Item("団員") = 0
+                        dt.Rows(intRow).Item("年齢合計") = 0
+                        dt.Rows(intRow).Item("女団長") = 0
+                        dt.Rows(intRow).Item("女副団長") = 0
+                        dt.Rows(intRow).Item("女分団長") = 0
+                        dt.Rows(intRow).Item("女副分団長") = 0
+                        dt.Rows(intRow).Item("女部長") = 0
+                        dt.Rows(intRow).Item("女班長") = 0
+                        dt.Rows(intRow).Item("女団員") = 0
+                        dt.Rows(intRow).Item("女年齢合計") = 0
+                        dt.Rows(intRow).Item("基準日") = str基準日
                         ' cmuCNTN_association is still 0 here, so every row takes its names from
                         ' the first row of this query. An empty result throws and reaches the
                         ' outer error handler.
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("団体名") = rec.Rows(cmuCNTN_association).Item("団体名")
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("消防団名") = rec.Rows(cmuCNTN_association).Item("消防団名")
-                        dt.Rows(cmuSumSumSum_CNTN_association).Item("印刷日") = path
-                        cmuSumSumSum_CNTN_association = cmuSumSumSum_CNTN_association + 1
+                        dt.Rows(intRow).Item("団体名") = rec.Rows(cmuCNTN_association).Item("団体名")
+                        dt.Rows(intRow).Item("消防団名") = rec.Rows(cmuCNTN_association).Item("消防団名")
+                        dt.Rows(intRow).Item("印刷日") = path
+                        intRow = intRow + 1
 
                     Loop
 
@@ -260,33 +260,33 @@ Partial Friend Class frm3020統計印刷
                             Try
 
                                 'Where式の作成
-                                cmuSumSumSum_CNTN_association = 0
+                                intRow = 0
                                 For intLoop = 0 To dt.Rows.Count - 1 Step 1
                                     ' The clamped age is always between 17 and 65, so a matching
                                     ' 年齢キー row exists for every bucket.
                                     If dt.Rows(intLoop).Item("年齢キー") = Index3 Then
-                                        cmuSumSumSum_CNTN_association = intLoop
+                                        intRow = intLoop
                                         Exit For
                                     End If
                                 Next
 
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("団長") = 団長(1)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("副団長") = 団長(2)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("分団長") = 団長(3)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("副分団長") = 団長(4)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("部長") = 団長(5)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("班長") = 団長(6)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("団員") = 団長(7)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("年齢合計") = cmuSum_CNTN_association
+                                dt.Rows(intRow).Item("団長") = 団長(1)
+                                dt.Rows(intRow).Item("副団長") = 団長(2)
+                                dt.Rows(intRow).Item("分団長") = 団長(3)
+                                dt.Rows(intRow).Item("副分団長") = 団長(4)
+                                dt.Rows(intRow).Item("部長") = 団長(5)
+                                dt.Rows(intRow).Item("班長") = 団長(6)
+                                dt.Rows(intRow).Item("団員") = 団長(7)
+                                dt.Rows(intRow).Item("年齢合計") = cmuSum_CNTN_association
 
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女団長") = 女団長(1)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女副団長") = 女団長(2)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女分団長") = 女団長(3)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女副分団長") = 女団長(4)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女部長") = 女団長(5)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女班長") = 女団長(6)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女団員") = 女団長(7)
-                                dt.Rows(cmuSumSumSum_CNTN_association).Item("女年齢合計") = memb_sex
+                                dt.Rows(intRow).Item("女団長") = 女団長(1)
+                                dt.Rows(intRow).Item("女副団長") = 女団長(2)
+                                dt.Rows(intRow).Item("女分団長") = 女団長(3)
+                                dt.Rows(intRow).Item("女副分団長") = 女団長(4)
+                                dt.Rows(intRow).Item("女部長") = 女団長(5)
+                                dt.Rows(intRow).Item("女班長") = 女団長(6)
+                                dt.Rows(intRow).Item("女団員") = 女団長(7)
+                                dt.Rows(intRow).Item("女年齢合計") = memb_sex
 
                             Catch excep As Exception
                                 Throw excep
