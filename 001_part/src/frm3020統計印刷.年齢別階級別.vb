@@ -17,7 +17,7 @@ Partial Friend Class frm3020統計印刷
         Dim memb_sex As Integer
         Dim grade As String
         Dim Index As Integer
-        Dim cmuCNTN_association As Integer
+        Dim intRec As Integer
         Dim cmuSum_CNTN_association As Integer
         Dim i_新年齢 As Integer
         Dim i_年齢 As Integer
@@ -123,11 +123,11 @@ Partial Friend Class frm3020統計印刷
                         dt.Rows(intRow).Item("女団員") = 0
                         dt.Rows(intRow).Item("女年齢合計") = 0
                         dt.Rows(intRow).Item("基準日") = str基準日
-                        ' cmuCNTN_association is still 0 here, so every row takes its names from
+                        ' intRec is still 0 here, so every row takes its names from
                         ' the first row of this query. An empty result throws and reaches the
                         ' outer error handler.
-                        dt.Rows(intRow).Item("団体名") = rec.Rows(cmuCNTN_association).Item("団体名")
-                        dt.Rows(intRow).Item("消防団名") = rec.Rows(cmuCNTN_association).Item("消防団名")
+                        dt.Rows(intRow).Item("団体名") = rec.Rows(intRec).Item("団体名")
+                        dt.Rows(intRow).Item("消防団名") = rec.Rows(intRec).Item("消防団名")
                         dt.Rows(intRow).Item("印刷日") = path
                         intRow = intRow + 1
 
@@ -151,13 +151,13 @@ Partial Friend Class frm3020統計印刷
                            "ORDER BY T_団員.生年月日 DESC, T_団員.内部番号 "
 
                     rec = adoMdb.Query(grade)
-                    cmuCNTN_association = 0
-                    If rec.Rows.Count <> cmuCNTN_association Then
+                    intRec = 0
+                    If rec.Rows.Count <> intRec Then
                         '誕生日より基準日が小さいと年齢-1
-                        If VB6Format(imdte_年齢別基準日.Value, "MMdd") < VB6Format(rec.Rows(cmuCNTN_association).Item("生年月日"), "MMdd") Then
-                            i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(cmuCNTN_association).Item("生年月日"), DateTime), imdte_年齢別基準日.Value) - 1
+                        If VB6Format(imdte_年齢別基準日.Value, "MMdd") < VB6Format(rec.Rows(intRec).Item("生年月日"), "MMdd") Then
+                            i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(intRec).Item("生年月日"), DateTime), imdte_年齢別基準日.Value) - 1
                         Else
-                            i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(cmuCNTN_association).Item("生年月日"), DateTime), imdte_年齢別基準日.Value)
+                            i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(intRec).Item("生年月日"), DateTime), imdte_年齢別基準日.Value)
                         End If
                         '17歳以下は17歳のデータに加算
                         If i_年齢 < 18 Then
@@ -175,50 +175,50 @@ Partial Friend Class frm3020統計印刷
                         ' each age bucket forms one unbroken run. Each pass of this loop fills one
                         ' report row by assignment, not addition. If the sort order changed, a
                         ' bucket seen twice would overwrite its own earlier counts.
-                        Do While rec.Rows.Count <> cmuCNTN_association
+                        Do While rec.Rows.Count <> intRec
                             Index3 = i_新年齢
                             ' Collects every consecutive member whose clamped age equals Index3.
                             ' The next member's age is computed at the bottom, so the test here
                             ' looks one record ahead.
                             Do While i_新年齢 = Index3
 
-                                Select Case rec.Rows(cmuCNTN_association).Item("基本階級コード")
+                                Select Case rec.Rows(intRec).Item("基本階級コード")
                                     Case 1
                                         団長(1) = 団長(1) + 1
                                         ' A 性別 of False is counted in both the overall and the
                                         ' women's columns, so the women's counts are a subset of
                                         ' the overall counts.
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(1) = 女団長(1) + 1
                                         End If
                                     Case 2
                                         団長(2) = 団長(2) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(2) = 女団長(2) + 1
                                         End If
                                     Case 3
                                         団長(3) = 団長(3) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(3) = 女団長(3) + 1
                                         End If
                                     Case 4
                                         団長(4) = 団長(4) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(4) = 女団長(4) + 1
                                         End If
                                     Case 5
                                         団長(5) = 団長(5) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(5) = 女団長(5) + 1
                                         End If
                                     Case 6
                                         団長(6) = 団長(6) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(6) = 女団長(6) + 1
                                         End If
                                     Case 7
                                         団長(7) = 団長(7) + 1
-                                        If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                        If rec.Rows(intRec).Item("性別") = False Then
                                             女団長(7) = 女団長(7) + 1
                                         End If
 
@@ -229,21 +229,21 @@ Partial Friend Class frm3020統計印刷
                                 ' 1 to 7 add nothing to the rank columns but still add to these
                                 ' totals.
                                 cmuSum_CNTN_association = cmuSum_CNTN_association + i_年齢
-                                If rec.Rows(cmuCNTN_association).Item("性別") = False Then
+                                If rec.Rows(intRec).Item("性別") = False Then
                                     memb_sex = memb_sex + i_年齢
                                 End If
-                                cmuCNTN_association = cmuCNTN_association + 1
+                                intRec = intRec + 1
 
                                 ' Stops before reading past the last record. i_新年齢 keeps its old
                                 ' value, and the outer loop then ends on the row count.
-                                If rec.Rows.Count = cmuCNTN_association Then
+                                If rec.Rows.Count = intRec Then
                                     Exit Do
                                 End If
 
-                                If VB6Format(imdte_年齢別基準日.Value, "MMdd") < VB6Format(rec.Rows(cmuCNTN_association).Item("生年月日"), "MMdd") Then
-                                    i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(cmuCNTN_association).Item("生年月日"), DateTime), imdte_年齢別基準日.Value) - 1
+                                If VB6Format(imdte_年齢別基準日.Value, "MMdd") < VB6Format(rec.Rows(intRec).Item("生年月日"), "MMdd") Then
+                                    i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(intRec).Item("生年月日"), DateTime), imdte_年齢別基準日.Value) - 1
                                 Else
-                                    i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(cmuCNTN_association).Item("生年月日"), DateTime), imdte_年齢別基準日.Value)
+                                    i_年齢 = DateDiff(DateInterval.Year, CType(rec.Rows(intRec).Item("生年月日"), DateTime), imdte_年齢別基準日.Value)
                                 End If
 
                                 If i_年齢 < 18 Then
