@@ -18,7 +18,7 @@ Partial Friend Class frm3020統計印刷
         Dim grade As String
         Dim Index As Integer
         Dim intRec As Integer
-        Dim cmuSum_CNTN_association As Integer
+        Dim int年齢合計 As Integer
         Dim i_新年齢 As Integer
         Dim i_年齢 As Integer
         Dim Index3 As Integer
@@ -228,7 +228,7 @@ Partial Friend Class frm3020統計印刷
                                 ' 65, and that row's 年齢合計 is 136. Members whose 基本階級コード is outside
                                 ' 1 to 7 add nothing to the rank columns but still add to these
                                 ' totals.
-                                cmuSum_CNTN_association = cmuSum_CNTN_association + i_年齢
+                                int年齢合計 = int年齢合計 + i_年齢
                                 If rec.Rows(intRec).Item("性別") = False Then
                                     memb_sex = memb_sex + i_年齢
                                 End If
@@ -277,7 +277,7 @@ Partial Friend Class frm3020統計印刷
                                 dt.Rows(intRow).Item("部長") = 団長(5)
                                 dt.Rows(intRow).Item("班長") = 団長(6)
                                 dt.Rows(intRow).Item("団員") = 団長(7)
-                                dt.Rows(intRow).Item("年齢合計") = cmuSum_CNTN_association
+                                dt.Rows(intRow).Item("年齢合計") = int年齢合計
 
                                 dt.Rows(intRow).Item("女団長") = 女団長(1)
                                 dt.Rows(intRow).Item("女副団長") = 女団長(2)
@@ -301,7 +301,7 @@ Partial Friend Class frm3020統計印刷
                                 女団長(Index) = 0
                             Next Index
 
-                            cmuSum_CNTN_association = 0
+                            int年齢合計 = 0
                             memb_sex = 0
 
                         Loop
