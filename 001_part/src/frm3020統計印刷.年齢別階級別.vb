@@ -14,7 +14,7 @@ Partial Friend Class frm3020統計印刷
         Dim dt As DataTable = Nothing
         Dim dr As DataRow = Nothing
         Dim rec As DataTable = Nothing
-        Dim memb_sex As Integer
+        Dim int女年齢合計 As Integer
         Dim grade As String
         Dim Index As Integer
         Dim intRec As Integer
@@ -230,7 +230,7 @@ Partial Friend Class frm3020統計印刷
                                 ' totals.
                                 int年齢合計 = int年齢合計 + i_年齢
                                 If rec.Rows(intRec).Item("性別") = False Then
-                                    memb_sex = memb_sex + i_年齢
+                                    int女年齢合計 = int女年齢合計 + i_年齢
                                 End If
                                 intRec = intRec + 1
 
@@ -286,7 +286,7 @@ Partial Friend Class frm3020統計印刷
                                 dt.Rows(intRow).Item("女部長") = 女団長(5)
                                 dt.Rows(intRow).Item("女班長") = 女団長(6)
                                 dt.Rows(intRow).Item("女団員") = 女団長(7)
-                                dt.Rows(intRow).Item("女年齢合計") = memb_sex
+                                dt.Rows(intRow).Item("女年齢合計") = int女年齢合計
 
                             Catch excep As Exception
                                 Throw excep
@@ -302,7 +302,7 @@ Partial Friend Class frm3020統計印刷
                             Next Index
 
                             int年齢合計 = 0
-                            memb_sex = 0
+                            int女年齢合計 = 0
 
                         Loop
                     End If
