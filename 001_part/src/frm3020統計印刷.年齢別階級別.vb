@@ -15,7 +15,7 @@ Partial Friend Class frm3020統計印刷
         Dim dr As DataRow = Nothing
         Dim rec As DataTable = Nothing
         Dim int女年齢合計 As Integer
-        Dim grade As String
+        Dim strSQL As String
         Dim Index As Integer
         Dim intRec As Integer
         Dim int年齢合計 As Integer
@@ -98,9 +98,9 @@ Partial Friend Class frm3020統計印刷
                 Try
                     ' Only 消防団コード restricts this join of T_団体 and T_消防団. Only its first row is
                     ' read below.
-                    grade = "SELECT T_団体.団体名,T_消防団.消防団名 FROM   T_団体,T_消防団 WHERE 消防団コード = " & gstr消防団コード
+                    strSQL = "SELECT T_団体.団体名,T_消防団.消防団名 FROM   T_団体,T_消防団 WHERE 消防団コード = " & gstr消防団コード
 
-                    rec = adoMdb.Query(grade)
+                    rec = adoMdb.Query(strSQL)
 
                     intRow = 0
                     Do While dt.Rows.Count <> intRow
@@ -141,7 +141,7 @@ Partial Friend Class frm3020統計印刷
 
                 End Try
                 Try
-                    grade = "SELECT T_団員.内部番号,T_団員.性別,T_団員.生年月日,T_階級コード.基本階級コード " & _
+                    strSQL = "SELECT T_団員.内部番号,T_団員.性別,T_団員.生年月日,T_階級コード.基本階級コード " & _
                             "FROM   T_団員,T_勤務情報,T_階級コード " & _
                             "WHERE  T_団員.内部番号 = T_勤務情報.内部番号 AND " & _
                             "   T_階級コード.階級コード = T_勤務情報.階級コード AND " & _
@@ -150,7 +150,7 @@ Partial Friend Class frm3020統計印刷
                             "    (T_勤務情報.至勤務期間 IS NULL) or (T_勤務情報.至勤務期間 = #" & VB6Format(imdte_年齢別基準日.Value, "M/d/yyyy") & "# and T_勤務情報.退職フラグ = False )) " & _
                            "ORDER BY T_団員.生年月日 DESC, T_団員.内部番号 "
 
-                    rec = adoMdb.Query(grade)
+                    rec = adoMdb.Query(strSQL)
                     intRec = 0
                     If rec.Rows.Count <> intRec Then
                         '誕生日より基準日が小さいと年齢-1
