@@ -8,7 +8,7 @@ Partial Friend Class frm3020統計印刷
     Inherits System.Windows.Forms.Form
 
     Private Sub cmd_年齢別出力_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_年齢別出力.Click
-        Dim path As String
+        Dim str印刷日 As String
         Dim adoMdb As MdbAccess = New MdbAccess
         Dim ds As DataSet = New DataSet
         Dim dt As DataTable = Nothing
@@ -63,10 +63,10 @@ Partial Friend Class frm3020統計印刷
 
             '印刷日
             If chk_印刷日.CheckState = CheckState.Checked Then
-                path = JpnFormat(Now, "yyyy/MM/dd HH:mm:ss", "ggge年M月d日 H時m分")
+                str印刷日 = JpnFormat(Now, "yyyy/MM/dd HH:mm:ss", "ggge年M月d日 H時m分")
             Else
                 ' Without a print date the column holds a single space.
-                path = " "
+                str印刷日 = " "
             End If
 
             Dim str基準日 As String
@@ -128,7 +128,7 @@ Partial Friend Class frm3020統計印刷
                         ' outer error handler.
                         dt.Rows(intRow).Item("団体名") = rec.Rows(intRec).Item("団体名")
                         dt.Rows(intRow).Item("消防団名") = rec.Rows(intRec).Item("消防団名")
-                        dt.Rows(intRow).Item("印刷日") = path
+                        dt.Rows(intRow).Item("印刷日") = str印刷日
                         intRow = intRow + 1
 
                     Loop
