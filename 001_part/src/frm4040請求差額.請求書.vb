@@ -32,7 +32,7 @@ Partial Friend Class frm4040請求差額
 
         Dim DataSet1 As New DataSet
 
-        Dim Knaiff As Boolean
+        Dim bln団体相違 As Boolean
         Dim Agyny As String
         Dim intTuaipg As Integer
         Dim intDaiikpg As Integer
@@ -292,9 +292,9 @@ Partial Friend Class frm4040請求差額
                     SQLstmt = "SELECT * FROM T_団体 "
                     Tbl = db.Query(SQLstmt)
                     If Tbl.Rows(0)("請求団体コード") <> Tbl.Rows(0)("調書証明団体コード") Then
-                        Knaiff = True
+                        bln団体相違 = True
                     Else
-                        Knaiff = False
+                        bln団体相違 = False
                     End If
 
                 Catch ex As Exception
@@ -1583,13 +1583,13 @@ Partial Friend Class frm4040請求差額
                 Dim prtID() As Integer
 
                 ' prtID grows by one element per report. The difference payment notice always
-                ' comes first. The internal transfer notice follows when Knaiff is True, then the
+                ' comes first. The internal transfer notice follows when bln団体相違 is True, then the
                 ' personal record when its box is checked. ReDim Preserve to the old Length adds
                 ' exactly one slot.
                 ReDim Preserve prtID(0)
                 prtID(prtID.Length - 1) = gp_ReportEnum.p4030_差額支給決定通知書
 
-                If Knaiff = True Then
+                If bln団体相違 = True Then
                     ReDim Preserve prtID(prtID.Length)
                     prtID(prtID.Length - 1) = gp_ReportEnum.p4040_内部振替額決定通知書
                 End If
