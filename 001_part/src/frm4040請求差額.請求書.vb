@@ -33,7 +33,7 @@ Partial Friend Class frm4040請求差額
         Dim DataSet1 As New DataSet
 
         Dim bln団体相違 As Boolean
-        Dim Agyny As String
+        Dim str印刷日 As String
         Dim intTuaipg As Integer
         Dim intDaiikpg As Integer
         Dim intTkaiknt As Integer
@@ -307,9 +307,9 @@ Partial Friend Class frm4040請求差額
                 End Try
 
                 If Me.chk_印刷日.CheckState = CheckState.Checked Then
-                    Agyny = JpnFormat(Now, "yyyy/MM/dd HH:mm:ss", "ggge年M月d日 H時m分")
+                    str印刷日 = JpnFormat(Now, "yyyy/MM/dd HH:mm:ss", "ggge年M月d日 H時m分")
                 Else
-                    Agyny = ""
+                    str印刷日 = ""
                 End If
 
                 ' *
@@ -480,10 +480,10 @@ Partial Friend Class frm4040請求差額
                         Row61("責任者役職") = Tbl.Rows(0)("責任者役職")
                         Row61("責任者氏名") = Tbl.Rows(0)("責任者氏名")
 
-                        If Agyny = "" Then
+                        If str印刷日 = "" Then
                             Row61("印刷日") = DBNull.Value
                         Else
-                            Row61("印刷日") = Agyny
+                            Row61("印刷日") = str印刷日
                         End If
 
                         Tbl61.Rows.Add(Row61)
@@ -647,10 +647,10 @@ Partial Friend Class frm4040請求差額
                             Row("生年月日") = Tbl1.Rows(0)("生年月日")
                             Row61("生年月日") = JpnFormat(Tbl1.Rows(0)("生年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
-                            If Agyny = "" Then
+                            If str印刷日 = "" Then
                                 Row61("印刷日") = DBNull.Value
                             Else
-                                Row61("印刷日") = Agyny
+                                Row61("印刷日") = str印刷日
                             End If
 
                             ' Retirement details, base rank and totals go on page 1 only.
