@@ -50,7 +50,7 @@ Partial Friend Class frm4040請求差額
         Dim int差額 As Integer
 
         Dim ssi As Integer
-        Dim ssdp As Integer
+        Dim int勤務行 As Integer
         Dim ssde As Integer
         Dim ssyh As Integer
         Dim ssrc As Integer
@@ -565,7 +565,7 @@ Partial Friend Class frm4040請求差額
                     ' deduction.
                     DataTableSql(Tbl11, "至 <= #" & VB6Format(fdte退職年月日, "yyyy/MM/dd") & "# AND 区分フラグ = " & "False", "自", "ASC")
 
-                    ssdp = Tbl.Rows.Count - 1
+                    int勤務行 = Tbl.Rows.Count - 1
                     ssde = 0
 
 
@@ -573,7 +573,7 @@ Partial Friend Class frm4040請求差額
                     ' deduction rows. The loop ends only when both cursors have reached their row
                     ' counts. A member with 10 service rows and 3 deductions gets two pages, and
                     ' the second page has no deductions.
-                    Do While Not (Tbl.Rows.Count = ssdp And Tbl12.Rows.Count = ssde)
+                    Do While Not (Tbl.Rows.Count = int勤務行 And Tbl12.Rows.Count = ssde)
 
                         Try
                             '// 個人調書データセットの作成
@@ -676,33 +676,33 @@ Partial Friend Class frm4040請求差額
                                     Row61("直近退職年月日") = JpnFormat(fdte直近退職日, "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("号")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("号")) = True Then
                                     Row("号") = DBNull.Value
                                     Row61("号") = DBNull.Value
                                 Else
-                                    Row("号") = Tbl.Rows(ssdp)("号")
-                                    Row61("号") = Tbl.Rows(ssdp)("号")
+                                    Row("号") = Tbl.Rows(int勤務行)("号")
+                                    Row61("号") = Tbl.Rows(int勤務行)("号")
                                 End If
 
                                 'データセット用追加
-                                If IsDBNullEx(Tbl.Rows(ssdp)("続柄コード1")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("続柄コード1")) = True Then
                                     Row("続柄コード1") = DBNull.Value
                                 Else
-                                    Row("続柄コード1") = Tbl.Rows(ssdp)("続柄コード1")
+                                    Row("続柄コード1") = Tbl.Rows(int勤務行)("続柄コード1")
                                     ' Only the report row gets the relation name, and the saved
                                     ' row keeps the code. When a code is DBNull, its name and 続柄氏名
                                     ' are left unset.
-                                    Row61("続柄名1") = GetRelationName(db, Tbl.Rows(ssdp)("続柄コード1"))
-                                    Row("続柄氏名1") = Tbl.Rows(ssdp)("氏名1")
-                                    Row61("続柄氏名1") = Tbl.Rows(ssdp)("氏名1")
+                                    Row61("続柄名1") = GetRelationName(db, Tbl.Rows(int勤務行)("続柄コード1"))
+                                    Row("続柄氏名1") = Tbl.Rows(int勤務行)("氏名1")
+                                    Row61("続柄氏名1") = Tbl.Rows(int勤務行)("氏名1")
                                 End If
-                                If IsDBNullEx(Tbl.Rows(ssdp)("続柄コード2")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("続柄コード2")) = True Then
                                     Row("続柄コード2") = DBNull.Value
                                 Else
-                                    Row("続柄コード2") = Tbl.Rows(ssdp)("続柄コード2")
-                                    Row61("続柄名2") = GetRelationName(db, Tbl.Rows(ssdp)("続柄コード2"))
-                                    Row("続柄氏名2") = Tbl.Rows(ssdp)("氏名2")
-                                    Row61("続柄氏名2") = Tbl.Rows(ssdp)("氏名2")
+                                    Row("続柄コード2") = Tbl.Rows(int勤務行)("続柄コード2")
+                                    Row61("続柄名2") = GetRelationName(db, Tbl.Rows(int勤務行)("続柄コード2"))
+                                    Row("続柄氏名2") = Tbl.Rows(int勤務行)("氏名2")
+                                    Row61("続柄氏名2") = Tbl.Rows(int勤務行)("氏名2")
                                 End If
 
                                 Row("請求基礎階級コード") = gint退職階級
@@ -752,7 +752,7 @@ Partial Friend Class frm4040請求差額
 
                                 ' Page 1 has read the last service row, so the slots below restart
                                 ' from the first row.
-                                ssdp = 0
+                                int勤務行 = 0
 
                             End If
 
@@ -794,27 +794,27 @@ Partial Friend Class frm4040請求差額
                             Row61("団員ページ") = intDtiinksd
 
                             ' Each of the eight slots takes the next service row if any remain.
-                            ' ssdp moves only when a slot is filled, so a short last page leaves
+                            ' int勤務行 moves only when a slot is filled, so a short last page leaves
                             ' the later slots empty.
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード1") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名1") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ1") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ1") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間1") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間1") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード1") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名1") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ1") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ1") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間1") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間1") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間1") = DBNull.Value
                                     Row61("至勤務期間1") = DBNull.Value
                                 Else
-                                    Row("至勤務期間1") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間1") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間1") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間1") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
                                 ' Rank codes 1 to 7 count as standard. Any other code is marked
                                 ' 準則外, and its rank name is printed instead.
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック1") = False
                                     Row61("準則外階級チェック1") = False
                                     Row("準則外階級名1") = DBNull.Value
@@ -822,22 +822,22 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック1") = True
                                     Row61("準則外階級チェック1") = True
-                                    Row("準則外階級名1") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名1") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名1") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名1") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '' 日数計算処理
 
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     ' Months count both the start month and the end month. A
                                     ' period from April of year Y to March of year Y+5 gives 5*12
                                     ' + 3 - 4 + 1 = 60, shown as 5 years 0 months. ssyh is only
                                     ' the difference of the calendar years.
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(dte退職年月, "yyyyM") = VB6Format(Row("自勤務期間1"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数1") = Int(ssrc / 12)
@@ -854,26 +854,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数1") = 0
                                     Row61("勤務月数1") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード2") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名2") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ2") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ2") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間2") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間2") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード2") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名2") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ2") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ2") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間2") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間2") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間2") = DBNull.Value
                                     Row61("至勤務期間2") = DBNull.Value
                                 Else
-                                    Row("至勤務期間2") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間2") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間2") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間2") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック2") = False
                                     Row61("準則外階級チェック2") = False
                                     Row("準則外階級名2") = DBNull.Value
@@ -881,20 +881,20 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック2") = True
                                     Row61("準則外階級チェック2") = True
-                                    Row("準則外階級名2") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名2") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名2") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名2") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     ' Same rule as slot 1, but the previous period is slot 1 of
                                     ' this row. When period 2 starts in the month period 1 ended,
                                     ' 60 becomes 59 so the shared month is not counted twice.
                                     If VB6Format(Row("至勤務期間1"), "yyyyM") = VB6Format(Row("自勤務期間2"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数2") = Int(ssrc / 12)
@@ -909,26 +909,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数2") = 0
                                     Row61("勤務月数2") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード3") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名3") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ3") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ3") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間3") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間3") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード3") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名3") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ3") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ3") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間3") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間3") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間3") = DBNull.Value
                                     Row61("至勤務期間3") = DBNull.Value
                                 Else
-                                    Row("至勤務期間3") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間3") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間3") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間3") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック3") = False
                                     Row61("準則外階級チェック3") = False
                                     Row("準則外階級名3") = DBNull.Value
@@ -936,17 +936,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック3") = True
                                     Row61("準則外階級チェック3") = True
-                                    Row("準則外階級名3") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名3") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名3") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名3") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間2"), "yyyyM") = VB6Format(Row("自勤務期間3"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数3") = Int(ssrc / 12)
@@ -961,26 +961,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数3") = 0
                                     Row61("勤務月数3") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード4") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名4") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ4") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ4") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間4") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間4") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード4") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名4") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ4") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ4") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間4") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間4") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間4") = DBNull.Value
                                     Row61("至勤務期間4") = DBNull.Value
                                 Else
-                                    Row("至勤務期間4") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間4") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間4") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間4") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック4") = False
                                     Row61("準則外階級チェック4") = False
                                     Row("準則外階級名4") = DBNull.Value
@@ -988,17 +988,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック4") = True
                                     Row61("準則外階級チェック4") = True
-                                    Row("準則外階級名4") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名4") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名4") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名4") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間3"), "yyyyM") = VB6Format(Row("自勤務期間4"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数4") = Int(ssrc / 12)
@@ -1013,26 +1013,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数4") = 0
                                     Row61("勤務月数4") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード5") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名5") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ5") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ5") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間5") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間5") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード5") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名5") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ5") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ5") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間5") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間5") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間5") = DBNull.Value
                                     Row61("至勤務期間5") = DBNull.Value
                                 Else
-                                    Row("至勤務期間5") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間5") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間5") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間5") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック5") = False
                                     Row61("準則外階級チェック5") = False
                                     Row("準則外階級名5") = DBNull.Value
@@ -1040,17 +1040,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック5") = True
                                     Row61("準則外階級チェック5") = True
-                                    Row("準則外階級名5") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名5") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名5") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名5") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間4"), "yyyyM") = VB6Format(Row("自勤務期間5"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数5") = Int(ssrc / 12)
@@ -1065,26 +1065,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数5") = 0
                                     Row61("勤務月数5") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード6") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名6") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ6") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ6") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間6") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間6") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード6") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名6") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ6") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ6") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間6") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間6") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間6") = DBNull.Value
                                     Row61("至勤務期間6") = DBNull.Value
                                 Else
-                                    Row("至勤務期間6") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間6") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間6") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間6") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック6") = False
                                     Row61("準則外階級チェック6") = False
                                     Row("準則外階級名6") = DBNull.Value
@@ -1092,17 +1092,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック6") = True
                                     Row61("準則外階級チェック6") = True
-                                    Row("準則外階級名6") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名6") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名6") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名6") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間5"), "yyyyM") = VB6Format(Row("自勤務期間6"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数6") = Int(ssrc / 12)
@@ -1117,26 +1117,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数6") = 0
                                     Row61("勤務月数6") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード7") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名7") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ7") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ7") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間7") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間7") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード7") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名7") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ7") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ7") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間7") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間7") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間7") = DBNull.Value
                                     Row61("至勤務期間7") = DBNull.Value
                                 Else
-                                    Row("至勤務期間7") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間7") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間7") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間7") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック7") = False
                                     Row61("準則外階級チェック7") = False
                                     Row("準則外階級名7") = DBNull.Value
@@ -1144,17 +1144,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック7") = True
                                     Row61("準則外階級チェック7") = True
-                                    Row("準則外階級名7") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名7") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名7") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名7") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間6"), "yyyyM") = VB6Format(Row("自勤務期間7"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数7") = Int(ssrc / 12)
@@ -1169,26 +1169,26 @@ Partial Friend Class frm4040請求差額
                                     Row61("勤務年数7") = 0
                                     Row61("勤務月数7") = 0
                                 End If
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
-                            If Tbl.Rows.Count <> ssdp Then
-                                Row("基礎階級コード8") = Tbl.Rows(ssdp)("基本階級コード")
-                                Row61("基礎階級名8") = GetBaseRankName(db, Tbl.Rows(ssdp)("基本階級コード"))
-                                Row("再入団フラグ8") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row61("再入団フラグ8") = Tbl.Rows(ssdp)("再入団フラグ")
-                                Row("自勤務期間8") = Tbl.Rows(ssdp)("自勤務期間")
-                                Row61("自勤務期間8") = JpnFormat(Tbl.Rows(ssdp)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                            If Tbl.Rows.Count <> int勤務行 Then
+                                Row("基礎階級コード8") = Tbl.Rows(int勤務行)("基本階級コード")
+                                Row61("基礎階級名8") = GetBaseRankName(db, Tbl.Rows(int勤務行)("基本階級コード"))
+                                Row("再入団フラグ8") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row61("再入団フラグ8") = Tbl.Rows(int勤務行)("再入団フラグ")
+                                Row("自勤務期間8") = Tbl.Rows(int勤務行)("自勤務期間")
+                                Row61("自勤務期間8") = JpnFormat(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl.Rows(ssdp)("至勤務期間")) = True Then
+                                If IsDBNullEx(Tbl.Rows(int勤務行)("至勤務期間")) = True Then
                                     Row("至勤務期間8") = DBNull.Value
                                     Row61("至勤務期間8") = DBNull.Value
                                 Else
-                                    Row("至勤務期間8") = Tbl.Rows(ssdp)("至勤務期間")
-                                    Row61("至勤務期間8") = JpnFormat(Tbl.Rows(ssdp)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至勤務期間8") = Tbl.Rows(int勤務行)("至勤務期間")
+                                    Row61("至勤務期間8") = JpnFormat(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
-                                If Tbl.Rows(ssdp)("階級コード") >= 1 And Tbl.Rows(ssdp)("階級コード") <= 7 Then
+                                If Tbl.Rows(int勤務行)("階級コード") >= 1 And Tbl.Rows(int勤務行)("階級コード") <= 7 Then
                                     Row("準則外階級チェック8") = False
                                     Row61("準則外階級チェック8") = False
                                     Row("準則外階級名8") = DBNull.Value
@@ -1196,17 +1196,17 @@ Partial Friend Class frm4040請求差額
                                 Else
                                     Row("準則外階級チェック8") = True
                                     Row61("準則外階級チェック8") = True
-                                    Row("準則外階級名8") = Tbl.Rows(ssdp)("階級名")
-                                    Row61("準則外階級名8") = Tbl.Rows(ssdp)("階級名")
+                                    Row("準則外階級名8") = Tbl.Rows(int勤務行)("階級名")
+                                    Row61("準則外階級名8") = Tbl.Rows(int勤務行)("階級名")
                                 End If
 
                                 '// 日数計算処理
-                                If Tbl.Rows(ssdp)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "yyyy")
+                                If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
+                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間7"), "yyyyM") = VB6Format(Row("自勤務期間8"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM")
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(ssdp)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(ssdp)("自勤務期間"), "MM") + 1
+                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数8") = Int(ssrc / 12)
@@ -1224,9 +1224,9 @@ Partial Friend Class frm4040請求差額
 
                                 ' Kept so that slot 1 on the next page can compare its start month
                                 ' with this end date.
-                                dte退職年月 = Tbl.Rows(ssdp)("至勤務期間")
+                                dte退職年月 = Tbl.Rows(int勤務行)("至勤務期間")
 
-                                ssdp = ssdp + 1
+                                int勤務行 = int勤務行 + 1
                             End If
 
                             Tbl41.Rows.Add(Row)
