@@ -51,7 +51,7 @@ Partial Friend Class frm4040請求差額
 
         Dim ssi As Integer
         Dim int勤務行 As Integer
-        Dim ssde As Integer
+        Dim int除算行 As Integer
         Dim ssyh As Integer
         Dim ssrc As Integer
 
@@ -566,14 +566,14 @@ Partial Friend Class frm4040請求差額
                     DataTableSql(Tbl11, "至 <= #" & VB6Format(fdte退職年月日, "yyyy/MM/dd") & "# AND 区分フラグ = " & "False", "自", "ASC")
 
                     int勤務行 = Tbl.Rows.Count - 1
-                    ssde = 0
+                    int除算行 = 0
 
 
                     ' Each pass writes one page holding up to eight service rows and up to four
                     ' deduction rows. The loop ends only when both cursors have reached their row
                     ' counts. A member with 10 service rows and 3 deductions gets two pages, and
                     ' the second page has no deductions.
-                    Do While Not (Tbl.Rows.Count = int勤務行 And Tbl12.Rows.Count = ssde)
+                    Do While Not (Tbl.Rows.Count = int勤務行 And Tbl12.Rows.Count = int除算行)
 
                         Try
                             '// 個人調書データセットの作成
@@ -1263,33 +1263,33 @@ Partial Friend Class frm4040請求差額
                             Row61("団員ページ") = intDtiinksd
 
                             ' Same pattern for up to four deduction slots per page, driven by
-                            ' ssde.
-                            If Tbl12.Rows.Count <> ssde Then
+                            ' int除算行.
+                            If Tbl12.Rows.Count <> int除算行 Then
 
                                 ' Reason codes 1, 2 and 8 are stored as they are, and every other
                                 ' code is stored as 9. The report row keeps only the reason name.
-                                If Tbl12.Rows(ssde)("除算理由コード") = 1 Or Tbl12.Rows(ssde)("除算理由コード") = 2 Or Tbl12.Rows(ssde)("除算理由コード") = 8 Then
-                                    Row("除算理由コード1") = Tbl12.Rows(ssde)("除算理由コード")
+                                If Tbl12.Rows(int除算行)("除算理由コード") = 1 Or Tbl12.Rows(int除算行)("除算理由コード") = 2 Or Tbl12.Rows(int除算行)("除算理由コード") = 8 Then
+                                    Row("除算理由コード1") = Tbl12.Rows(int除算行)("除算理由コード")
                                 Else
                                     Row("除算理由コード1") = 9
                                 End If
 
-                                Row("除算理由名1") = Tbl12.Rows(ssde)("除算理由名")
-                                Row61("除算理由名1") = Tbl12.Rows(ssde)("除算理由名")
-                                Row("自除算期間1") = Tbl12.Rows(ssde)("自除算年月日")
-                                Row61("自除算期間1") = JpnFormat(Tbl12.Rows(ssde)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                Row("除算理由名1") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row61("除算理由名1") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row("自除算期間1") = Tbl12.Rows(int除算行)("自除算年月日")
+                                Row61("自除算期間1") = JpnFormat(Tbl12.Rows(int除算行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl12.Rows(ssde)("至除算年月日")) = True Then
+                                If IsDBNullEx(Tbl12.Rows(int除算行)("至除算年月日")) = True Then
                                     Row("至除算期間1") = DBNull.Value
                                     Row61("至除算期間1") = DBNull.Value
                                 Else
-                                    Row("至除算期間1") = Tbl12.Rows(ssde)("至除算年月日")
-                                    Row61("至除算期間1") = JpnFormat(Tbl12.Rows(ssde)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至除算期間1") = Tbl12.Rows(int除算行)("至除算年月日")
+                                    Row61("至除算期間1") = JpnFormat(Tbl12.Rows(int除算行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
                                 End If
 
                                 '' 日数計算処理
-                                If Tbl12.Rows(ssde)("至除算年月日") > fdte直近退職日 Then
+                                If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     ' Deduction months are the sum of 月数 over T_階級算出 rows lying
                                     ' entirely inside this deduction period. A row that only
                                     ' partly overlaps adds nothing. Rows of 12, 12 and 6 months
@@ -1299,7 +1299,7 @@ Partial Friend Class frm4040請求差額
                                     Do While (Tbl11.Rows.Count <> ssi)
                                         ' Both bounds are compared as eight-digit yyyyMMdd text,
                                         ' which sorts in the same order as the dates.
-                                        If VB6Format(Tbl12.Rows(ssde)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(ssde)("至除算年月日"), "yyyyMMdd") Then
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
                                             int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
                                         End If
                                         ssi = ssi + 1
@@ -1315,36 +1315,36 @@ Partial Friend Class frm4040請求差額
                                     Row61("除算月数1") = 0
                                 End If
 
-                                ssde = ssde + 1
+                                int除算行 = int除算行 + 1
                             End If
 
-                            If Tbl12.Rows.Count <> ssde Then
+                            If Tbl12.Rows.Count <> int除算行 Then
 
-                                If Tbl12.Rows(ssde)("除算理由コード") = 1 Or Tbl12.Rows(ssde)("除算理由コード") = 2 Or Tbl12.Rows(ssde)("除算理由コード") = 8 Then
-                                    Row("除算理由コード2") = Tbl12.Rows(ssde)("除算理由コード")
+                                If Tbl12.Rows(int除算行)("除算理由コード") = 1 Or Tbl12.Rows(int除算行)("除算理由コード") = 2 Or Tbl12.Rows(int除算行)("除算理由コード") = 8 Then
+                                    Row("除算理由コード2") = Tbl12.Rows(int除算行)("除算理由コード")
                                 Else
                                     Row("除算理由コード2") = 9
                                 End If
 
-                                Row("除算理由名2") = Tbl12.Rows(ssde)("除算理由名")
-                                Row61("除算理由名2") = Tbl12.Rows(ssde)("除算理由名")
-                                Row("自除算期間2") = Tbl12.Rows(ssde)("自除算年月日")
-                                Row61("自除算期間2") = JpnFormat(Tbl12.Rows(ssde)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                Row("除算理由名2") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row61("除算理由名2") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row("自除算期間2") = Tbl12.Rows(int除算行)("自除算年月日")
+                                Row61("自除算期間2") = JpnFormat(Tbl12.Rows(int除算行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl12.Rows(ssde)("至除算年月日")) = True Then
+                                If IsDBNullEx(Tbl12.Rows(int除算行)("至除算年月日")) = True Then
                                     Row("至除算期間2") = DBNull.Value
                                     Row61("至除算期間2") = DBNull.Value
                                 Else
-                                    Row("至除算期間2") = Tbl12.Rows(ssde)("至除算年月日")
-                                    Row61("至除算期間2") = JpnFormat(Tbl12.Rows(ssde)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至除算期間2") = Tbl12.Rows(int除算行)("至除算年月日")
+                                    Row61("至除算期間2") = JpnFormat(Tbl12.Rows(int除算行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
                                 '' 日数計算処理
-                                If Tbl12.Rows(ssde)("至除算年月日") > fdte直近退職日 Then
+                                If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
                                     ssi = 0
                                     Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(ssde)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(ssde)("至除算年月日"), "yyyyMMdd") Then
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
                                             int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
                                         End If
                                         ssi = ssi + 1
@@ -1359,37 +1359,37 @@ Partial Friend Class frm4040請求差額
                                     Row61("除算年数2") = 0
                                     Row61("除算月数2") = 0
                                 End If
-                                ssde = ssde + 1
+                                int除算行 = int除算行 + 1
                             End If
 
-                            If Tbl12.Rows.Count <> ssde Then
+                            If Tbl12.Rows.Count <> int除算行 Then
 
-                                If Tbl12.Rows(ssde)("除算理由コード") = 1 Or Tbl12.Rows(ssde)("除算理由コード") = 2 Or Tbl12.Rows(ssde)("除算理由コード") = 8 Then
-                                    Row("除算理由コード3") = Tbl12.Rows(ssde)("除算理由コード")
+                                If Tbl12.Rows(int除算行)("除算理由コード") = 1 Or Tbl12.Rows(int除算行)("除算理由コード") = 2 Or Tbl12.Rows(int除算行)("除算理由コード") = 8 Then
+                                    Row("除算理由コード3") = Tbl12.Rows(int除算行)("除算理由コード")
                                 Else
                                     Row("除算理由コード3") = 9
                                 End If
 
-                                Row("除算理由名3") = Tbl12.Rows(ssde)("除算理由名")
-                                Row61("除算理由名3") = Tbl12.Rows(ssde)("除算理由名")
+                                Row("除算理由名3") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row61("除算理由名3") = Tbl12.Rows(int除算行)("除算理由名")
 
-                                Row("自除算期間3") = Tbl12.Rows(ssde)("自除算年月日")
-                                Row61("自除算期間3") = JpnFormat(Tbl12.Rows(ssde)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                Row("自除算期間3") = Tbl12.Rows(int除算行)("自除算年月日")
+                                Row61("自除算期間3") = JpnFormat(Tbl12.Rows(int除算行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl12.Rows(ssde)("至除算年月日")) = True Then
+                                If IsDBNullEx(Tbl12.Rows(int除算行)("至除算年月日")) = True Then
                                     Row("至除算期間3") = DBNull.Value
                                     Row61("至除算期間3") = DBNull.Value
                                 Else
-                                    Row("至除算期間3") = Tbl12.Rows(ssde)("至除算年月日")
-                                    Row61("至除算期間3") = JpnFormat(Tbl12.Rows(ssde)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至除算期間3") = Tbl12.Rows(int除算行)("至除算年月日")
+                                    Row61("至除算期間3") = JpnFormat(Tbl12.Rows(int除算行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
                                 '' 日数計算処理
-                                If Tbl12.Rows(ssde)("至除算年月日") > fdte直近退職日 Then
+                                If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
                                     ssi = 0
                                     Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(ssde)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(ssde)("至除算年月日"), "yyyyMMdd") Then
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
                                             int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
                                         End If
                                         ssi = ssi + 1
@@ -1404,36 +1404,36 @@ Partial Friend Class frm4040請求差額
                                     Row61("除算年数3") = 0
                                     Row61("除算月数3") = 0
                                 End If
-                                ssde = ssde + 1
+                                int除算行 = int除算行 + 1
                             End If
 
-                            If Tbl12.Rows.Count <> ssde Then
+                            If Tbl12.Rows.Count <> int除算行 Then
 
-                                If Tbl12.Rows(ssde)("除算理由コード") = 1 Or Tbl12.Rows(ssde)("除算理由コード") = 2 Or Tbl12.Rows(ssde)("除算理由コード") = 8 Then
-                                    Row("除算理由コード4") = Tbl12.Rows(ssde)("除算理由コード")
+                                If Tbl12.Rows(int除算行)("除算理由コード") = 1 Or Tbl12.Rows(int除算行)("除算理由コード") = 2 Or Tbl12.Rows(int除算行)("除算理由コード") = 8 Then
+                                    Row("除算理由コード4") = Tbl12.Rows(int除算行)("除算理由コード")
                                 Else
                                     Row("除算理由コード4") = 9
                                 End If
 
-                                Row("除算理由名4") = Tbl12.Rows(ssde)("除算理由名")
-                                Row61("除算理由名4") = Tbl12.Rows(ssde)("除算理由名")
-                                Row("自除算期間4") = Tbl12.Rows(ssde)("自除算年月日")
-                                Row61("自除算期間4") = JpnFormat(Tbl12.Rows(ssde)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                Row("除算理由名4") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row61("除算理由名4") = Tbl12.Rows(int除算行)("除算理由名")
+                                Row("自除算期間4") = Tbl12.Rows(int除算行)("自除算年月日")
+                                Row61("自除算期間4") = JpnFormat(Tbl12.Rows(int除算行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
 
-                                If IsDBNullEx(Tbl12.Rows(ssde)("至除算年月日")) = True Then
+                                If IsDBNullEx(Tbl12.Rows(int除算行)("至除算年月日")) = True Then
                                     Row("至除算期間4") = DBNull.Value
                                     Row61("至除算期間4") = DBNull.Value
                                 Else
-                                    Row("至除算期間4") = Tbl12.Rows(ssde)("至除算年月日")
-                                    Row61("至除算期間4") = JpnFormat(Tbl12.Rows(ssde)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                    Row("至除算期間4") = Tbl12.Rows(int除算行)("至除算年月日")
+                                    Row61("至除算期間4") = JpnFormat(Tbl12.Rows(int除算行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                 End If
 
                                 '' 日数計算処理
-                                If Tbl12.Rows(ssde)("至除算年月日") > fdte直近退職日 Then
+                                If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
                                     ssi = 0
                                     Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(ssde)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(ssde)("至除算年月日"), "yyyyMMdd") Then
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
                                             int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
                                         End If
                                         ssi = ssi + 1
@@ -1448,7 +1448,7 @@ Partial Friend Class frm4040請求差額
                                     Row61("除算年数4") = 0
                                     Row61("除算月数4") = 0
                                 End If
-                                ssde = ssde + 1
+                                int除算行 = int除算行 + 1
                             End If
 
 
