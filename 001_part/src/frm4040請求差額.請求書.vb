@@ -49,7 +49,7 @@ Partial Friend Class frm4040請求差額
         Dim int除算月数 As Integer
         Dim int差額 As Integer
 
-        Dim ssi As Integer
+        Dim int階級算出行 As Integer
         Dim int勤務行 As Integer
         Dim int除算行 As Integer
         Dim ssyh As Integer
@@ -1295,14 +1295,14 @@ Partial Friend Class frm4040請求差額
                                     ' partly overlaps adds nothing. Rows of 12, 12 and 6 months
                                     ' inside give 30, shown as 2 years 6 months.
                                     int除算月数 = 0
-                                    ssi = 0
-                                    Do While (Tbl11.Rows.Count <> ssi)
+                                    int階級算出行 = 0
+                                    Do While (Tbl11.Rows.Count <> int階級算出行)
                                         ' Both bounds are compared as eight-digit yyyyMMdd text,
                                         ' which sorts in the same order as the dates.
-                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
-                                            int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(int階級算出行)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(int階級算出行)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
+                                            int除算月数 = int除算月数 + Tbl11.Rows(int階級算出行)("月数")
                                         End If
-                                        ssi = ssi + 1
+                                        int階級算出行 = int階級算出行 + 1
                                     Loop
                                     Row("除算年数1") = Int(int除算月数 / 12)
                                     Row("除算月数1") = int除算月数 Mod 12
@@ -1342,12 +1342,12 @@ Partial Friend Class frm4040請求差額
                                 '' 日数計算処理
                                 If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
-                                    ssi = 0
-                                    Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
-                                            int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
+                                    int階級算出行 = 0
+                                    Do While (Tbl11.Rows.Count <> int階級算出行)
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(int階級算出行)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(int階級算出行)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
+                                            int除算月数 = int除算月数 + Tbl11.Rows(int階級算出行)("月数")
                                         End If
-                                        ssi = ssi + 1
+                                        int階級算出行 = int階級算出行 + 1
                                     Loop
                                     Row("除算年数2") = Int(int除算月数 / 12)
                                     Row("除算月数2") = int除算月数 Mod 12
@@ -1387,12 +1387,12 @@ Partial Friend Class frm4040請求差額
                                 '' 日数計算処理
                                 If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
-                                    ssi = 0
-                                    Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
-                                            int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
+                                    int階級算出行 = 0
+                                    Do While (Tbl11.Rows.Count <> int階級算出行)
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(int階級算出行)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(int階級算出行)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
+                                            int除算月数 = int除算月数 + Tbl11.Rows(int階級算出行)("月数")
                                         End If
-                                        ssi = ssi + 1
+                                        int階級算出行 = int階級算出行 + 1
                                     Loop
                                     Row("除算年数3") = Int(int除算月数 / 12)
                                     Row("除算月数3") = int除算月数 Mod 12
@@ -1431,12 +1431,12 @@ Partial Friend Class frm4040請求差額
                                 '' 日数計算処理
                                 If Tbl12.Rows(int除算行)("至除算年月日") > fdte直近退職日 Then
                                     int除算月数 = 0
-                                    ssi = 0
-                                    Do While (Tbl11.Rows.Count <> ssi)
-                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(ssi)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(ssi)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
-                                            int除算月数 = int除算月数 + Tbl11.Rows(ssi)("月数")
+                                    int階級算出行 = 0
+                                    Do While (Tbl11.Rows.Count <> int階級算出行)
+                                        If VB6Format(Tbl12.Rows(int除算行)("自除算年月日"), "yyyyMMdd") <= VB6Format(Tbl11.Rows(int階級算出行)("自"), "yyyyMMdd") And VB6Format(Tbl11.Rows(int階級算出行)("至"), "yyyyMMdd") <= VB6Format(Tbl12.Rows(int除算行)("至除算年月日"), "yyyyMMdd") Then
+                                            int除算月数 = int除算月数 + Tbl11.Rows(int階級算出行)("月数")
                                         End If
-                                        ssi = ssi + 1
+                                        int階級算出行 = int階級算出行 + 1
                                     Loop
                                     Row("除算年数4") = Int(int除算月数 / 12)
                                     Row("除算月数4") = int除算月数 Mod 12
