@@ -52,7 +52,7 @@ Partial Friend Class frm4040請求差額
         Dim int階級算出行 As Integer
         Dim int勤務行 As Integer
         Dim int除算行 As Integer
-        Dim ssyh As Integer
+        Dim int年差 As Integer
         Dim ssrc As Integer
 
         Dim Row As DataRow = Nothing
@@ -831,13 +831,13 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     ' Months count both the start month and the end month. A
                                     ' period from April of year Y to March of year Y+5 gives 5*12
-                                    ' + 3 - 4 + 1 = 60, shown as 5 years 0 months. ssyh is only
+                                    ' + 3 - 4 + 1 = 60, shown as 5 years 0 months. int年差 is only
                                     ' the difference of the calendar years.
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(dte退職年月, "yyyyM") = VB6Format(Row("自勤務期間1"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数1") = Int(ssrc / 12)
@@ -887,14 +887,14 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     ' Same rule as slot 1, but the previous period is slot 1 of
                                     ' this row. When period 2 starts in the month period 1 ended,
                                     ' 60 becomes 59 so the shared month is not counted twice.
                                     If VB6Format(Row("至勤務期間1"), "yyyyM") = VB6Format(Row("自勤務期間2"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数2") = Int(ssrc / 12)
@@ -942,11 +942,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間2"), "yyyyM") = VB6Format(Row("自勤務期間3"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数3") = Int(ssrc / 12)
@@ -994,11 +994,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間3"), "yyyyM") = VB6Format(Row("自勤務期間4"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数4") = Int(ssrc / 12)
@@ -1046,11 +1046,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間4"), "yyyyM") = VB6Format(Row("自勤務期間5"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数5") = Int(ssrc / 12)
@@ -1098,11 +1098,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間5"), "yyyyM") = VB6Format(Row("自勤務期間6"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数6") = Int(ssrc / 12)
@@ -1150,11 +1150,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間6"), "yyyyM") = VB6Format(Row("自勤務期間7"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数7") = Int(ssrc / 12)
@@ -1202,11 +1202,11 @@ Partial Friend Class frm4040請求差額
 
                                 '// 日数計算処理
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
-                                    ssyh = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
+                                    int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間7"), "yyyyM") = VB6Format(Row("自勤務期間8"), "yyyyM") Then
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (ssyh * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
                                     Row("勤務年数8") = Int(ssrc / 12)
