@@ -53,7 +53,7 @@ Partial Friend Class frm4040請求差額
         Dim int勤務行 As Integer
         Dim int除算行 As Integer
         Dim int年差 As Integer
-        Dim ssrc As Integer
+        Dim int勤務月数 As Integer
 
         Dim Row As DataRow = Nothing
         Dim Row4 As DataRow = Nothing
@@ -835,16 +835,16 @@ Partial Friend Class frm4040請求差額
                                     ' the difference of the calendar years.
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(dte退職年月, "yyyyM") = VB6Format(Row("自勤務期間1"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数1") = Int(ssrc / 12)
-                                    Row("勤務月数1") = ssrc Mod 12
+                                    Row("勤務年数1") = Int(int勤務月数 / 12)
+                                    Row("勤務月数1") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数1") = Int(ssrc / 12)
-                                    Row61("勤務月数1") = ssrc Mod 12
+                                    Row61("勤務年数1") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数1") = int勤務月数 Mod 12
 
                                 Else
                                     ' Periods ending on or before fdte直近退職日 contribute zero years
@@ -892,16 +892,16 @@ Partial Friend Class frm4040請求差額
                                     ' this row. When period 2 starts in the month period 1 ended,
                                     ' 60 becomes 59 so the shared month is not counted twice.
                                     If VB6Format(Row("至勤務期間1"), "yyyyM") = VB6Format(Row("自勤務期間2"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数2") = Int(ssrc / 12)
-                                    Row("勤務月数2") = ssrc Mod 12
+                                    Row("勤務年数2") = Int(int勤務月数 / 12)
+                                    Row("勤務月数2") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数2") = Int(ssrc / 12)
-                                    Row61("勤務月数2") = ssrc Mod 12
+                                    Row61("勤務年数2") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数2") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数2") = 0
@@ -944,16 +944,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間2"), "yyyyM") = VB6Format(Row("自勤務期間3"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数3") = Int(ssrc / 12)
-                                    Row("勤務月数3") = ssrc Mod 12
+                                    Row("勤務年数3") = Int(int勤務月数 / 12)
+                                    Row("勤務月数3") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数3") = Int(ssrc / 12)
-                                    Row61("勤務月数3") = ssrc Mod 12
+                                    Row61("勤務年数3") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数3") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数3") = 0
@@ -996,16 +996,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間3"), "yyyyM") = VB6Format(Row("自勤務期間4"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数4") = Int(ssrc / 12)
-                                    Row("勤務月数4") = ssrc Mod 12
+                                    Row("勤務年数4") = Int(int勤務月数 / 12)
+                                    Row("勤務月数4") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数4") = Int(ssrc / 12)
-                                    Row61("勤務月数4") = ssrc Mod 12
+                                    Row61("勤務年数4") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数4") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数4") = 0
@@ -1048,16 +1048,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間4"), "yyyyM") = VB6Format(Row("自勤務期間5"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数5") = Int(ssrc / 12)
-                                    Row("勤務月数5") = ssrc Mod 12
+                                    Row("勤務年数5") = Int(int勤務月数 / 12)
+                                    Row("勤務月数5") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数5") = Int(ssrc / 12)
-                                    Row61("勤務月数5") = ssrc Mod 12
+                                    Row61("勤務年数5") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数5") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数5") = 0
@@ -1100,16 +1100,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間5"), "yyyyM") = VB6Format(Row("自勤務期間6"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数6") = Int(ssrc / 12)
-                                    Row("勤務月数6") = ssrc Mod 12
+                                    Row("勤務年数6") = Int(int勤務月数 / 12)
+                                    Row("勤務月数6") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数6") = Int(ssrc / 12)
-                                    Row61("勤務月数6") = ssrc Mod 12
+                                    Row61("勤務年数6") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数6") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数6") = 0
@@ -1152,16 +1152,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間6"), "yyyyM") = VB6Format(Row("自勤務期間7"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数7") = Int(ssrc / 12)
-                                    Row("勤務月数7") = ssrc Mod 12
+                                    Row("勤務年数7") = Int(int勤務月数 / 12)
+                                    Row("勤務月数7") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数7") = Int(ssrc / 12)
-                                    Row61("勤務月数7") = ssrc Mod 12
+                                    Row61("勤務年数7") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数7") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数7") = 0
@@ -1204,16 +1204,16 @@ Partial Friend Class frm4040請求差額
                                 If Tbl.Rows(int勤務行)("至勤務期間") > fdte直近退職日 Then
                                     int年差 = VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "yyyy") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "yyyy")
                                     If VB6Format(Row("至勤務期間7"), "yyyyM") = VB6Format(Row("自勤務期間8"), "yyyyM") Then
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM")
                                     Else
-                                        ssrc = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
+                                        int勤務月数 = (int年差 * 12) + VB6Format(Tbl.Rows(int勤務行)("至勤務期間"), "MM") - VB6Format(Tbl.Rows(int勤務行)("自勤務期間"), "MM") + 1
                                     End If
 
-                                    Row("勤務年数8") = Int(ssrc / 12)
-                                    Row("勤務月数8") = ssrc Mod 12
+                                    Row("勤務年数8") = Int(int勤務月数 / 12)
+                                    Row("勤務月数8") = int勤務月数 Mod 12
 
-                                    Row61("勤務年数8") = Int(ssrc / 12)
-                                    Row61("勤務月数8") = ssrc Mod 12
+                                    Row61("勤務年数8") = Int(int勤務月数 / 12)
+                                    Row61("勤務月数8") = int勤務月数 Mod 12
 
                                 Else
                                     Row("勤務年数8") = 0
