@@ -34,7 +34,7 @@ Partial Friend Class frm4040請求差額
 
         Dim bln団体相違 As Boolean
         Dim str印刷日 As String
-        Dim intTuaipg As Integer
+        Dim int請求書番号 As Integer
         Dim intDaiikpg As Integer
         Dim intTkaiknt As Integer
         Dim intShaiknt As Integer
@@ -338,9 +338,9 @@ Partial Friend Class frm4040請求差額
                     SQLstmt = "SELECT max(請求書番号) as 最大番号 FROM T_請求書番号 "
                     Tbl = db.Query(SQLstmt)
                     If IsDBNullEx(Tbl.Rows(0)("最大番号")) Then
-                        intTuaipg = 1
+                        int請求書番号 = 1
                     Else
-                        intTuaipg = Tbl.Rows(0)("最大番号") + 1
+                        int請求書番号 = Tbl.Rows(0)("最大番号") + 1
                     End If
                 Catch ex As Exception
                     Throw ex
@@ -356,7 +356,7 @@ Partial Friend Class frm4040請求差額
                     SQLstmt = "SELECT * FROM T_請求書番号 "
                     Tbl = db.Query(SQLstmt)
                     Row = Tbl.NewRow
-                    Row("請求書番号") = intTuaipg
+                    Row("請求書番号") = int請求書番号
                     Row("更新年月日") = Today
                     Tbl.Rows.Add(Row)
                     db.SetTable(Tbl, "T_請求書番号", 1, "")
@@ -388,7 +388,7 @@ Partial Friend Class frm4040請求差額
 
                         Row = Tbl3.NewRow
                         Row("識別コード") = "TAIDATAS20"
-                        Row("請求書番号") = intTuaipg
+                        Row("請求書番号") = int請求書番号
                         Row("作成年月日") = Today
                         If IsNothing(Me.imdte_請求年月日.Value) = True Then
                             Row("請求年月日") = DBNull.Value
@@ -461,7 +461,7 @@ Partial Friend Class frm4040請求差額
                         Row61 = Tbl61.NewRow
 
                         Row61("識別コード") = "TAIDATAS20"
-                        Row61("請求書番号") = intTuaipg
+                        Row61("請求書番号") = int請求書番号
                         Row61("作成年月日") = JpnFormat(Today, "yyyy/MM/dd", "ggge年M月d日")
                         Row61("請求年月日") = JpnFormat(Me.imdte_請求年月日.Value, "yyyy/MM/dd", "ggge年M月d日")
                         Row61("証明年月日") = JpnFormat(Me.imdte_証明年月日.Value, "yyyy/MM/dd", "ggge年M月d日")
@@ -591,8 +591,8 @@ Partial Friend Class frm4040請求差額
                             Row = Tbl2.NewRow
                             Row61 = Tbl5.NewRow
 
-                            Row("請求書番号") = intTuaipg
-                            Row61("請求書番号") = intTuaipg
+                            Row("請求書番号") = int請求書番号
+                            Row61("請求書番号") = int請求書番号
 
                             Row("内部番号") = flng内部番号
                             Row61("内部番号") = flng内部番号
@@ -1548,7 +1548,7 @@ Partial Friend Class frm4040請求差額
                     Row("内部番号") = flng内部番号
                     Row("自勤務年月日") = dte退職年
                     Row("明細番号") = intTkaiknt2
-                    Row("請求書番号") = intTuaipg
+                    Row("請求書番号") = int請求書番号
                     Row("請求年数") = Int(gint退職月数 / 12)
                     Row("請求月数") = gint退職月数 Mod 12
                     Row("請求基礎階級コード") = gint退職階級
