@@ -35,7 +35,7 @@ Partial Friend Class frm4040請求差額
         Dim bln団体相違 As Boolean
         Dim str印刷日 As String
         Dim int請求書番号 As Integer
-        Dim intDaiikpg As Integer
+        Dim int階級行 As Integer
         Dim intTkaiknt As Integer
         Dim intShaiknt As Integer
         Dim intDtiinksd As Integer
@@ -379,7 +379,7 @@ Partial Friend Class frm4040請求差額
                     SQLstmt = "SELECT * FROM T_階級コード "
                     Tbl2 = db.Query(SQLstmt)
 
-                    intDaiikpg = 0
+                    int階級行 = 0
 
                     Try
 
@@ -420,8 +420,8 @@ Partial Friend Class frm4040請求差額
 
                         ' Only rank codes 2 to 6 copy their 使用区分フラグ into the claim row. Other
                         ' codes are skipped.
-                        Do While (Tbl2.Rows.Count <> intDaiikpg)
-                            Row4 = Tbl2.Rows(intDaiikpg)
+                        Do While (Tbl2.Rows.Count <> int階級行)
+                            Row4 = Tbl2.Rows(int階級行)
                             '' 使用区分フラグ取得
                             If Row4("階級コード") = "2" Then
                                 Row("使用区分フラグ副団長") = Row4("使用区分フラグ")
@@ -439,7 +439,7 @@ Partial Friend Class frm4040請求差額
                                 Row("使用区分フラグ班長") = Row4("使用区分フラグ")
                             End If
                             Row4 = Nothing
-                            intDaiikpg = intDaiikpg + 1
+                            int階級行 = int階級行 + 1
                         Loop
 
                         Tbl3.Rows.Add(Row)
