@@ -40,7 +40,7 @@ Partial Friend Class frm4040請求差額
         Dim intShaiknt As Integer
         Dim intDtiinksd As Integer
         Dim intGsyutu As Integer
-        Dim intTkaiknt2 As Integer
+        Dim int明細番号 As Integer
         Dim dte退職年月 As Date
         Dim dte退職年 As Date
         Dim str退職年 As String
@@ -1528,7 +1528,7 @@ Partial Friend Class frm4040請求差額
                     Tbl62 = db.Query(SQLstmt)
 
                     ' Next detail number for this member and period start. Highest 2 gives 3.
-                    intTkaiknt2 = Tbl62.Rows(0)("最大明細番号") + 1
+                    int明細番号 = Tbl62.Rows(0)("最大明細番号") + 1
 
                 Catch ex As Exception
                     Throw ex
@@ -1547,7 +1547,7 @@ Partial Friend Class frm4040請求差額
 
                     Row("内部番号") = flng内部番号
                     Row("自勤務年月日") = dte退職年
-                    Row("明細番号") = intTkaiknt2
+                    Row("明細番号") = int明細番号
                     Row("請求書番号") = int請求書番号
                     Row("請求年数") = Int(gint退職月数 / 12)
                     Row("請求月数") = gint退職月数 Mod 12
