@@ -36,7 +36,7 @@ Partial Friend Class frm4040請求差額
         Dim str印刷日 As String
         Dim int請求書番号 As Integer
         Dim int階級行 As Integer
-        Dim intTkaiknt As Integer
+        Dim int通しページ As Integer
         Dim intShaiknt As Integer
         Dim intDtiinksd As Integer
         Dim intGsyutu As Integer
@@ -527,7 +527,7 @@ Partial Friend Class frm4040請求差額
                     Tbl = Nothing
                 End Try
 
-                intTkaiknt = 1
+                int通しページ = 1
                 intDtiinksd = 1
 
                 Try
@@ -621,8 +621,8 @@ Partial Friend Class frm4040請求差額
                             Row("団員ページ") = intDtiinksd
                             Row61("団員ページ") = intDtiinksd
 
-                            Row("通しページ") = intTkaiknt
-                            Row61("通しページ") = intTkaiknt
+                            Row("通しページ") = int通しページ
+                            Row61("通しページ") = int通しページ
 
                             Row("団員番号") = Tbl1.Rows(0)("団員番号")
                             ' The report copy pads the member number to six digits, e.g. 123
@@ -1474,7 +1474,7 @@ Partial Friend Class frm4040請求差額
                         ' The page numbers advance together, so 団員ページ and 通しページ stay equal for
                         ' this single member.
                         intDtiinksd = intDtiinksd + 1
-                        intTkaiknt = intTkaiknt + 1
+                        int通しページ = int通しページ + 1
 
                     Loop
 
