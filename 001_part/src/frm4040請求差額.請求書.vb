@@ -38,7 +38,7 @@ Partial Friend Class frm4040請求差額
         Dim int階級行 As Integer
         Dim int通しページ As Integer
         Dim intShaiknt As Integer
-        Dim intDtiinksd As Integer
+        Dim int団員ページ As Integer
         Dim intGsyutu As Integer
         Dim int明細番号 As Integer
         Dim dte退職年月 As Date
@@ -528,7 +528,7 @@ Partial Friend Class frm4040請求差額
                 End Try
 
                 int通しページ = 1
-                intDtiinksd = 1
+                int団員ページ = 1
 
                 Try
 
@@ -618,8 +618,8 @@ Partial Friend Class frm4040請求差額
                                 End If
                             End If
 
-                            Row("団員ページ") = intDtiinksd
-                            Row61("団員ページ") = intDtiinksd
+                            Row("団員ページ") = int団員ページ
+                            Row61("団員ページ") = int団員ページ
 
                             Row("通しページ") = int通しページ
                             Row61("通しページ") = int通しページ
@@ -654,7 +654,7 @@ Partial Friend Class frm4040請求差額
                             End If
 
                             ' Retirement details, base rank and totals go on page 1 only.
-                            If intDtiinksd = 1 Then
+                            If int団員ページ = 1 Then
                                 Row("退職年月日") = fdte退職年月日
                                 Row61("退職年月日") = JpnFormat(fdte退職年月日, "yyyy/MM/dd", "ggge年M月d日")
 
@@ -790,8 +790,8 @@ Partial Friend Class frm4040請求差額
 
                             Row("内部番号") = flng内部番号
                             Row61("内部番号") = flng内部番号
-                            Row("団員ページ") = intDtiinksd
-                            Row61("団員ページ") = intDtiinksd
+                            Row("団員ページ") = int団員ページ
+                            Row61("団員ページ") = int団員ページ
 
                             ' Each of the eight slots takes the next service row if any remain.
                             ' int勤務行 moves only when a slot is filled, so a short last page leaves
@@ -1259,8 +1259,8 @@ Partial Friend Class frm4040請求差額
 
                             Row("内部番号") = flng内部番号
                             Row61("内部番号") = flng内部番号
-                            Row("団員ページ") = intDtiinksd
-                            Row61("団員ページ") = intDtiinksd
+                            Row("団員ページ") = int団員ページ
+                            Row61("団員ページ") = int団員ページ
 
                             ' Same pattern for up to four deduction slots per page, driven by
                             ' int除算行.
@@ -1473,7 +1473,7 @@ Partial Friend Class frm4040請求差額
 
                         ' The page numbers advance together, so 団員ページ and 通しページ stay equal for
                         ' this single member.
-                        intDtiinksd = intDtiinksd + 1
+                        int団員ページ = int団員ページ + 1
                         int通しページ = int通しページ + 1
 
                     Loop
