@@ -37,7 +37,7 @@ Partial Friend Class frm4040請求差額
         Dim int請求書番号 As Integer
         Dim int階級行 As Integer
         Dim int通しページ As Integer
-        Dim intShaiknt As Integer
+        Dim int勤務件数 As Integer
         Dim int団員ページ As Integer
         Dim intGsyutu As Integer
         Dim int明細番号 As Integer
@@ -544,7 +544,7 @@ Partial Friend Class frm4040請求差額
 
                     Tbl = db.Query(SQLstmt)
 
-                    intShaiknt = Tbl.Rows.Count
+                    int勤務件数 = Tbl.Rows.Count
 
                     ' Deductions are likewise limited to those ending by the retirement date and
                     ' sorted by start date. They fill four slots per page.
@@ -600,7 +600,7 @@ Partial Friend Class frm4040請求差額
                             ' Total pages is the larger of ceil(service rows / 8) and
                             ' ceil(deduction rows / 4). With 10 service rows and 3 deductions,
                             ' 10/8 = 1.25 exceeds 3/4 = 0.75, so pages = Int(10/8) + 1 = 2.
-                            If intShaiknt / 8 <= intGsyutu / 4 Then
+                            If int勤務件数 / 8 <= intGsyutu / 4 Then
                                 If intGsyutu Mod 4 = 0 Then
                                     Row("団員総ページ") = Int(intGsyutu / 4)
                                     Row61("団員総ページ") = Int(intGsyutu / 4)
@@ -609,12 +609,12 @@ Partial Friend Class frm4040請求差額
                                     Row61("団員総ページ") = Int(intGsyutu / 4) + 1
                                 End If
                             Else
-                                If intShaiknt Mod 8 = 0 Then
-                                    Row("団員総ページ") = Int(intShaiknt / 8)
-                                    Row61("団員総ページ") = Int(intShaiknt / 8)
+                                If int勤務件数 Mod 8 = 0 Then
+                                    Row("団員総ページ") = Int(int勤務件数 / 8)
+                                    Row61("団員総ページ") = Int(int勤務件数 / 8)
                                 Else
-                                    Row("団員総ページ") = Int(intShaiknt / 8) + 1
-                                    Row61("団員総ページ") = Int(intShaiknt / 8) + 1
+                                    Row("団員総ページ") = Int(int勤務件数 / 8) + 1
+                                    Row61("団員総ページ") = Int(int勤務件数 / 8) + 1
                                 End If
                             End If
 
