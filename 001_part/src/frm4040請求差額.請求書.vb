@@ -39,7 +39,7 @@ Partial Friend Class frm4040請求差額
         Dim int通しページ As Integer
         Dim int勤務件数 As Integer
         Dim int団員ページ As Integer
-        Dim intGsyutu As Integer
+        Dim int除算件数 As Integer
         Dim int明細番号 As Integer
         Dim dte退職年月 As Date
         Dim dte退職年 As Date
@@ -557,7 +557,7 @@ Partial Friend Class frm4040請求差額
 
                     Tbl12 = db.Query(SQLstmt)
 
-                    intGsyutu = Tbl12.Rows.Count
+                    int除算件数 = Tbl12.Rows.Count
 
                     Tbl11 = DataSet1.Tables("T_階級算出")
                     ' The filter passed keeps T_階級算出 rows that end by the retirement date and have
@@ -600,13 +600,13 @@ Partial Friend Class frm4040請求差額
                             ' Total pages is the larger of ceil(service rows / 8) and
                             ' ceil(deduction rows / 4). With 10 service rows and 3 deductions,
                             ' 10/8 = 1.25 exceeds 3/4 = 0.75, so pages = Int(10/8) + 1 = 2.
-                            If int勤務件数 / 8 <= intGsyutu / 4 Then
-                                If intGsyutu Mod 4 = 0 Then
-                                    Row("団員総ページ") = Int(intGsyutu / 4)
-                                    Row61("団員総ページ") = Int(intGsyutu / 4)
+                            If int勤務件数 / 8 <= int除算件数 / 4 Then
+                                If int除算件数 Mod 4 = 0 Then
+                                    Row("団員総ページ") = Int(int除算件数 / 4)
+                                    Row61("団員総ページ") = Int(int除算件数 / 4)
                                 Else
-                                    Row("団員総ページ") = Int(intGsyutu / 4) + 1
-                                    Row61("団員総ページ") = Int(intGsyutu / 4) + 1
+                                    Row("団員総ページ") = Int(int除算件数 / 4) + 1
+                                    Row61("団員総ページ") = Int(int除算件数 / 4) + 1
                                 End If
                             Else
                                 If int勤務件数 Mod 8 = 0 Then
