@@ -44,7 +44,7 @@ Partial Friend Class frm4040請求差額
         Dim dte退職年月 As Date
         Dim dte退職年 As Date
         Dim str退職年 As String
-        Dim strTgaknk As String
+        Dim str団体名 As String
         Dim lng端数月数 As Integer
         Dim int除算月数 As Integer
         Dim int差額 As Integer
@@ -517,7 +517,7 @@ Partial Friend Class frm4040請求差額
                 Try
                     SQLstmt = "SELECT 団体名 FROM T_団体 "
                     Tbl = db.Query(SQLstmt)
-                    strTgaknk = Tbl.Rows(0)("団体名")
+                    str団体名 = Tbl.Rows(0)("団体名")
                 Catch ex As Exception
                     Throw ex
                 Finally
@@ -629,8 +629,8 @@ Partial Friend Class frm4040請求差額
                             ' becomes "000123".
                             Row61("団員番号") = VB6Format(Tbl1.Rows(0)("団員番号"), "000000")
 
-                            Row("団体名") = strTgaknk
-                            Row61("団体名") = strTgaknk
+                            Row("団体名") = str団体名
+                            Row61("団体名") = str団体名
 
                             Row("消防団名") = gstr消防団名
                             Row61("消防団名") = gstr消防団名
