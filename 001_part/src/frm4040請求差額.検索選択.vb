@@ -39,7 +39,7 @@ Partial Friend Class frm4040請求差額
 	'==================================================================================================================================
 	Private Sub cmd_請求内訳書_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_請求内訳書.Click
 
-		Dim cnvCtoJ As New ReportController
+		Dim rptCtrl As New ReportController
 		Dim dtbFU As DataTable = Nothing
 		Dim dtrFW As DataRow = Nothing
 
@@ -83,7 +83,7 @@ Partial Friend Class frm4040請求差額
 			'----------------------
 			'帳票出力処理
 			'----------------------
-			cnvCtoJ.Preview(lbl_処理名.Text, C_PRT, 6, dsRpt, , gstr消防団名)
+			rptCtrl.Preview(lbl_処理名.Text, C_PRT, 6, dsRpt, , gstr消防団名)
 
 			Cursor.Current = Cursors.Default
 			Me.Enabled = True
