@@ -40,7 +40,7 @@ Partial Friend Class frm4040請求差額
 	Private Sub cmd_請求内訳書_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles cmd_請求内訳書.Click
 
 		Dim rptCtrl As New ReportController
-		Dim dtbFU As DataTable = Nothing
+		Dim dtb請求書 As DataTable = Nothing
 		Dim dtrFW As DataRow = Nothing
 
 		Const C_PRT As String = "cmd_請求書_Click"
@@ -64,8 +64,8 @@ Partial Friend Class frm4040請求差額
 			Try
 				' Requires dsRpt to hold a T_請求書 table with at least one row. The date is written
 				' to the last row only.
-				dtbFU = dsRpt.Tables("T_請求書")
-				dtrFW = dtbFU.Rows(dtbFU.Rows.Count - 1)
+				dtb請求書 = dsRpt.Tables("T_請求書")
+				dtrFW = dtb請求書.Rows(dtb請求書.Rows.Count - 1)
 
 				If strPrint出力日付 = "" Then
 					dtrFW("印刷日") = DBNull.Value
@@ -76,8 +76,8 @@ Partial Friend Class frm4040請求差額
 			Catch ex As Exception
 				Throw ex
 			Finally
-				If Not dtbFU Is Nothing Then dtbFU.Dispose()
-				dtbFU = Nothing
+				If Not dtb請求書 Is Nothing Then dtb請求書.Dispose()
+				dtb請求書 = Nothing
 			End Try
 
 			'----------------------
