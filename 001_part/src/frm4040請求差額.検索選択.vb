@@ -41,7 +41,7 @@ Partial Friend Class frm4040請求差額
 
 		Dim rptCtrl As New ReportController
 		Dim dtb請求書 As DataTable = Nothing
-		Dim dtrFW As DataRow = Nothing
+		Dim dtr請求書 As DataRow = Nothing
 
 		Const C_PRT As String = "cmd_請求書_Click"
 
@@ -65,12 +65,12 @@ Partial Friend Class frm4040請求差額
 				' Requires dsRpt to hold a T_請求書 table with at least one row. The date is written
 				' to the last row only.
 				dtb請求書 = dsRpt.Tables("T_請求書")
-				dtrFW = dtb請求書.Rows(dtb請求書.Rows.Count - 1)
+				dtr請求書 = dtb請求書.Rows(dtb請求書.Rows.Count - 1)
 
 				If strPrint出力日付 = "" Then
-					dtrFW("印刷日") = DBNull.Value
+					dtr請求書("印刷日") = DBNull.Value
 				Else
-					dtrFW("印刷日") = strPrint出力日付
+					dtr請求書("印刷日") = strPrint出力日付
 				End If
 
 			Catch ex As Exception
