@@ -544,7 +544,7 @@ Friend Class frm6012階級CD
         Dim strMenoPath As String           ' --- PGディレクトリーパス
 
         Dim strACS_NO(20) As String         ' --- 配列
-        Dim shwj As Integer
+        Dim lngIdx As Integer
         Dim strUSE As String
         Dim lngDMY_IDX As Integer           ' --- Index
 
@@ -830,14 +830,14 @@ Friend Class frm6012階級CD
                                 Next lngDMY_IDX
 
                                 '団員番号の４段化
-                                For shwj = 0 To rsTaisyou.Rows.Count - 1
+                                For lngIdx = 0 To rsTaisyou.Rows.Count - 1
                                     ' Only the first 20 members fit the dialog, which shows four
                                     ' lines of five. The memo file written above holds the full
                                     ' list.
-                                    If shwj >= 20 Then Exit For
+                                    If lngIdx >= 20 Then Exit For
 
-                                    strACS_NO(shwj + 1) = rsTaisyou.Rows(shwj).Item("団員番号")
-                                Next shwj
+                                    strACS_NO(lngIdx + 1) = rsTaisyou.Rows(lngIdx).Item("団員番号")
+                                Next lngIdx
 
                             Catch ex As Exception
                                 Throw ex
@@ -930,11 +930,11 @@ Friend Class frm6012階級CD
                                 Next lngDMY_IDX
 
                                 '団員番号の４段化
-                                For shwj = 0 To rsTaisyou.Rows.Count - 1
-                                    If shwj >= 20 Then Exit For
+                                For lngIdx = 0 To rsTaisyou.Rows.Count - 1
+                                    If lngIdx >= 20 Then Exit For
 
-                                    strACS_NO(shwj + 1) = rsTaisyou.Rows(shwj).Item("団員番号")
-                                Next shwj
+                                    strACS_NO(lngIdx + 1) = rsTaisyou.Rows(lngIdx).Item("団員番号")
+                                Next lngIdx
                             Catch ex As Exception
                                 Throw ex
                             Finally
@@ -1023,11 +1023,11 @@ Friend Class frm6012階級CD
                                 Next lngDMY_IDX
 
                                 '団員番号の４段化
-                                For shwj = 0 To rsKoj.Rows.Count - 1
-                                    If shwj >= 20 Then Exit For
+                                For lngIdx = 0 To rsKoj.Rows.Count - 1
+                                    If lngIdx >= 20 Then Exit For
 
-                                    strACS_NO(shwj + 1) = rsKoj.Rows(shwj).Item("団員番号")
-                                Next shwj
+                                    strACS_NO(lngIdx + 1) = rsKoj.Rows(lngIdx).Item("団員番号")
+                                Next lngIdx
 
                             Catch ex As Exception
                                 Throw ex
@@ -1112,11 +1112,11 @@ Friend Class frm6012階級CD
                                 Next lngDMY_IDX
 
                                 '団員番号の４段化
-                                For shwj = 0 To rsKoj.Rows.Count - 1
-                                    If shwj >= 20 Then Exit For
+                                For lngIdx = 0 To rsKoj.Rows.Count - 1
+                                    If lngIdx >= 20 Then Exit For
 
-                                    strACS_NO(shwj + 1) = rsKoj.Rows(shwj).Item("団員番号")
-                                Next shwj
+                                    strACS_NO(lngIdx + 1) = rsKoj.Rows(lngIdx).Item("団員番号")
+                                Next lngIdx
 
                             Catch ex As Exception
                                 Throw ex
