@@ -39,7 +39,7 @@ Friend Class frm4030請求取消
 
         Dim objMdbAccess As MdbAccess
 
-        Dim tblOurDan As DataTable = Nothing
+        Dim tbl調書団員 As DataTable = Nothing
         Dim tblShikyu As DataTable = Nothing
         Dim tblRireki As DataTable = Nothing
         Dim tblShikyu_2 As DataTable = Nothing
@@ -57,7 +57,7 @@ Friend Class frm4030請求取消
             Try
 
                 strQUERY_002 = "SELECT T_個人別調書団員.* FROM T_個人別調書団員"
-                tblOurDan = objMdbAccess.Query(strQUERY_002)
+                tbl調書団員 = objMdbAccess.Query(strQUERY_002)
 
                 Dim lngCnt As Integer
                 Dim lngCnt2 As Integer
@@ -67,7 +67,7 @@ Friend Class frm4030請求取消
                     ' whole cancel before anything changes. The claim number comes from the first
                     ' individual record row, so an empty table throws here and ends in the system
                     ' error handler.
-                    strQUERY_003 = "SELECT T_支給情報.* FROM   T_支給情報 WHERE  T_支給情報.請求書番号 = " & tblOurDan.Rows(0).Item("請求書番号") & " AND   not isnull(T_支給情報.退職報償金支給年月日)"
+                    strQUERY_003 = "SELECT T_支給情報.* FROM   T_支給情報 WHERE  T_支給情報.請求書番号 = " & tbl調書団員.Rows(0).Item("請求書番号") & " AND   not isnull(T_支給情報.退職報償金支給年月日)"
                     tblShikyu_3 = objMdbAccess.Query(strQUERY_003)
                     If tblShikyu_3.Rows.Count <> 0 Then
                         Call gs_変更赤色(Me)
@@ -163,7 +163,7 @@ Friend Class frm4030請求取消
                 Try
                     If lbl_証明年月日.Text <> "請求FD･CD作成前" Then
 
-                        strQUERY_004 = "SELECT T_支給情報.* FROM   T_支給情報 WHERE  T_支給情報.請求書番号 = " & tblOurDan.Rows(0).Item("請求書番号")
+                        strQUERY_004 = "SELECT T_支給情報.* FROM   T_支給情報 WHERE  T_支給情報.請求書番号 = " & tbl調書団員.Rows(0).Item("請求書番号")
                         tblRireki = objMdbAccess.Query(strQUERY_004)
 
                         lngCnt2 = 0
@@ -217,10 +217,10 @@ Friend Class frm4030請求取消
             Catch ex As Exception
                 Throw ex
             Finally
-                If tblOurDan IsNot Nothing Then
-                    tblOurDan.Dispose()
+                If tbl調書団員 IsNot Nothing Then
+                    tbl調書団員.Dispose()
                 End If
-                tblOurDan = Nothing
+                tbl調書団員 = Nothing
             End Try
 
             objMdbAccess.Commit()
