@@ -247,7 +247,7 @@ Friend Class frm4030請求取消
     Private Sub frm4030請求取消_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim strQUERY_001 As String
         Dim objMdbAccess As MdbAccess
-        Dim tblOurDan As DataTable = Nothing
+        Dim tbl請求書 As DataTable = Nothing
         objMdbAccess = New MdbAccess
 
         Try
@@ -264,11 +264,11 @@ Friend Class frm4030請求取消
             Try
 
                 strQUERY_001 = "SELECT T_請求書.* FROM T_請求書"
-                tblOurDan = objMdbAccess.Query(strQUERY_001)
+                tbl請求書 = objMdbAccess.Query(strQUERY_001)
 
                 lbl_請求年月日.Text = ""
                 lbl_証明年月日.Text = ""
-                If tblOurDan.Rows.Count = 0 Then
+                If tbl請求書.Rows.Count = 0 Then
                     Call gs_変更赤色(Me)
                     lbl_メッセージ.Text = "請求データが作成されていません。作成後、処理を行って下さい。"
                     lbl_作成年月日.Text = ""
@@ -277,29 +277,29 @@ Friend Class frm4030請求取消
                     ' With no claim row, nothing can be cancelled, so the button stays off.
                     cmd_取消.Enabled = False
                 Else
-                    lbl_作成年月日.Text = JpnFormat(tblOurDan.Rows(0).Item("作成年月日"), "yyyy/MM/dd", "gee/MM/dd")
-                    If IsDBNullEx(tblOurDan.Rows(0).Item("請求年月日")) = False Then
-                        lbl_請求年月日.Text = JpnFormat(tblOurDan.Rows(0).Item("請求年月日"), "yyyy/MM/dd", "gee/MM/dd")
+                    lbl_作成年月日.Text = JpnFormat(tbl請求書.Rows(0).Item("作成年月日"), "yyyy/MM/dd", "gee/MM/dd")
+                    If IsDBNullEx(tbl請求書.Rows(0).Item("請求年月日")) = False Then
+                        lbl_請求年月日.Text = JpnFormat(tbl請求書.Rows(0).Item("請求年月日"), "yyyy/MM/dd", "gee/MM/dd")
                     End If
-                    If IsDBNullEx(tblOurDan.Rows(0).Item("証明年月日")) Then
+                    If IsDBNullEx(tbl請求書.Rows(0).Item("証明年月日")) Then
                         ' 取消 compares against this exact text, so changing it alters that
                         ' behaviour.
                         lbl_証明年月日.Text = "請求FD･CD作成前"
                     Else
-                        lbl_証明年月日.Text = JpnFormat(tblOurDan.Rows(0).Item("証明年月日"), "yyyy/MM/dd", "gee/MM/dd")
+                        lbl_証明年月日.Text = JpnFormat(tbl請求書.Rows(0).Item("証明年月日"), "yyyy/MM/dd", "gee/MM/dd")
                     End If
-                    lbl_請求金額.Text = VB6Format(tblOurDan.Rows(0).Item("請求金額合計"), "###,##0")
-                    lbl_請求人数.Text = VB6Format(tblOurDan.Rows(0).Item("請求人数合計"), "###,##0")
+                    lbl_請求金額.Text = VB6Format(tbl請求書.Rows(0).Item("請求金額合計"), "###,##0")
+                    lbl_請求人数.Text = VB6Format(tbl請求書.Rows(0).Item("請求人数合計"), "###,##0")
                     cmd_取消.Enabled = True
                 End If
 
             Catch ex As Exception
                 Throw ex
             Finally
-                If tblOurDan IsNot Nothing Then
-                    tblOurDan.Dispose()
+                If tbl請求書 IsNot Nothing Then
+                    tbl請求書.Dispose()
                 End If
-                tblOurDan = Nothing
+                tbl請求書 = Nothing
             End Try
 
             Exit Sub
