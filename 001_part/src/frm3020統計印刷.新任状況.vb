@@ -23,7 +23,7 @@ Partial Friend Class frm3020統計印刷
 
 		Dim db As New MdbAccess
 
-		Dim str一覧 As Integer
+		Dim int一覧行 As Integer
 
 		Dim ds As New DataSet
 
@@ -298,25 +298,25 @@ Partial Friend Class frm3020統計印刷
 						Try
 
 							'階級コードを探す
-							str一覧 = -1
+							int一覧行 = -1
 							For wi = 0 To dt一覧.Rows.Count - 1
 								If dt一覧.Rows(wi)("階級コード") = w_階級コード Then
-									str一覧 = wi
+									int一覧行 = wi
 									Exit For
 								End If
 							Next wi
 
 							'階級コードを検知した場合レコードを更新
-							If str一覧 >= 0 Then
-								dt一覧.Rows(str一覧)("未満21歳") = WS_Sex_array(1)
-								dt一覧.Rows(str一覧)("以上21歳") = WS_Sex_array(2)
-								dt一覧.Rows(str一覧)("以上26歳") = WS_Sex_array(3)
-								dt一覧.Rows(str一覧)("以上31歳") = WS_Sex_array(4)
-								dt一覧.Rows(str一覧)("以上36歳") = WS_Sex_array(5)
-								dt一覧.Rows(str一覧)("以上41歳") = WS_Sex_array(6)
-								dt一覧.Rows(str一覧)("以上46歳") = WS_Sex_array(7)
-								dt一覧.Rows(str一覧)("以上51歳") = WS_Sex_array(8)
-								dt一覧.Rows(str一覧)("再入団") = WS_Sex_array(9)
+							If int一覧行 >= 0 Then
+								dt一覧.Rows(int一覧行)("未満21歳") = WS_Sex_array(1)
+								dt一覧.Rows(int一覧行)("以上21歳") = WS_Sex_array(2)
+								dt一覧.Rows(int一覧行)("以上26歳") = WS_Sex_array(3)
+								dt一覧.Rows(int一覧行)("以上31歳") = WS_Sex_array(4)
+								dt一覧.Rows(int一覧行)("以上36歳") = WS_Sex_array(5)
+								dt一覧.Rows(int一覧行)("以上41歳") = WS_Sex_array(6)
+								dt一覧.Rows(int一覧行)("以上46歳") = WS_Sex_array(7)
+								dt一覧.Rows(int一覧行)("以上51歳") = WS_Sex_array(8)
+								dt一覧.Rows(int一覧行)("再入団") = WS_Sex_array(9)
 							End If
 						Catch ex As Exception
 							Throw ex
