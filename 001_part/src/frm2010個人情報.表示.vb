@@ -197,12 +197,12 @@ Partial Friend Class frm2010個人情報
         Dim objRow As DataRow
         Dim SqlStr As String
         Dim iI As Integer
-        Dim はafter仮値 As String
+        Dim str空文字 As String
         Dim はbefore仮値 As String
         Dim はdb仮値2 As Nullable(Of DateTime)
 
         はdb仮値2 = Nothing
-        はafter仮値 = ""
+        str空文字 = ""
         はbefore仮値 = ""
 
         Try
@@ -249,82 +249,82 @@ Partial Friend Class frm2010個人情報
                     Else
                         imnum_年齢.Value = DateDiff(DateInterval.Year, CDate(imdte_生年月日.Value), Today)
                     End If
-                    If objRow("メモ").ToString <> はafter仮値 Then
+                    If objRow("メモ").ToString <> str空文字 Then
                         imtxt_メモ.Text = objRow("メモ").ToString
                     Else
                         imtxt_メモ.Text = はbefore仮値
                     End If
-                    If objRow("メモ2").ToString <> はafter仮値 Then
+                    If objRow("メモ2").ToString <> str空文字 Then
                         imtxt_メモ2.Text = objRow("メモ2").ToString
                     Else
                         imtxt_メモ2.Text = はbefore仮値
                     End If
-                    If objRow("メモ3").ToString <> はafter仮値 Then
+                    If objRow("メモ3").ToString <> str空文字 Then
                         imtxt_メモ3.Text = objRow("メモ3").ToString
                     Else
                         imtxt_メモ3.Text = はbefore仮値
                     End If
-                    If objRow("メモ4").ToString <> はafter仮値 Then
+                    If objRow("メモ4").ToString <> str空文字 Then
                         imtxt_メモ4.Text = objRow("メモ4").ToString
                     Else
                         imtxt_メモ4.Text = はbefore仮値
                     End If
-                    If objRow("メモ5").ToString <> はafter仮値 Then
+                    If objRow("メモ5").ToString <> str空文字 Then
                         imtxt_メモ5.Text = objRow("メモ5").ToString
                     Else
                         imtxt_メモ5.Text = はbefore仮値
                     End If
-                    If objRow("メモ6").ToString <> はafter仮値 Then
+                    If objRow("メモ6").ToString <> str空文字 Then
                         imtxt_メモ6.Text = objRow("メモ6").ToString
                     Else
                         imtxt_メモ6.Text = はbefore仮値
                     End If
-                    If objRow("メモ7").ToString <> はafter仮値 Then
+                    If objRow("メモ7").ToString <> str空文字 Then
                         imtxt_メモ7.Text = objRow("メモ7").ToString
                     Else
                         imtxt_メモ7.Text = はbefore仮値
                     End If
-                    If objRow("メモ8").ToString <> はafter仮値 Then
+                    If objRow("メモ8").ToString <> str空文字 Then
                         imtxt_メモ8.Text = objRow("メモ8").ToString
                     Else
                         imtxt_メモ8.Text = はbefore仮値
                     End If
-                    If objRow("メモ9").ToString <> はafter仮値 Then
+                    If objRow("メモ9").ToString <> str空文字 Then
                         imtxt_メモ9.Text = objRow("メモ9").ToString
                     Else
                         imtxt_メモ9.Text = はbefore仮値
                     End If
-                    If objRow("メモ10").ToString <> はafter仮値 Then
+                    If objRow("メモ10").ToString <> str空文字 Then
                         imtxt_メモ10.Text = objRow("メモ10").ToString
                     Else
                         imtxt_メモ10.Text = はbefore仮値
                     End If
-                    If objRow("メモ11").ToString <> はafter仮値 Then
+                    If objRow("メモ11").ToString <> str空文字 Then
                         imtxt_メモ11.Text = objRow("メモ11").ToString
                     Else
                         imtxt_メモ11.Text = はbefore仮値
                     End If
-                    If objRow("メモ12").ToString <> はafter仮値 Then
+                    If objRow("メモ12").ToString <> str空文字 Then
                         imtxt_メモ12.Text = objRow("メモ12").ToString
                     Else
                         imtxt_メモ12.Text = はbefore仮値
                     End If
-                    If objRow("金融機関コード").ToString <> はafter仮値 Then
+                    If objRow("金融機関コード").ToString <> str空文字 Then
                         imtxt_金融機関コード.Text = objRow("金融機関コード").ToString
                     Else
                         imtxt_金融機関コード.Text = はbefore仮値
                     End If
-                    If objRow("金融機関名称").ToString <> はafter仮値 Then
+                    If objRow("金融機関名称").ToString <> str空文字 Then
                         imtxt_金融機関名称.Text = objRow("金融機関名称").ToString
                     Else
                         imtxt_金融機関名称.Text = はbefore仮値
                     End If
-                    If objRow("支店コード").ToString <> はafter仮値 Then
+                    If objRow("支店コード").ToString <> str空文字 Then
                         imtxt_支店コード.Text = objRow("支店コード").ToString
                     Else
                         imtxt_支店コード.Text = はbefore仮値
                     End If
-                    If objRow("支店名称").ToString <> はafter仮値 Then
+                    If objRow("支店名称").ToString <> str空文字 Then
                         imtxt_支店名称.Text = objRow("支店名称").ToString
                     Else
                         imtxt_支店名称.Text = はbefore仮値
@@ -340,7 +340,7 @@ Partial Friend Class frm2010個人情報
                     '1
 
                     cbo_預金種目.SelectedIndex = -1
-                    If objRow("預金種目").ToString <> はafter仮値 Then
+                    If objRow("預金種目").ToString <> str空文字 Then
                         ' Each candidate is selected in turn so that its Text can be read. If
                         ' nothing matches, the loop ends with the last item selected. With an
                         ' empty list, the index stays at -1.
@@ -355,12 +355,12 @@ Partial Friend Class frm2010個人情報
                         Next
                     End If
 
-                    If objRow("口座番号").ToString <> はafter仮値 Then
+                    If objRow("口座番号").ToString <> str空文字 Then
                         imtxt_口座番号.Text = objRow("口座番号").ToString
                     Else
                         imtxt_口座番号.Text = はbefore仮値
                     End If
-                    If objRow("口座名義人名").ToString <> はafter仮値 Then
+                    If objRow("口座名義人名").ToString <> str空文字 Then
                         imtxt_口座名義人.Text = objRow("口座名義人名").ToString
                     Else
                         imtxt_口座名義人.Text = はbefore仮値
@@ -381,17 +381,17 @@ Partial Friend Class frm2010個人情報
                     Else
                         _imtxt_住所_1.Text = はbefore仮値
                     End If
-                    If objRow("電話自宅").ToString <> はafter仮値 Then
+                    If objRow("電話自宅").ToString <> str空文字 Then
                         imtxt_電話自宅.Text = objRow("電話自宅").ToString
                     Else
                         imtxt_電話自宅.Text = はbefore仮値
                     End If
-                    If objRow("勤務先名").ToString <> はafter仮値 Then
+                    If objRow("勤務先名").ToString <> str空文字 Then
                         imtxt_勤務先名.Text = objRow("勤務先名").ToString
                     Else
                         imtxt_勤務先名.Text = はbefore仮値
                     End If
-                    If objRow("電話勤務先").ToString <> はafter仮値 Then
+                    If objRow("電話勤務先").ToString <> str空文字 Then
                         imtxt_電話勤務.Text = objRow("電話勤務先").ToString
                     Else
                         imtxt_電話勤務.Text = はbefore仮値
@@ -435,7 +435,7 @@ Partial Friend Class frm2010個人情報
 
                     Next
 
-                    If objRow("団員遺族代表者名").ToString <> はafter仮値 Then
+                    If objRow("団員遺族代表者名").ToString <> str空文字 Then
                         imtxt_団員遺族代表者名.Text = objRow("団員遺族代表者名").ToString
                     Else
                         imtxt_団員遺族代表者名.Text = はbefore仮値
@@ -445,12 +445,12 @@ Partial Friend Class frm2010個人情報
                     Else
                         immsk_団員遺族郵便番号.Value = はbefore仮値
                     End If
-                    If objRow("団員遺族住所1").ToString <> はafter仮値 Then
+                    If objRow("団員遺族住所1").ToString <> str空文字 Then
                         imtxt_団員遺族住所1.Text = objRow("団員遺族住所1").ToString
                     Else
                         imtxt_団員遺族住所1.Text = はbefore仮値
                     End If
-                    If objRow("団員遺族住所2").ToString <> はafter仮値 Then
+                    If objRow("団員遺族住所2").ToString <> str空文字 Then
                         imtxt_団員遺族住所2.Text = objRow("団員遺族住所2").ToString
                     Else
                         imtxt_団員遺族住所2.Text = はbefore仮値
