@@ -198,12 +198,12 @@ Partial Friend Class frm2010個人情報
         Dim SqlStr As String
         Dim iI As Integer
         Dim str空文字 As String
-        Dim はbefore仮値 As String
+        Dim str空欄 As String
         Dim はdb仮値2 As Nullable(Of DateTime)
 
         はdb仮値2 = Nothing
         str空文字 = ""
-        はbefore仮値 = ""
+        str空欄 = ""
 
         Try
 
@@ -252,82 +252,82 @@ Partial Friend Class frm2010個人情報
                     If objRow("メモ").ToString <> str空文字 Then
                         imtxt_メモ.Text = objRow("メモ").ToString
                     Else
-                        imtxt_メモ.Text = はbefore仮値
+                        imtxt_メモ.Text = str空欄
                     End If
                     If objRow("メモ2").ToString <> str空文字 Then
                         imtxt_メモ2.Text = objRow("メモ2").ToString
                     Else
-                        imtxt_メモ2.Text = はbefore仮値
+                        imtxt_メモ2.Text = str空欄
                     End If
                     If objRow("メモ3").ToString <> str空文字 Then
                         imtxt_メモ3.Text = objRow("メモ3").ToString
                     Else
-                        imtxt_メモ3.Text = はbefore仮値
+                        imtxt_メモ3.Text = str空欄
                     End If
                     If objRow("メモ4").ToString <> str空文字 Then
                         imtxt_メモ4.Text = objRow("メモ4").ToString
                     Else
-                        imtxt_メモ4.Text = はbefore仮値
+                        imtxt_メモ4.Text = str空欄
                     End If
                     If objRow("メモ5").ToString <> str空文字 Then
                         imtxt_メモ5.Text = objRow("メモ5").ToString
                     Else
-                        imtxt_メモ5.Text = はbefore仮値
+                        imtxt_メモ5.Text = str空欄
                     End If
                     If objRow("メモ6").ToString <> str空文字 Then
                         imtxt_メモ6.Text = objRow("メモ6").ToString
                     Else
-                        imtxt_メモ6.Text = はbefore仮値
+                        imtxt_メモ6.Text = str空欄
                     End If
                     If objRow("メモ7").ToString <> str空文字 Then
                         imtxt_メモ7.Text = objRow("メモ7").ToString
                     Else
-                        imtxt_メモ7.Text = はbefore仮値
+                        imtxt_メモ7.Text = str空欄
                     End If
                     If objRow("メモ8").ToString <> str空文字 Then
                         imtxt_メモ8.Text = objRow("メモ8").ToString
                     Else
-                        imtxt_メモ8.Text = はbefore仮値
+                        imtxt_メモ8.Text = str空欄
                     End If
                     If objRow("メモ9").ToString <> str空文字 Then
                         imtxt_メモ9.Text = objRow("メモ9").ToString
                     Else
-                        imtxt_メモ9.Text = はbefore仮値
+                        imtxt_メモ9.Text = str空欄
                     End If
                     If objRow("メモ10").ToString <> str空文字 Then
                         imtxt_メモ10.Text = objRow("メモ10").ToString
                     Else
-                        imtxt_メモ10.Text = はbefore仮値
+                        imtxt_メモ10.Text = str空欄
                     End If
                     If objRow("メモ11").ToString <> str空文字 Then
                         imtxt_メモ11.Text = objRow("メモ11").ToString
                     Else
-                        imtxt_メモ11.Text = はbefore仮値
+                        imtxt_メモ11.Text = str空欄
                     End If
                     If objRow("メモ12").ToString <> str空文字 Then
                         imtxt_メモ12.Text = objRow("メモ12").ToString
                     Else
-                        imtxt_メモ12.Text = はbefore仮値
+                        imtxt_メモ12.Text = str空欄
                     End If
                     If objRow("金融機関コード").ToString <> str空文字 Then
                         imtxt_金融機関コード.Text = objRow("金融機関コード").ToString
                     Else
-                        imtxt_金融機関コード.Text = はbefore仮値
+                        imtxt_金融機関コード.Text = str空欄
                     End If
                     If objRow("金融機関名称").ToString <> str空文字 Then
                         imtxt_金融機関名称.Text = objRow("金融機関名称").ToString
                     Else
-                        imtxt_金融機関名称.Text = はbefore仮値
+                        imtxt_金融機関名称.Text = str空欄
                     End If
                     If objRow("支店コード").ToString <> str空文字 Then
                         imtxt_支店コード.Text = objRow("支店コード").ToString
                     Else
-                        imtxt_支店コード.Text = はbefore仮値
+                        imtxt_支店コード.Text = str空欄
                     End If
                     If objRow("支店名称").ToString <> str空文字 Then
                         imtxt_支店名称.Text = objRow("支店名称").ToString
                     Else
-                        imtxt_支店名称.Text = はbefore仮値
+                        imtxt_支店名称.Text = str空欄
                     End If
 
                     'DBのデータで特定
@@ -358,43 +358,43 @@ Partial Friend Class frm2010個人情報
                     If objRow("口座番号").ToString <> str空文字 Then
                         imtxt_口座番号.Text = objRow("口座番号").ToString
                     Else
-                        imtxt_口座番号.Text = はbefore仮値
+                        imtxt_口座番号.Text = str空欄
                     End If
                     If objRow("口座名義人名").ToString <> str空文字 Then
                         imtxt_口座名義人.Text = objRow("口座名義人名").ToString
                     Else
-                        imtxt_口座名義人.Text = はbefore仮値
+                        imtxt_口座名義人.Text = str空欄
                     End If
                     ' A null postal code is cleared through Value instead of Text.
                     If IsDBNullEx(objRow("郵便番号")) = False Then
                         immsk_郵便番号.Text = CType(objRow("郵便番号"), String)
                     Else
-                        immsk_郵便番号.Value = はbefore仮値
+                        immsk_郵便番号.Value = str空欄
                     End If
-                    If objRow("住所1").ToString <> はbefore仮値 Then
+                    If objRow("住所1").ToString <> str空欄 Then
                         _imtxt_住所_0.Text = objRow("住所1").ToString
                     Else
-                        _imtxt_住所_0.Text = はbefore仮値
+                        _imtxt_住所_0.Text = str空欄
                     End If
-                    If objRow("住所2").ToString <> はbefore仮値 Then
+                    If objRow("住所2").ToString <> str空欄 Then
                         _imtxt_住所_1.Text = objRow("住所2").ToString
                     Else
-                        _imtxt_住所_1.Text = はbefore仮値
+                        _imtxt_住所_1.Text = str空欄
                     End If
                     If objRow("電話自宅").ToString <> str空文字 Then
                         imtxt_電話自宅.Text = objRow("電話自宅").ToString
                     Else
-                        imtxt_電話自宅.Text = はbefore仮値
+                        imtxt_電話自宅.Text = str空欄
                     End If
                     If objRow("勤務先名").ToString <> str空文字 Then
                         imtxt_勤務先名.Text = objRow("勤務先名").ToString
                     Else
-                        imtxt_勤務先名.Text = はbefore仮値
+                        imtxt_勤務先名.Text = str空欄
                     End If
                     If objRow("電話勤務先").ToString <> str空文字 Then
                         imtxt_電話勤務.Text = objRow("電話勤務先").ToString
                     Else
-                        imtxt_電話勤務.Text = はbefore仮値
+                        imtxt_電話勤務.Text = str空欄
                     End If
                     ' True selects the first workplace option. Any other value selects the second.
                     If objRow("勤務地区分フラグ") = True Then
@@ -438,22 +438,22 @@ Partial Friend Class frm2010個人情報
                     If objRow("団員遺族代表者名").ToString <> str空文字 Then
                         imtxt_団員遺族代表者名.Text = objRow("団員遺族代表者名").ToString
                     Else
-                        imtxt_団員遺族代表者名.Text = はbefore仮値
+                        imtxt_団員遺族代表者名.Text = str空欄
                     End If
                     If IsDBNullEx(objRow("団員遺族郵便番号")) = False Then
                         immsk_団員遺族郵便番号.Text = CType(objRow("団員遺族郵便番号"), String)
                     Else
-                        immsk_団員遺族郵便番号.Value = はbefore仮値
+                        immsk_団員遺族郵便番号.Value = str空欄
                     End If
                     If objRow("団員遺族住所1").ToString <> str空文字 Then
                         imtxt_団員遺族住所1.Text = objRow("団員遺族住所1").ToString
                     Else
-                        imtxt_団員遺族住所1.Text = はbefore仮値
+                        imtxt_団員遺族住所1.Text = str空欄
                     End If
                     If objRow("団員遺族住所2").ToString <> str空文字 Then
                         imtxt_団員遺族住所2.Text = objRow("団員遺族住所2").ToString
                     Else
-                        imtxt_団員遺族住所2.Text = はbefore仮値
+                        imtxt_団員遺族住所2.Text = str空欄
                     End If
 
                 Next
