@@ -199,9 +199,9 @@ Partial Friend Class frm2010個人情報
         Dim iI As Integer
         Dim str空文字 As String
         Dim str空欄 As String
-        Dim はdb仮値2 As Nullable(Of DateTime)
+        Dim dte空日付 As Nullable(Of DateTime)
 
-        はdb仮値2 = Nothing
+        dte空日付 = Nothing
         str空文字 = ""
         str空欄 = ""
 
@@ -238,7 +238,7 @@ Partial Friend Class frm2010個人情報
                     End If
 
                     imtxt_カナ.Text = objRow("カナ氏名").ToString
-                    imdte_生年月日.Value = If(IsDBNullEx(objRow("生年月日")), はdb仮値2, CType(objRow("生年月日"), Nullable(Of DateTime)))
+                    imdte_生年月日.Value = If(IsDBNullEx(objRow("生年月日")), dte空日付, CType(objRow("生年月日"), Nullable(Of DateTime)))
                     ' DateDiff with DateInterval.Year counts year boundaries crossed, not whole
                     ' years lived, so one is taken off while this year's birthday is still ahead.
                     ' Both sides are zero-padded MMdd strings, so comparing them as text orders
