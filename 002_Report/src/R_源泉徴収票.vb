@@ -230,18 +230,18 @@ Partial Public Class R_源泉徴収票
     ''' control must be assigned on every call, or it keeps the state from the previous record.
     ''' </summary>
     Private Sub Set左右表示(dr As DataRow)
-        Dim bAtesaki的 As Boolean
+        Dim bln受給者交付用 As Boolean
         Dim bAtemoto的 As Boolean
 
         ' 通し番号 decides which copy a record prints as. An even number gives the recipient copy and
         ' an odd number gives the tax-office copy, so 1 prints as 税務署提出用 and 2 as 受給者交付用. CInt
         ' needs a value that converts to an integer, so a null 通し番号 stops the run.
         If CInt(dr("通し番号")) Mod 2 = 0 Then
-            bAtesaki的 = True
+            bln受給者交付用 = True
             bAtemoto的 = False
             txt提出用.Value = "受給者交付用"
         Else
-            bAtesaki的 = False
+            bln受給者交付用 = False
             bAtemoto的 = True
 
             txt提出用.Value = "税務署提出用"
@@ -294,8 +294,8 @@ Partial Public Class R_源泉徴収票
 
         ' These two flags are always opposite. The large diagonals appear only on the recipient
         ' copy, where they cross out the boxes hidden above.
-        Me.Line個人番号斜線大.Visible = bAtesaki的
-        Me.Line法人番号斜線大.Visible = bAtesaki的
+        Me.Line個人番号斜線大.Visible = bln受給者交付用
+        Me.Line法人番号斜線大.Visible = bln受給者交付用
 
 
     End Sub
