@@ -231,66 +231,66 @@ Partial Public Class R_源泉徴収票
     ''' </summary>
     Private Sub Set左右表示(dr As DataRow)
         Dim bln受給者交付用 As Boolean
-        Dim bAtemoto的 As Boolean
+        Dim bln税務署提出用 As Boolean
 
         ' 通し番号 decides which copy a record prints as. An even number gives the recipient copy and
         ' an odd number gives the tax-office copy, so 1 prints as 税務署提出用 and 2 as 受給者交付用. CInt
         ' needs a value that converts to an integer, so a null 通し番号 stops the run.
         If CInt(dr("通し番号")) Mod 2 = 0 Then
             bln受給者交付用 = True
-            bAtemoto的 = False
+            bln税務署提出用 = False
             txt提出用.Value = "受給者交付用"
         Else
             bln受給者交付用 = False
-            bAtemoto的 = True
+            bln税務署提出用 = True
 
             txt提出用.Value = "税務署提出用"
         End If
 
-        lbl個人番号.Visible = bAtemoto的
-        Line個人番号00.Visible = bAtemoto的
-        Line個人番号01.Visible = bAtemoto的
-        Line個人番号02.Visible = bAtemoto的
-        Line個人番号03.Visible = bAtemoto的
-        Line個人番号04.Visible = bAtemoto的
-        Line個人番号05.Visible = bAtemoto的
-        Line個人番号06.Visible = bAtemoto的
-        Line個人番号07.Visible = bAtemoto的
-        Line個人番号08.Visible = bAtemoto的
-        Line個人番号09.Visible = bAtemoto的
-        Line個人番号10.Visible = bAtemoto的
-        Line個人番号11.Visible = bAtemoto的
-        Line個人番号12.Visible = bAtemoto的
-        Line個人番号斜線小.Visible = bAtemoto的
+        lbl個人番号.Visible = bln税務署提出用
+        Line個人番号00.Visible = bln税務署提出用
+        Line個人番号01.Visible = bln税務署提出用
+        Line個人番号02.Visible = bln税務署提出用
+        Line個人番号03.Visible = bln税務署提出用
+        Line個人番号04.Visible = bln税務署提出用
+        Line個人番号05.Visible = bln税務署提出用
+        Line個人番号06.Visible = bln税務署提出用
+        Line個人番号07.Visible = bln税務署提出用
+        Line個人番号08.Visible = bln税務署提出用
+        Line個人番号09.Visible = bln税務署提出用
+        Line個人番号10.Visible = bln税務署提出用
+        Line個人番号11.Visible = bln税務署提出用
+        Line個人番号12.Visible = bln税務署提出用
+        Line個人番号斜線小.Visible = bln税務署提出用
 
-        lbl法人番号01.Visible = bAtemoto的
-        lbl法人番号02.Visible = bAtemoto的
-        Line法人番号00.Visible = bAtemoto的
-        Line法人番号01.Visible = bAtemoto的
-        Line法人番号02.Visible = bAtemoto的
-        Line法人番号03.Visible = bAtemoto的
-        Line法人番号04.Visible = bAtemoto的
-        Line法人番号05.Visible = bAtemoto的
-        Line法人番号06.Visible = bAtemoto的
-        Line法人番号07.Visible = bAtemoto的
-        Line法人番号08.Visible = bAtemoto的
-        Line法人番号09.Visible = bAtemoto的
-        Line法人番号10.Visible = bAtemoto的
-        Line法人番号11.Visible = bAtemoto的
-        Line法人番号12.Visible = bAtemoto的
-        Line法人番号13.Visible = bAtemoto的
-        lbl法人番号注意書.Visible = bAtemoto的
+        lbl法人番号01.Visible = bln税務署提出用
+        lbl法人番号02.Visible = bln税務署提出用
+        Line法人番号00.Visible = bln税務署提出用
+        Line法人番号01.Visible = bln税務署提出用
+        Line法人番号02.Visible = bln税務署提出用
+        Line法人番号03.Visible = bln税務署提出用
+        Line法人番号04.Visible = bln税務署提出用
+        Line法人番号05.Visible = bln税務署提出用
+        Line法人番号06.Visible = bln税務署提出用
+        Line法人番号07.Visible = bln税務署提出用
+        Line法人番号08.Visible = bln税務署提出用
+        Line法人番号09.Visible = bln税務署提出用
+        Line法人番号10.Visible = bln税務署提出用
+        Line法人番号11.Visible = bln税務署提出用
+        Line法人番号12.Visible = bln税務署提出用
+        Line法人番号13.Visible = bln税務署提出用
+        lbl法人番号注意書.Visible = bln税務署提出用
 
-        Shp整理欄.Visible = bAtemoto的
-        lbl整理欄.Visible = bAtemoto的
-        lbl整理欄1.Visible = bAtemoto的
-        lbl整理欄2.Visible = bAtemoto的
-        Line整理欄01.Visible = bAtemoto的
-        Line整理欄02.Visible = bAtemoto的
+        Shp整理欄.Visible = bln税務署提出用
+        lbl整理欄.Visible = bln税務署提出用
+        lbl整理欄1.Visible = bln税務署提出用
+        lbl整理欄2.Visible = bln税務署提出用
+        Line整理欄01.Visible = bln税務署提出用
+        Line整理欄02.Visible = bln税務署提出用
 
 
         ' The version label appears only on the tax-office copy.
-        Me.txt源泉徴収Ver.Visible = bAtemoto的
+        Me.txt源泉徴収Ver.Visible = bln税務署提出用
 
         ' These two flags are always opposite. The large diagonals appear only on the recipient
         ' copy, where they cross out the boxes hidden above.
