@@ -1345,7 +1345,7 @@ Module bas共通処理
     Public Sub gs_移動(ByRef vstr団員番号 As String, ByVal vfrm画面名称 As Form, ByRef vint_index As Integer)
         Dim cnn As MdbAccess = New MdbAccess()
         Dim rs As DataRow
-        Dim var中心 As DataTable = Nothing
+        Dim dt団員 As DataTable = Nothing
         Dim bool_Flg As Boolean
         Dim int団員番号 As Integer
         Dim str_sql As String
@@ -1373,10 +1373,10 @@ Module bas共通処理
                             gstr消防団コード, " ORDER BY T_団員.団員番号 desc,T_団員.内部番号 DESC"
                         }
                     str_sql = String.Concat(aryQuery)
-                    var中心 = cnn.Query(str_sql)
+                    dt団員 = cnn.Query(str_sql)
 
-                    If var中心.Rows.Count <> 0 Then
-                        For Each rs In var中心.Rows
+                    If dt団員.Rows.Count <> 0 Then
+                        For Each rs In dt団員.Rows
                             ' Rows with the same 団員番号 whose 内部番号 is not before the current one are
                             ' skipped. The first other row is the target, and Exit For leaves it
                             ' in rs.
@@ -1395,10 +1395,10 @@ Module bas共通処理
                             gstr消防団コード, " ORDER BY T_団員.団員番号,T_団員.内部番号 "
                         }
                     str_sql = String.Concat(aryQuery)
-                    var中心 = cnn.Query(str_sql)
+                    dt団員 = cnn.Query(str_sql)
 
-                    If var中心.Rows.Count <> 0 Then
-                        For Each rs In var中心.Rows
+                    If dt団員.Rows.Count <> 0 Then
+                        For Each rs In dt団員.Rows
                             ' Same rule in the other direction: rows with the same number that are
                             ' not after the current one are skipped.
                             If rs("団員番号") = int団員番号 And rs("内部番号") <= CInt(gstr内部番号) Then
@@ -1429,11 +1429,11 @@ Module bas共通処理
             Throw ex
         Finally
             cnn.DisConnect()
-            If Not var中心 Is Nothing Then
-                var中心.Dispose()
+            If Not dt団員 Is Nothing Then
+                dt団員.Dispose()
             End If
 
-            var中心 = Nothing
+            dt団員 = Nothing
         End Try
 
     End Sub
