@@ -1072,7 +1072,7 @@ Module bas共通処理
         Dim dt選択 As DataTable
         Dim dt累計 As DataTable
         Dim drow累計 As DataRow
-        Dim lngロープ As Integer
+        Dim lngループ As Integer
         Dim lng使用区分取得用 As Integer
         dt選択 = Nothing
         dt累計 = Nothing
@@ -1084,9 +1084,9 @@ Module bas共通処理
             Try
                 '累計算出用テーブル作成
                 dt累計.Clear()
-                For lngロープ = 1 To 7
+                For lngループ = 1 To 7
                     drow累計 = dt累計.NewRow()
-                    drow累計("階級コード") = lngロープ
+                    drow累計("階級コード") = lngループ
                     drow累計("日数") = 0
                     drow累計("一年フラグ") = False
                     drow累計("明細") = 0
@@ -1102,65 +1102,65 @@ Module bas共通処理
                 ' DataTable expressions read #...# date literals as month/day/year, hence
                 ' FORMAT_MDY. Rows are sorted newest period first.
                 DataTableSql(dt選択, "至 <= #" + VB6Format(gdte最終退職日, FORMAT_MDY) & "#", "自", "DESC")
-                lngロープ = 0
+                lngループ = 0
                 ' Expects at least one row with a rank other than 9; rank 9 rows are skipped
                 ' throughout.
-                Do Until dt選択.Rows(lngロープ)("階級コード") <> 9
+                Do Until dt選択.Rows(lngループ)("階級コード") <> 9
                     'ロープ中
-                    lngロープ = lngロープ + 1
+                    lngループ = lngループ + 1
                 Loop
-                L_INT_階 = dt選択.Rows(lngロープ)("階級コード")
+                L_INT_階 = dt選択.Rows(lngループ)("階級コード")
 
                 L_INT_対象月数 = 0
                 L_INT_階級カウント = 0
-                Do Until dt累計.Rows(L_INT_階級カウント)("階級コード") = dt選択.Rows(lngロープ)("階級コード")
+                Do Until dt累計.Rows(L_INT_階級カウント)("階級コード") = dt選択.Rows(lngループ)("階級コード")
                     L_INT_階級カウント = L_INT_階級カウント + 1
                 Loop
 
                 ' Days are inclusive: 2020/04/01 to 2021/03/31 is 365 days.
                 dt累計.Rows(L_INT_階級カウント)("日数") = dt累計.Rows(L_INT_階級カウント)("日数") + _
-                                                        DateDiff("d", dt選択.Rows(lngロープ)("自"), dt選択.Rows(lngロープ)("至")) + 1
+                                                        DateDiff("d", dt選択.Rows(lngループ)("自"), dt選択.Rows(lngループ)("至")) + 1
 
                 dt累計.Rows(L_INT_階級カウント)("明細") = dt累計.Rows(L_INT_階級カウント)("明細") + 1
 
                 ' A period counts as a full year when it reaches the day before the same date a
                 ' year on; starting 2020/04/01, it must end on or after 2021/03/31.
-                If dt選択.Rows(lngロープ)("至") >= _
-                    DateAdd("d", -1, DateAdd("yyyy", 1, dt選択.Rows(lngロープ)("自"))) Then
+                If dt選択.Rows(lngループ)("至") >= _
+                    DateAdd("d", -1, DateAdd("yyyy", 1, dt選択.Rows(lngループ)("自"))) Then
 
                     dt累計.Rows(L_INT_階級カウント)("一年フラグ") = True
                 End If
 
-                lngロープ = lngロープ + 1
+                lngループ = lngループ + 1
 
-                Do Until dt選択.Rows.Count = lngロープ
-                    If dt選択.Rows(lngロープ)("階級コード") <> 9 Then
+                Do Until dt選択.Rows.Count = lngループ
+                    If dt選択.Rows(lngループ)("階級コード") <> 9 Then
 
                         ' L_INT_対象月数 counts earlier ranked rows whose code is at or below L_INT_階;
                         ' it holds a row count, not months.
-                        If dt選択.Rows(lngロープ)("階級コード") <= L_INT_階 Then
+                        If dt選択.Rows(lngループ)("階級コード") <= L_INT_階 Then
                             L_INT_対象月数 = L_INT_対象月数 + 1
                         End If
 
                         L_INT_階級カウント = 0
-                        Do Until dt累計.Rows(L_INT_階級カウント)("階級コード") = dt選択.Rows(lngロープ)("階級コード")
+                        Do Until dt累計.Rows(L_INT_階級カウント)("階級コード") = dt選択.Rows(lngループ)("階級コード")
                             L_INT_階級カウント = L_INT_階級カウント + 1
                         Loop
 
                         dt累計.Rows(L_INT_階級カウント)("日数") = dt累計.Rows(L_INT_階級カウント)("日数") + _
-                                                            DateDiff("d", dt選択.Rows(lngロープ)("自"), dt選択.Rows(lngロープ)("至")) + 1
+                                                            DateDiff("d", dt選択.Rows(lngループ)("自"), dt選択.Rows(lngループ)("至")) + 1
 
 
                         dt累計.Rows(L_INT_階級カウント)("明細") = dt累計.Rows(L_INT_階級カウント)("明細") + 1
 
 
-                        If dt選択.Rows(lngロープ)("至") >= _
-                            DateAdd("d", -1, DateAdd("yyyy", 1, dt選択.Rows(lngロープ)("自"))) Then
+                        If dt選択.Rows(lngループ)("至") >= _
+                            DateAdd("d", -1, DateAdd("yyyy", 1, dt選択.Rows(lngループ)("自"))) Then
                             dt累計.Rows(L_INT_階級カウント)("一年フラグ") = True
                         End If
                     End If
 
-                    lngロープ = lngロープ + 1
+                    lngループ = lngループ + 1
                 Loop
 
                 ' Starts at the lowest rank code that has any days; the latest row guarantees
