@@ -44,7 +44,7 @@ Friend Class frm3017退職所得受給申告書
         Dim blnChk As Boolean
 
         Dim i As Integer
-        Dim intti年 As Integer
+        Dim int調書団員行 As Integer
         Dim dstData As DataSet
         Dim rs_T_請求書 As DataTable = Nothing
         Dim rs_T_個人別調書団員 As DataTable = Nothing
@@ -138,36 +138,36 @@ Friend Class frm3017退職所得受給申告書
                         Cursor.Current = Cursors.WaitCursor
                         ' Only the first statement row matching this 内部番号 is used, because of Exit
                         ' For. The query orders rows by 通しページ, so that is the lowest page.
-                        For intti年 = 0 To rs_T_個人別調書団員.Rows.Count - 1
-                            If rs_T_個人別調書団員.Rows(intti年)("内部番号") = fstr_内部番号 Then
+                        For int調書団員行 = 0 To rs_T_個人別調書団員.Rows.Count - 1
+                            If rs_T_個人別調書団員.Rows(int調書団員行)("内部番号") = fstr_内部番号 Then
                                 Dim rs_row As DataRow = rs_T_受給申告書.NewRow
-                                If IsDBNullEx(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間")) = False Then
+                                If IsDBNullEx(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間")) = False Then
                                     ' Both 作成年度 and 退職年月日 come from 申告書至勤務期間, so a null end date
                                     ' leaves both as DBNull.
-                                    rs_row("作成年度") = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "ggge年")
+                                    rs_row("作成年度") = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "ggge年")
                                 Else
                                     rs_row("作成年度") = System.DBNull.Value
                                 End If
-                                rs_row("内部番号") = rs_T_個人別調書団員.Rows(intti年)("内部番号")
+                                rs_row("内部番号") = rs_T_個人別調書団員.Rows(int調書団員行)("内部番号")
                                 ' The member number is zero-padded to six digits to match the
                                 ' grid, for example 123 becomes "000123". A value that is not
                                 ' numeric makes CInt throw.
-                                rs_row("団員番号") = VB6Format(CInt(StuffChangingLine(rs_T_個人別調書団員.Rows(intti年)("団員番号"))), "000000")
-                                rs_row("通しページ") = rs_T_個人別調書団員.Rows(intti年)("通しページ")
-                                rs_row("団員郵便番号") = rs_T_個人別調書団員.Rows(intti年)("郵便番号")
-                                rs_row("団員氏名") = rs_T_個人別調書団員.Rows(intti年)("氏名漢字")
-                                rs_row("団員住所1") = rs_T_個人別調書団員.Rows(intti年)("住所1")
-                                rs_row("団員住所2") = rs_T_個人別調書団員.Rows(intti年)("住所2")
-                                If IsDBNullEx(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間")) = False Then
-                                    rs_row("退職年月日") = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "ggge年MM月dd日")
+                                rs_row("団員番号") = VB6Format(CInt(StuffChangingLine(rs_T_個人別調書団員.Rows(int調書団員行)("団員番号"))), "000000")
+                                rs_row("通しページ") = rs_T_個人別調書団員.Rows(int調書団員行)("通しページ")
+                                rs_row("団員郵便番号") = rs_T_個人別調書団員.Rows(int調書団員行)("郵便番号")
+                                rs_row("団員氏名") = rs_T_個人別調書団員.Rows(int調書団員行)("氏名漢字")
+                                rs_row("団員住所1") = rs_T_個人別調書団員.Rows(int調書団員行)("住所1")
+                                rs_row("団員住所2") = rs_T_個人別調書団員.Rows(int調書団員行)("住所2")
+                                If IsDBNullEx(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間")) = False Then
+                                    rs_row("退職年月日") = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "ggge年MM月dd日")
                                 Else
                                     rs_row("退職年月日") = System.DBNull.Value
                                 End If
-                                If IsDBNullEx(rs_T_個人別調書団員.Rows(intti年)("申告書自勤務期間")) = False Then
-                                    str年月日 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書自勤務期間"), "yyyy/MM/dd", "ggg")
-                                    str元号 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書自勤務期間"), "yyyy/MM/dd", "e")
-                                    str月 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書自勤務期間"), "yyyy/MM/dd", "MM")
-                                    str日 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書自勤務期間"), "yyyy/MM/dd", "dd")
+                                If IsDBNullEx(rs_T_個人別調書団員.Rows(int調書団員行)("申告書自勤務期間")) = False Then
+                                    str年月日 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書自勤務期間"), "yyyy/MM/dd", "ggg")
+                                    str元号 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書自勤務期間"), "yyyy/MM/dd", "e")
+                                    str月 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書自勤務期間"), "yyyy/MM/dd", "MM")
+                                    str日 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書自勤務期間"), "yyyy/MM/dd", "dd")
                                     ' When the era year is under 2 bytes long, one space is put
                                     ' before it so the month and day stay in the same columns. A
                                     ' year of "5" gets a space and a year of "15" gets none.
@@ -184,11 +184,11 @@ Friend Class frm3017退職所得受給申告書
                                     rs_row("自勤務期間") = System.DBNull.Value
                                 End If
 
-                                If IsDBNullEx(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間")) = False Then
-                                    str年月日 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "ggg")
-                                    str元号 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "e")
-                                    str月 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "MM")
-                                    str日 = JpnFormat(rs_T_個人別調書団員.Rows(intti年)("申告書至勤務期間"), "yyyy/MM/dd", "dd")
+                                If IsDBNullEx(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間")) = False Then
+                                    str年月日 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "ggg")
+                                    str元号 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "e")
+                                    str月 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "MM")
+                                    str日 = JpnFormat(rs_T_個人別調書団員.Rows(int調書団員行)("申告書至勤務期間"), "yyyy/MM/dd", "dd")
                                     intLenB = LenB(str元号)
                                     If intLenB < 2 Then
                                         intLenB = 1
@@ -200,9 +200,9 @@ Friend Class frm3017退職所得受給申告書
                                     rs_row("至勤務期間") = System.DBNull.Value
                                 End If
 
-                                intti年月 = CInt((rs_T_個人別調書団員.Rows(intti年)("勤務年数計") * 12) + rs_T_個人別調書団員.Rows(intti年)("勤務月数計"))
+                                intti年月 = CInt((rs_T_個人別調書団員.Rows(int調書団員行)("勤務年数計") * 12) + rs_T_個人別調書団員.Rows(int調書団員行)("勤務月数計"))
 
-                                intti除算年月 = CInt((rs_T_個人別調書団員.Rows(intti年)("除算年数計") * 12) + rs_T_個人別調書団員.Rows(intti年)("除算月数計"))
+                                intti除算年月 = CInt((rs_T_個人別調書団員.Rows(int調書団員行)("除算年数計") * 12) + rs_T_個人別調書団員.Rows(int調書団員行)("除算月数計"))
 
                                 ' Net months of service are rounded up to whole years, so any part
                                 ' of a year counts as a full year. For example, 10 years 3 months
@@ -224,7 +224,7 @@ Friend Class frm3017退職所得受給申告書
                                 rs_T_受給申告書.Rows.Add(rs_row) '新しい行を追加
                                 Exit For
                             End If
-                        Next intti年
+                        Next int調書団員行
                     End If
                 Next i
 
