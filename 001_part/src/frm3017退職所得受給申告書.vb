@@ -58,7 +58,7 @@ Friend Class frm3017退職所得受給申告書
         Dim str月 As String
         Dim str日 As String
         Dim int勤務月数 As Integer
-        Dim intti除算年月 As Integer
+        Dim int除算月数 As Integer
 
         cnOBJECT = New MdbAccess
         cls_rpt = New ReportController
@@ -202,17 +202,17 @@ Friend Class frm3017退職所得受給申告書
 
                                 int勤務月数 = CInt((rs_T_個人別調書団員.Rows(int調書団員行)("勤務年数計") * 12) + rs_T_個人別調書団員.Rows(int調書団員行)("勤務月数計"))
 
-                                intti除算年月 = CInt((rs_T_個人別調書団員.Rows(int調書団員行)("除算年数計") * 12) + rs_T_個人別調書団員.Rows(int調書団員行)("除算月数計"))
+                                int除算月数 = CInt((rs_T_個人別調書団員.Rows(int調書団員行)("除算年数計") * 12) + rs_T_個人別調書団員.Rows(int調書団員行)("除算月数計"))
 
                                 ' Net months of service are rounded up to whole years, so any part
                                 ' of a year counts as a full year. For example, 10 years 3 months
                                 ' of service minus 1 year 0 months excluded gives 123 - 12 = 111
                                 ' months, and 111 / 12 = 9.25 becomes 10. Exactly 120 months gives
                                 ' 10 with no rounding.
-                                If (int勤務月数 - intti除算年月) Mod 12 = 0 Then
-                                    rs_row("勤務年数") = Int((int勤務月数 - intti除算年月) / 12)
+                                If (int勤務月数 - int除算月数) Mod 12 = 0 Then
+                                    rs_row("勤務年数") = Int((int勤務月数 - int除算月数) / 12)
                                 Else
-                                    rs_row("勤務年数") = Int((int勤務月数 - intti除算年月) / 12) + 1
+                                    rs_row("勤務年数") = Int((int勤務月数 - int除算月数) / 12) + 1
                                 End If
                                 ' Payer details always come from the first T_請求書 row. With no rows
                                 ' this throws, and the outer handler reports it.
