@@ -61,7 +61,7 @@ Partial Class frm4010請求作成
         Dim wk_請求書番号 As Integer
         Dim wk_勤務情報件数 As Integer
         Dim wk_除算情報件数 As Integer
-        Dim wk_勤務情報クロック As Integer
+        Dim wk_勤務情報行 As Integer
         Dim wk_除算情報クロック As Integer
         Dim wk_請求額 As String
         Dim wk_自勤務期間 As String
@@ -567,19 +567,19 @@ Partial Class frm4010請求作成
                                     wk_続柄名2 = ""
 
                                     '最終行号取得
-                                    wk_勤務情報クロック = rsT_勤務情報.Rows.Count - 1
+                                    wk_勤務情報行 = rsT_勤務情報.Rows.Count - 1
                                     ' Reads the last service row by date. A member with no service
                                     ' rows gives index −1 and throws, which rolls back the whole
                                     ' claim. So every selected member needs at least one T_勤務情報
                                     ' row with a matching T_階級コード.
-                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("号")) Then
-                                        wk_号 = rsT_勤務情報.Rows(wk_勤務情報クロック)("号")
+                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("号")) Then
+                                        wk_号 = rsT_勤務情報.Rows(wk_勤務情報行)("号")
                                     End If
                                     ' The dependants come only from the last service row. The name
                                     ' column decides whether a dependant exists; the code column
                                     ' is then read as an Integer.
-                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("氏名1")) Then
-                                        wk_続柄コード1 = rsT_勤務情報.Rows(wk_勤務情報クロック)("続柄コード1")
+                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("氏名1")) Then
+                                        wk_続柄コード1 = rsT_勤務情報.Rows(wk_勤務情報行)("続柄コード1")
                                         Try
                                             '20151110 追加 ↓
                                             strSQL = "SELECT DISTINCT T_続柄コード.*,T_勤務情報.* " & _
@@ -590,7 +590,7 @@ Partial Class frm4010請求作成
                                             rsT_被扶養者 = Cn.Query(strSQL)
 
                                             wk_続柄名1 = rsT_被扶養者.Rows(0)("続柄名")
-                                            wk_被扶養者1 = rsT_勤務情報.Rows(wk_勤務情報クロック)("氏名1")
+                                            wk_被扶養者1 = rsT_勤務情報.Rows(wk_勤務情報行)("氏名1")
 
                                         Catch ex As Exception
                                             Throw ex
@@ -601,8 +601,8 @@ Partial Class frm4010請求作成
                                             rsT_被扶養者 = Nothing
                                         End Try
                                     End If
-                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("氏名2")) Then
-                                        wk_続柄コード2 = rsT_勤務情報.Rows(wk_勤務情報クロック)("続柄コード2")
+                                    If Not IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("氏名2")) Then
+                                        wk_続柄コード2 = rsT_勤務情報.Rows(wk_勤務情報行)("続柄コード2")
                                         Try
                                             '20151110 追加 ↓
                                             strSQL = "SELECT DISTINCT T_続柄コード.*,T_勤務情報.* " & _
@@ -613,7 +613,7 @@ Partial Class frm4010請求作成
                                             rsT_被扶養者 = Cn.Query(strSQL)
 
                                             wk_続柄名2 = rsT_被扶養者.Rows(0)("続柄名")
-                                            wk_被扶養者2 = rsT_勤務情報.Rows(wk_勤務情報クロック)("氏名2")
+                                            wk_被扶養者2 = rsT_勤務情報.Rows(wk_勤務情報行)("氏名2")
 
                                         Catch ex As Exception
                                             Throw ex
@@ -627,7 +627,7 @@ Partial Class frm4010請求作成
 
 
                                     wk_団員ページ = 1
-                                    wk_勤務情報クロック = 0
+                                    wk_勤務情報行 = 0
                                     wk_除算情報クロック = 0
 
                                     ' Each pass writes one page with up to 8 service rows and up
@@ -635,7 +635,7 @@ Partial Class frm4010請求作成
                                     ' loop ends only when both cursors reach their row counts. The
                                     ' service row read at 526 means every member gets at least one
                                     ' page.
-                                    Do Until (rsT_勤務情報.Rows.Count = wk_勤務情報クロック And rsT_勤続除算.Rows.Count = wk_除算情報クロック)
+                                    Do Until (rsT_勤務情報.Rows.Count = wk_勤務情報行 And rsT_勤続除算.Rows.Count = wk_除算情報クロック)
 
                                         'テーブルにデータセット
                                         '団員情報
@@ -870,34 +870,34 @@ Partial Class frm4010請求作成
                                         row_新規1("団員ページ") = wk_団員ページ
 
                                         '20160414 追加↓
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード1") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ1") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間1") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード1") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ1") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間1") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
                                             '20160425 追加↓
-                                            row_新規1("基礎階級名1") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
+                                            row_新規1("基礎階級名1") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
                                             '20160425 追加↑
-                                            row_新規1("再入団フラグ1") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間1") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                            row_新規1("再入団フラグ1") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間1") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間1") = DBNull.Value
                                                 row_新規1("至勤務期間1") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間1") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間1") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間1") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間1") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
                                             ' Class codes 1 to 7 are standard. Any other code is
                                             ' flagged as non-standard, and its name is printed.
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック1") = False
                                                 row_新規("準則外階級名1") = DBNull.Value
                                                 row_新規1("準則外階級チェック1") = False
                                                 row_新規1("準則外階級名1") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック1") = True
-                                                row_新規("準則外階級名1") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名1") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック1") = True
-                                                row_新規1("準則外階級名1") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名1") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
@@ -910,13 +910,13 @@ Partial Class frm4010請求作成
                                             ' when the date is empty. In that case the left side
                                             ' is Nothing, which compares as an empty string, so
                                             ' the months are always computed.
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数1") = 0
                                                 row_新規("勤務月数1") = 0
                                                 row_新規1("勤務年数1") = 0
                                                 row_新規1("勤務月数1") = 0
                                             Else
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 ' Months are counted inclusively: years × 12 + end
                                                 ' month − start month + 1. For 2010/04/01 to
                                                 ' 2015/03/31 that is 5 × 12 + 3 − 4 + 1 = 60, or 5
@@ -926,9 +926,9 @@ Partial Class frm4010請求作成
                                                 ' counted once. For slot 1 the previous end is the
                                                 ' previous page's slot 8, kept in wk_自勤務期間.
                                                 If wk_自勤務期間 = VB6Format(row_新規("自勤務期間1"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数1") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数1") = wk_月数 Mod 12
@@ -938,54 +938,54 @@ Partial Class frm4010請求作成
 
                                             ' The service cursor advances only when a slot is
                                             ' filled. Unused slots on a page stay unset.
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
 
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード2") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ2") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間2") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名2") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ2") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間2") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード2") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ2") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間2") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名2") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ2") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間2") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間2") = DBNull.Value
                                                 row_新規1("至勤務期間2") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間2") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間2") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間2") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間2") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック2") = False
                                                 row_新規("準則外階級名2") = DBNull.Value
                                                 row_新規1("準則外階級チェック2") = False
                                                 row_新規1("準則外階級名2") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック2") = True
-                                                row_新規("準則外階級名2") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名2") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック2") = True
-                                                row_新規1("準則外階級名2") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名2") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
 
                                             '20160926 追加 ↓
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数2") = 0
                                                 row_新規("勤務月数2") = 0
                                                 row_新規1("勤務年数2") = 0
                                                 row_新規1("勤務月数2") = 0
                                             Else
                                                 '20160926 追加 ↑
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 ' Same rule as slot 1, against the end of slot 1 on
                                                 ' this page. For a previous end of 2015/03 and this
                                                 ' period running from 2015/03 to 2016/03, the count
                                                 ' is 12 + 3 − 3 = 12 rather than 13.
                                                 If VB6Format(row_新規("至勤務期間1"), "yyyyMM") = VB6Format(row_新規("自勤務期間2"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数2") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数2") = wk_月数 Mod 12
@@ -993,38 +993,38 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数2") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
 
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード3") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ3") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間3") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名3") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ3") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間3") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード3") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ3") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間3") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名3") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ3") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間3") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間3") = DBNull.Value
                                                 row_新規1("至勤務期間3") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間3") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間3") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間3") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間3") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック3") = False
                                                 row_新規("準則外階級名3") = DBNull.Value
                                                 row_新規1("準則外階級チェック3") = False
                                                 row_新規1("準則外階級名3") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック3") = True
-                                                row_新規("準則外階級名3") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名3") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック3") = True
-                                                row_新規1("準則外階級名3") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名3") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
                                             '20160926 追加 ↓
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数3") = 0
                                                 row_新規("勤務月数3") = 0
                                                 row_新規1("勤務年数3") = 0
@@ -1032,11 +1032,11 @@ Partial Class frm4010請求作成
                                             Else
                                                 '20160926 追加 ↑
 
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間2"), "yyyyMM") = VB6Format(row_新規("自勤務期間3"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数3") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数3") = wk_月数 Mod 12
@@ -1044,48 +1044,48 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数3") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
 
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード4") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ4") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間4") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名4") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ4") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間4") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード4") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ4") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間4") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名4") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ4") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間4") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間4") = DBNull.Value
                                                 row_新規1("至勤務期間4") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間4") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間4") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間4") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間4") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック4") = False
                                                 row_新規("準則外階級名4") = DBNull.Value
                                                 row_新規1("準則外階級チェック4") = False
                                                 row_新規1("準則外階級名4") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック4") = True
-                                                row_新規("準則外階級名4") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名4") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック4") = True
-                                                row_新規1("準則外階級名4") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名4") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数4") = 0
                                                 row_新規("勤務月数4") = 0
                                                 row_新規1("勤務年数4") = 0
                                                 row_新規1("勤務月数4") = 0
                                             Else
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間3"), "yyyyMM") = VB6Format(row_新規("自勤務期間4"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数4") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数4") = wk_月数 Mod 12
@@ -1093,48 +1093,48 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数4") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
 
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード5") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ5") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間5") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名5") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ5") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間5") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード5") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ5") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間5") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名5") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ5") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間5") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間5") = DBNull.Value
                                                 row_新規1("至勤務期間5") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間5") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間5") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間5") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間5") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック5") = False
                                                 row_新規("準則外階級名5") = DBNull.Value
                                                 row_新規1("準則外階級チェック5") = False
                                                 row_新規1("準則外階級名5") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック5") = True
-                                                row_新規("準則外階級名5") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名5") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック5") = True
-                                                row_新規1("準則外階級名5") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名5") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数5") = 0
                                                 row_新規("勤務月数5") = 0
                                                 row_新規1("勤務年数5") = 0
                                                 row_新規1("勤務月数5") = 0
                                             Else
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間4"), "yyyyMM") = VB6Format(row_新規("自勤務期間5"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数5") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数5") = wk_月数 Mod 12
@@ -1142,48 +1142,48 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数5") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
 
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード6") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ6") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間6") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名6") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ6") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間6") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード6") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ6") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間6") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名6") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ6") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間6") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間6") = DBNull.Value
                                                 row_新規1("至勤務期間6") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間6") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間6") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間6") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間6") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック6") = False
                                                 row_新規("準則外階級名6") = DBNull.Value
                                                 row_新規1("準則外階級チェック6") = False
                                                 row_新規1("準則外階級名6") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック6") = True
-                                                row_新規("準則外階級名6") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名6") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック6") = True
-                                                row_新規1("準則外階級名6") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名6") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数6") = 0
                                                 row_新規("勤務月数6") = 0
                                                 row_新規1("勤務年数6") = 0
                                                 row_新規1("勤務月数6") = 0
                                             Else
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間5"), "yyyyMM") = VB6Format(row_新規("自勤務期間6"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数6") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数6") = wk_月数 Mod 12
@@ -1191,50 +1191,50 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数6") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
                                         '20160414 追加↑
                                         '20170324 追加 ↓
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード7") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ7") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規("自勤務期間7") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名7") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ7") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間7") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード7") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ7") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規("自勤務期間7") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名7") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ7") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間7") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間7") = DBNull.Value
                                                 row_新規1("至勤務期間7") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間7") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間7") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間7") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間7") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック7") = False
                                                 row_新規("準則外階級名7") = DBNull.Value
                                                 row_新規1("準則外階級チェック7") = False
                                                 row_新規1("準則外階級名7") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック7") = True
-                                                row_新規("準則外階級名7") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名7") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック7") = True
-                                                row_新規1("準則外階級名7") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名7") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数7") = 0
                                                 row_新規("勤務月数7") = 0
                                                 row_新規1("勤務年数7") = 0
                                                 row_新規1("勤務月数7") = 0
                                             Else
 
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間6"), "yyyyMM") = VB6Format(row_新規("自勤務期間7"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数7") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数7") = wk_月数 Mod 12
@@ -1242,56 +1242,56 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数7") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
                                         '20170324 追加 ↑
                                         '20160414 追加 ↓
-                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報クロック Then
-                                            row_新規("基礎階級コード8") = rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード")
-                                            row_新規("再入団フラグ8") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
+                                        If rsT_勤務情報.Rows.Count() <> wk_勤務情報行 Then
+                                            row_新規("基礎階級コード8") = rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード")
+                                            row_新規("再入団フラグ8") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
                                             '20170324 修正 ↓
-                                            row_新規("自勤務期間8") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy年M月d日")
-                                            row_新規1("基礎階級名8") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報クロック)("基本階級コード"))
-                                            row_新規1("再入団フラグ8") = rsT_勤務情報.Rows(wk_勤務情報クロック)("再入団フラグ")
-                                            row_新規1("自勤務期間8") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間")) Then
+                                            row_新規("自勤務期間8") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy年M月d日")
+                                            row_新規1("基礎階級名8") = GetBaseRankName(Cn, rsT_勤務情報.Rows(wk_勤務情報行)("基本階級コード"))
+                                            row_新規1("再入団フラグ8") = rsT_勤務情報.Rows(wk_勤務情報行)("再入団フラグ")
+                                            row_新規1("自勤務期間8") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間")) Then
                                                 row_新規("至勤務期間8") = DBNull.Value
                                                 row_新規1("至勤務期間8") = DBNull.Value
                                             Else
-                                                row_新規("至勤務期間8") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy年M月d日")
-                                                row_新規1("至勤務期間8") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至勤務期間8") = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy年M月d日")
+                                                row_新規1("至勤務期間8") = JpnFormat(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy/MM/dd", "ggge年M月d日")
                                                 ' Keeps slot 8's end date for the slot-1 comparison
                                                 ' on the member's next page. It is only updated when
                                                 ' slot 8 has an end date, so a null end leaves the
                                                 ' earlier value in place.
-                                                wk_自勤務期間 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM")
+                                                wk_自勤務期間 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM")
                                             End If
-                                            If rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報クロック)("階級コード") <= 7 Then
+                                            If rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") >= 1 And rsT_勤務情報.Rows(wk_勤務情報行)("階級コード") <= 7 Then
                                                 row_新規("準則外階級チェック8") = False
                                                 row_新規("準則外階級名8") = DBNull.Value
                                                 row_新規1("準則外階級チェック8") = False
                                                 row_新規1("準則外階級名8") = DBNull.Value
                                             Else
                                                 row_新規("準則外階級チェック8") = True
-                                                row_新規("準則外階級名8") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規("準則外階級名8") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                                 row_新規1("準則外階級チェック8") = True
-                                                row_新規1("準則外階級名8") = rsT_勤務情報.Rows(wk_勤務情報クロック)("階級名")
+                                                row_新規1("準則外階級名8") = rsT_勤務情報.Rows(wk_勤務情報行)("階級名")
                                             End If
                                             wk_年数 = 0
                                             wk_月数 = 0
                                             '20170126 追加 ↓
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyyMM") Then
                                                 row_新規("勤務年数8") = 0
                                                 row_新規("勤務月数8") = 0
                                                 row_新規1("勤務年数8") = 0
                                                 row_新規1("勤務月数8") = 0
                                             Else
                                                 '20161011 追加  ↓
-                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "yyyy")
+                                                wk_年数 = VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "yyyy") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "yyyy")
                                                 If VB6Format(row_新規("至勤務期間7"), "yyyyMM") = VB6Format(row_新規("自勤務期間8"), "yyyyMM") Then
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM")
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM")
                                                 Else
-                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報クロック)("自勤務期間"), "MM") + 1
+                                                    wk_月数 = (wk_年数) * 12 + VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("至勤務期間"), "MM") - VB6Format(rsT_勤務情報.Rows(wk_勤務情報行)("自勤務期間"), "MM") + 1
                                                 End If
                                                 row_新規("勤務年数8") = Int(wk_月数 / 12)
                                                 row_新規("勤務月数8") = wk_月数 Mod 12
@@ -1299,7 +1299,7 @@ Partial Class frm4010請求作成
                                                 row_新規1("勤務月数8") = wk_月数 Mod 12
                                             End If
 
-                                            wk_勤務情報クロック = wk_勤務情報クロック + 1
+                                            wk_勤務情報行 = wk_勤務情報行 + 1
                                         End If
                                         '20160414 追加 ↑
                                         '勤務情報マスタに書込み
