@@ -62,7 +62,7 @@ Partial Class frm4010請求作成
         Dim wk_勤務情報件数 As Integer
         Dim wk_除算情報件数 As Integer
         Dim wk_勤務情報行 As Integer
-        Dim wk_除算情報クロック As Integer
+        Dim wk_除算情報行 As Integer
         Dim wk_請求額 As String
         Dim wk_自勤務期間 As String
         Dim wk_請求年月 As String
@@ -628,14 +628,14 @@ Partial Class frm4010請求作成
 
                                     wk_団員ページ = 1
                                     wk_勤務情報行 = 0
-                                    wk_除算情報クロック = 0
+                                    wk_除算情報行 = 0
 
                                     ' Each pass writes one page with up to 8 service rows and up
                                     ' to 4 deduction rows, consuming both lists in date order. The
                                     ' loop ends only when both cursors reach their row counts. The
                                     ' service row read at 526 means every member gets at least one
                                     ' page.
-                                    Do Until (rsT_勤務情報.Rows.Count = wk_勤務情報行 And rsT_勤続除算.Rows.Count = wk_除算情報クロック)
+                                    Do Until (rsT_勤務情報.Rows.Count = wk_勤務情報行 And rsT_勤続除算.Rows.Count = wk_除算情報行)
 
                                         'テーブルにデータセット
                                         '団員情報
@@ -1319,32 +1319,32 @@ Partial Class frm4010請求作成
                                         ' page. On the database row, only reason codes 1, 2, 8 and
                                         ' 9 are kept, and every other code is stored as 9. The
                                         ' report row carries only the reason name.
-                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報クロック Then
+                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報行 Then
                                             '20160626 追加↓
                                             '20161019 除算理由コード「3」「4」「5」「6」「7」「10」「11」コードを「9」に変換
-                                            If rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 9 Then
-                                                row_新規("除算理由コード1") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード")
+                                            If rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 9 Then
+                                                row_新規("除算理由コード1") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード")
                                             Else
                                                 row_新規("除算理由コード1") = 9
                                             End If
                                             '20160626 追加↑
-                                            row_新規("除算理由名1") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規("自除算期間1") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy年M月d日")
-                                            row_新規1("除算理由名1") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規1("自除算期間1") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日")) Then
+                                            row_新規("除算理由名1") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規("自除算期間1") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy年M月d日")
+                                            row_新規1("除算理由名1") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規1("自除算期間1") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日")) Then
                                                 row_新規("至除算期間1") = DBNull.Value
                                                 row_新規1("至除算期間1") = DBNull.Value
                                             Else
-                                                row_新規("至除算期間1") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy年M月d日")
-                                                row_新規1("至除算期間1") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至除算期間1") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy年M月d日")
+                                                row_新規1("至除算期間1") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
                                             wk_除算月数 = 0
 
                                             ' Deduction periods that end in or before the latest
                                             ' paid retirement month count as 0, using the same
                                             ' test as 827.
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMM") Then
                                                 row_新規("除算年数1") = 0
                                                 row_新規("除算月数1") = 0
                                                 row_新規1("除算年数1") = 0
@@ -1365,7 +1365,7 @@ Partial Class frm4010請求作成
                                                     ' months (04/01–09/30) and 6 months (10/01–03/31)
                                                     ' give 12, which is 1 year 0 months. A row that
                                                     ' crosses either boundary adds nothing.
-                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMMdd") Then
+                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMMdd") Then
                                                         wk_除算月数 = wk_除算月数 + rsT_勤続除算月数.Rows(wk_K)("月数")
                                                     End If
                                                     wk_K = wk_K + 1
@@ -1376,32 +1376,32 @@ Partial Class frm4010請求作成
                                                 row_新規1("除算月数1") = wk_除算月数 Mod 12
                                             End If
 
-                                            wk_除算情報クロック = wk_除算情報クロック + 1
+                                            wk_除算情報行 = wk_除算情報行 + 1
                                         End If
 
-                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報クロック Then
+                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報行 Then
                                             '20160626 追加↓
                                             '20160907 除算理由コード「3」「4」「5」「6」「7」「10」「11」コードを「9」に変換（理由：数字入力の際エラー発生）
-                                            If rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 9 Then
-                                                row_新規("除算理由コード2") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード")
+                                            If rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 9 Then
+                                                row_新規("除算理由コード2") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード")
                                             Else
                                                 row_新規("除算理由コード2") = 9
                                             End If
                                             '20160626 追加↑
-                                            row_新規("除算理由名2") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規("自除算期間2") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy年M月d日")
-                                            row_新規1("除算理由名2") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規1("自除算期間2") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日")) Then
+                                            row_新規("除算理由名2") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規("自除算期間2") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy年M月d日")
+                                            row_新規1("除算理由名2") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規1("自除算期間2") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日")) Then
                                                 row_新規("至除算期間2") = DBNull.Value
                                                 row_新規1("至除算期間2") = DBNull.Value
                                             Else
-                                                row_新規("至除算期間2") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy年M月d日")
-                                                row_新規1("至除算期間2") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至除算期間2") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy年M月d日")
+                                                row_新規1("至除算期間2") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
                                             wk_除算月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMM") Then
                                                 row_新規("除算年数2") = 0
                                                 row_新規("除算月数2") = 0
                                                 row_新規1("除算年数2") = 0
@@ -1409,7 +1409,7 @@ Partial Class frm4010請求作成
                                             Else
                                                 wk_K = 0
                                                 Do Until rsT_勤続除算月数.Rows.Count() = wk_K
-                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMMdd") Then
+                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMMdd") Then
                                                         wk_除算月数 = wk_除算月数 + rsT_勤続除算月数.Rows(wk_K)("月数")
                                                     End If
                                                     wk_K = wk_K + 1
@@ -1420,31 +1420,31 @@ Partial Class frm4010請求作成
                                                 row_新規1("除算月数2") = wk_除算月数 Mod 12
                                             End If
 
-                                            wk_除算情報クロック = wk_除算情報クロック + 1
+                                            wk_除算情報行 = wk_除算情報行 + 1
                                         End If
 
-                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報クロック Then
+                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報行 Then
                                             '20160626 追加↓
-                                            If rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 9 Then
-                                                row_新規("除算理由コード3") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード")
+                                            If rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 9 Then
+                                                row_新規("除算理由コード3") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード")
                                             Else
                                                 row_新規("除算理由コード3") = 9
                                             End If
                                             '20160626 追加↑
-                                            row_新規("除算理由名3") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規("自除算期間3") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy年M月d日")
-                                            row_新規1("除算理由名3") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規1("自除算期間3") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日")) Then
+                                            row_新規("除算理由名3") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規("自除算期間3") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy年M月d日")
+                                            row_新規1("除算理由名3") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規1("自除算期間3") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日")) Then
                                                 row_新規("至除算期間3") = DBNull.Value
                                                 row_新規1("至除算期間3") = DBNull.Value
                                             Else
-                                                row_新規("至除算期間3") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy年M月d日")
-                                                row_新規1("至除算期間3") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至除算期間3") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy年M月d日")
+                                                row_新規1("至除算期間3") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
                                             wk_除算月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMM") Then
                                                 row_新規("除算年数3") = 0
                                                 row_新規("除算月数3") = 0
                                                 row_新規1("除算年数3") = 0
@@ -1452,7 +1452,7 @@ Partial Class frm4010請求作成
                                             Else
                                                 wk_K = 0
                                                 Do Until rsT_勤続除算月数.Rows.Count() = wk_K
-                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMMdd") Then
+                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMMdd") Then
                                                         wk_除算月数 = wk_除算月数 + rsT_勤続除算月数.Rows(wk_K)("月数")
                                                     End If
                                                     wk_K = wk_K + 1
@@ -1463,31 +1463,31 @@ Partial Class frm4010請求作成
                                                 row_新規1("除算月数3") = wk_除算月数 Mod 12
                                             End If
 
-                                            wk_除算情報クロック = wk_除算情報クロック + 1
+                                            wk_除算情報行 = wk_除算情報行 + 1
                                         End If
 
-                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報クロック Then
+                                        If rsT_勤続除算.Rows.Count() <> wk_除算情報行 Then
                                             '20160626 追加↓
-                                            If rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード") = 9 Then
-                                                row_新規("除算理由コード4") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由コード")
+                                            If rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 1 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 2 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 8 Or rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード") = 9 Then
+                                                row_新規("除算理由コード4") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由コード")
                                             Else
                                                 row_新規("除算理由コード4") = 9
                                             End If
                                             '20160626 追加↑
-                                            row_新規("除算理由名4") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規("自除算期間4") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy年M月d日")
-                                            row_新規1("除算理由名4") = rsT_勤続除算.Rows(wk_除算情報クロック)("除算理由名")
-                                            row_新規1("自除算期間4") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
-                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日")) Then
+                                            row_新規("除算理由名4") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規("自除算期間4") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy年M月d日")
+                                            row_新規1("除算理由名4") = rsT_勤続除算.Rows(wk_除算情報行)("除算理由名")
+                                            row_新規1("自除算期間4") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                            If IsDBNullEx(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日")) Then
                                                 row_新規("至除算期間4") = DBNull.Value
                                                 row_新規1("至除算期間4") = DBNull.Value
                                             Else
-                                                row_新規("至除算期間4") = VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy年M月d日")
-                                                row_新規1("至除算期間4") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
+                                                row_新規("至除算期間4") = VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy年M月d日")
+                                                row_新規1("至除算期間4") = JpnFormat(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyy/MM/dd", "ggge年M月d日")
                                             End If
                                             wk_除算月数 = 0
 
-                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMM") Then
+                                            If IIf(wk_直近退職年月日 = "", Nothing, UnJpnFormat(wk_直近退職年月日, "yyyy/MM/dd", "yyyyMM")) >= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMM") Then
                                                 row_新規("除算年数4") = 0
                                                 row_新規("除算月数4") = 0
                                                 row_新規1("除算年数4") = 0
@@ -1495,7 +1495,7 @@ Partial Class frm4010請求作成
                                             Else
                                                 wk_K = 0
                                                 Do Until rsT_勤続除算月数.Rows.Count() = wk_K
-                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報クロック)("至除算年月日"), "yyyyMMdd") Then
+                                                    If VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("自除算年月日"), "yyyyMMdd") <= VB6Format(rsT_勤続除算月数.Rows(wk_K)("自"), "yyyyMMdd") And VB6Format(rsT_勤続除算月数.Rows(wk_K)("至"), "yyyyMMdd") <= VB6Format(rsT_勤続除算.Rows(wk_除算情報行)("至除算年月日"), "yyyyMMdd") Then
                                                         wk_除算月数 = wk_除算月数 + rsT_勤続除算月数.Rows(wk_K)("月数")
                                                     End If
                                                     wk_K = wk_K + 1
@@ -1506,7 +1506,7 @@ Partial Class frm4010請求作成
                                                 row_新規1("除算月数4") = wk_除算月数 Mod 12
                                             End If
 
-                                            wk_除算情報クロック = wk_除算情報クロック + 1
+                                            wk_除算情報行 = wk_除算情報行 + 1
                                         End If
 
                                         '除算情報マスタに書込み
