@@ -421,7 +421,7 @@ Partial Friend Class frm2020階級情報
 
     Private Sub cmd_移動_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles _cmd_移動_1.Click, _cmd_移動_0.Click
 
-        Dim strDirect As Integer
+        Dim intDirect As Integer
         Dim intResult As Integer
         Dim sql As String
         Dim dt As DataTable = Nothing
@@ -431,9 +431,9 @@ Partial Friend Class frm2020階級情報
             '移動方向を設定
             Select Case CType(eventSender, Control).Name
                 Case Me._cmd_移動_0.Name
-                    strDirect = 0
+                    intDirect = 0
                 Case Me._cmd_移動_1.Name
-                    strDirect = 1
+                    intDirect = 1
             End Select
 
             '画面変更部分を初期色（白）に
@@ -513,7 +513,7 @@ Partial Friend Class frm2020階級情報
 
                 ' The parentheses pass a copy of the text, so gs_移動 cannot write back into
                 ' imtxt_団員番号 through this argument.
-                Call gs_移動((imtxt_団員番号.Text), Me, strDirect)
+                Call gs_移動((imtxt_団員番号.Text), Me, intDirect)
 
                 _cmd_移動_0.Enabled = True
                 _cmd_移動_1.Enabled = True
