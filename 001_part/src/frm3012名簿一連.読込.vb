@@ -169,7 +169,7 @@ Partial Friend Class frm3012名簿一連
     Private Sub fs_配列セット(ByRef db As MdbAccess)
         Dim Table As DataTable = Nothing
         Dim strSQL As String
-        Dim str退職日 As Date
+        Dim dte退職日 As Date
         Dim int勤務数 As Integer
 
         Try
@@ -185,11 +185,11 @@ Partial Friend Class frm3012名簿一連
             ' MAX always returns exactly one row, so Rows(0) exists. It is Null when the member
             ' has no paid period.
             If IsDBNullEx(Table.Rows(0)("直近退職日")) = False Then
-                str退職日 = CType(Table.Rows(0)("直近退職日"), Date)
+                dte退職日 = CType(Table.Rows(0)("直近退職日"), Date)
             Else
                 ' With no paid period, 1900/01/01 is used so that every service and excluded
                 ' period is loaded.
-                str退職日 = CType("1900/01/01", Date)
+                dte退職日 = CType("1900/01/01", Date)
             End If
 
             'クローズ処理
@@ -202,7 +202,7 @@ Partial Friend Class frm3012名簿一連
                          "T_勤務情報.内部番号 = T_団員.内部番号 AND " & _
                          "T_団員.消防団コード = T_階級コード.消防団コード AND " & _
                          "T_勤務情報.階級コード = T_階級コード.階級コード AND " & _
-                         "T_勤務情報.自勤務期間 > #" & VB6Format(str退職日, "M/d/yyyy") & "# " & _
+                         "T_勤務情報.自勤務期間 > #" & VB6Format(dte退職日, "M/d/yyyy") & "# " & _
                          "ORDER BY 自勤務期間 "
 
             Table = db.Query(strSQL)
@@ -255,7 +255,7 @@ Partial Friend Class frm3012名簿一連
             '除算情報を取得
             strSQL = "select * from T_除算情報 " & _
                      "WHERE T_除算情報.内部番号 = " & fstr内部番号 & " AND " & _
-                        "T_除算情報.自除算年月日 > #" & VB6Format(str退職日, "M/d/yyyy") & "# " & _
+                        "T_除算情報.自除算年月日 > #" & VB6Format(dte退職日, "M/d/yyyy") & "# " & _
                     "ORDER BY 自除算年月日 "
 
             Table = db.Query(strSQL)
@@ -286,7 +286,7 @@ Partial Friend Class frm3012名簿一連
 
             ' Set only after all three queries succeed. On any error the exception goes to the
             ' caller, and this value is left unchanged.
-            gdte直近支給日 = str退職日
+            gdte直近支給日 = dte退職日
 
         Catch ex As Exception
             Throw ex
