@@ -162,7 +162,7 @@ Partial Friend Class frm3020統計印刷
         Dim strAutonyaku As String
         Dim strBumonKey As String
         Dim strshozoku As String
-        Dim dteKizyunbi As String
+        Dim strKizyunbi As String
 
         Dim intNeNissuu As Integer
         Dim intBetuNissu As Integer
@@ -218,7 +218,7 @@ Partial Friend Class frm3020統計印刷
                         memStr = " "
                     End If
 
-                    dteKizyunbi = JpnFormat(imdte_在職年基準日.Value, "yyyy/MM/dd", "ggge年M月d日")
+                    strKizyunbi = JpnFormat(imdte_在職年基準日.Value, "yyyy/MM/dd", "ggge年M月d日")
 
                     Try
                         dtAddRpt = impDs.Tables("T_在職年数別消防団員数")
@@ -232,13 +232,13 @@ Partial Friend Class frm3020統計印刷
                             strSQL = strSQL & "Min(T_所属コード.所属コード) AS 所属コード, "
                             ' The reference date and the print date are embedded as literals, so
                             ' every row carries them as columns for the output.
-                            strSQL = strSQL & "'" & dteKizyunbi & "' AS 基準日, "
+                            strSQL = strSQL & "'" & strKizyunbi & "' AS 基準日, "
                             strSQL = strSQL & "T_団体.団体名, "
                             strSQL = strSQL & "T_消防団.消防団名, "
                             strSQL = strSQL & "'" & memStr & "' AS 印刷日 "
                             strSQL = strSQL & "FROM T_団体, T_所属コード INNER JOIN T_消防団 ON T_所属コード.消防団コード = T_消防団.消防団コード "
                             strSQL = strSQL & "WHERE (((T_所属コード.消防団コード)=" & gstr消防団コード & ")) "
-                            strSQL = strSQL & "GROUP BY Left(T_所属コード.所属コード,2), T_所属コード.消防団コード, '" & dteKizyunbi & "', T_団体.団体名, T_消防団.消防団名, '" & memStr & "' "
+                            strSQL = strSQL & "GROUP BY Left(T_所属コード.所属コード,2), T_所属コード.消防団コード, '" & strKizyunbi & "', T_団体.団体名, T_消防団.消防団名, '" & memStr & "' "
                             strSQL = strSQL & "ORDER BY Min(T_所属コード.所属コード); "
 
                             dtImaiData = db.Query(strSQL)
