@@ -118,7 +118,7 @@ Partial Friend Class frm4020FD作成
         '   文字列抽出用セレクト文
         Dim SQL_STR As String
         '   日付用変数
-        Dim lng_Date As Date
+        Dim dte_Date As Date
         Dim lngcnt As Integer
         Dim i As Integer
         Dim k As Integer
@@ -141,14 +141,14 @@ Partial Friend Class frm4020FD作成
                 ' it are loaded, so a rejoined member is counted from the new service only. A
                 ' period starting on that same day is excluded.
                 If Trim(fstr直近退職年月日) <> "" Then
-                    lng_Date = VB6Format(fstr直近退職年月日, "yyyy/MM/dd")
+                    dte_Date = VB6Format(fstr直近退職年月日, "yyyy/MM/dd")
                     '   SQL文初期化
                     SQL_STR = "SELECT T_勤務情報.*, T_階級コード.基本階級コード "
                     SQL_STR = SQL_STR & "FROM T_勤務情報 INNER JOIN T_階級コード "
                     SQL_STR = SQL_STR & "ON T_勤務情報.階級コード = T_階級コード.階級コード "
                     ' Access date literals inside # are read as month/day/year, so the date is
                     ' reformatted to that order whatever the system locale.
-                    SQL_STR = SQL_STR & "WHERE 自勤務期間 > #" & VB6Format(lng_Date, "M/d/yyyy") & "# "
+                    SQL_STR = SQL_STR & "WHERE 自勤務期間 > #" & VB6Format(dte_Date, "M/d/yyyy") & "# "
                     SQL_STR = SQL_STR & "  AND 内部番号 = " & flng内部番号 & " "
                     ' The ordering fixes which slot each period lands in. Slot 1 is the earliest
                     ' period, and later steps depend on that order.
@@ -202,12 +202,12 @@ Partial Friend Class frm4020FD作成
             '   除算情報配列セット
             '////////////////////////////////////////////////////////////////////////////////////
             Try
-                ' lng_Date is set only in the matching branch above. This test must stay the same
+                ' dte_Date is set only in the matching branch above. This test must stay the same
                 ' as that one, or the deduction query would use an unset date.
                 If Trim(fstr直近退職年月日) <> "" Then
                     '   SQL文初期化
                     SQL_STR = "SELECT * FROM T_除算情報 "
-                    SQL_STR = SQL_STR & "WHERE T_除算情報.自除算年月日 > #" & VB6Format(lng_Date, "M/d/yyyy") & "# "
+                    SQL_STR = SQL_STR & "WHERE T_除算情報.自除算年月日 > #" & VB6Format(dte_Date, "M/d/yyyy") & "# "
 
                     SQL_STR = SQL_STR & "  AND 内部番号 = " & flng内部番号 & " "
                     SQL_STR = SQL_STR & "ORDER BY 自除算年月日 "
