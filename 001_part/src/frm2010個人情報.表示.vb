@@ -197,13 +197,6 @@ Partial Friend Class frm2010個人情報
         Dim objRow As DataRow
         Dim SqlStr As String
         Dim iI As Integer
-        Dim str空文字 As String
-        Dim str空欄 As String
-        Dim dte空日付 As Nullable(Of DateTime)
-
-        dte空日付 = Nothing
-        str空文字 = ""
-        str空欄 = ""
 
         Try
 
@@ -238,7 +231,7 @@ Partial Friend Class frm2010個人情報
                     End If
 
                     imtxt_カナ.Text = objRow("カナ氏名").ToString
-                    imdte_生年月日.Value = If(IsDBNullEx(objRow("生年月日")), dte空日付, CType(objRow("生年月日"), Nullable(Of DateTime)))
+                    imdte_生年月日.Value = If(IsDBNullEx(objRow("生年月日")), Nothing, CType(objRow("生年月日"), Nullable(Of DateTime)))
                     ' DateDiff with DateInterval.Year counts year boundaries crossed, not whole
                     ' years lived, so one is taken off while this year's birthday is still ahead.
                     ' Both sides are zero-padded MMdd strings, so comparing them as text orders
@@ -249,85 +242,85 @@ Partial Friend Class frm2010個人情報
                     Else
                         imnum_年齢.Value = DateDiff(DateInterval.Year, CDate(imdte_生年月日.Value), Today)
                     End If
-                    If objRow("メモ").ToString <> str空文字 Then
+                    If objRow("メモ").ToString <> "" Then
                         imtxt_メモ.Text = objRow("メモ").ToString
                     Else
-                        imtxt_メモ.Text = str空欄
+                        imtxt_メモ.Text = ""
                     End If
-                    If objRow("メモ2").ToString <> str空文字 Then
+                    If objRow("メモ2").ToString <> "" Then
                         imtxt_メモ2.Text = objRow("メモ2").ToString
                     Else
-                        imtxt_メモ2.Text = str空欄
+                        imtxt_メモ2.Text = ""
                     End If
-                    If objRow("メモ3").ToString <> str空文字 Then
+                    If objRow("メモ3").ToString <> "" Then
                         imtxt_メモ3.Text = objRow("メモ3").ToString
                     Else
-                        imtxt_メモ3.Text = str空欄
+                        imtxt_メモ3.Text = ""
                     End If
-                    If objRow("メモ4").ToString <> str空文字 Then
+                    If objRow("メモ4").ToString <> "" Then
                         imtxt_メモ4.Text = objRow("メモ4").ToString
                     Else
-                        imtxt_メモ4.Text = str空欄
+                        imtxt_メモ4.Text = ""
                     End If
-                    If objRow("メモ5").ToString <> str空文字 Then
+                    If objRow("メモ5").ToString <> "" Then
                         imtxt_メモ5.Text = objRow("メモ5").ToString
                     Else
-                        imtxt_メモ5.Text = str空欄
+                        imtxt_メモ5.Text = ""
                     End If
-                    If objRow("メモ6").ToString <> str空文字 Then
+                    If objRow("メモ6").ToString <> "" Then
                         imtxt_メモ6.Text = objRow("メモ6").ToString
                     Else
-                        imtxt_メモ6.Text = str空欄
+                        imtxt_メモ6.Text = ""
                     End If
-                    If objRow("メモ7").ToString <> str空文字 Then
+                    If objRow("メモ7").ToString <> "" Then
                         imtxt_メモ7.Text = objRow("メモ7").ToString
                     Else
-                        imtxt_メモ7.Text = str空欄
+                        imtxt_メモ7.Text = ""
                     End If
-                    If objRow("メモ8").ToString <> str空文字 Then
+                    If objRow("メモ8").ToString <> "" Then
                         imtxt_メモ8.Text = objRow("メモ8").ToString
                     Else
-                        imtxt_メモ8.Text = str空欄
+                        imtxt_メモ8.Text = ""
                     End If
-                    If objRow("メモ9").ToString <> str空文字 Then
+                    If objRow("メモ9").ToString <> "" Then
                         imtxt_メモ9.Text = objRow("メモ9").ToString
                     Else
-                        imtxt_メモ9.Text = str空欄
+                        imtxt_メモ9.Text = ""
                     End If
-                    If objRow("メモ10").ToString <> str空文字 Then
+                    If objRow("メモ10").ToString <> "" Then
                         imtxt_メモ10.Text = objRow("メモ10").ToString
                     Else
-                        imtxt_メモ10.Text = str空欄
+                        imtxt_メモ10.Text = ""
                     End If
-                    If objRow("メモ11").ToString <> str空文字 Then
+                    If objRow("メモ11").ToString <> "" Then
                         imtxt_メモ11.Text = objRow("メモ11").ToString
                     Else
-                        imtxt_メモ11.Text = str空欄
+                        imtxt_メモ11.Text = ""
                     End If
-                    If objRow("メモ12").ToString <> str空文字 Then
+                    If objRow("メモ12").ToString <> "" Then
                         imtxt_メモ12.Text = objRow("メモ12").ToString
                     Else
-                        imtxt_メモ12.Text = str空欄
+                        imtxt_メモ12.Text = ""
                     End If
-                    If objRow("金融機関コード").ToString <> str空文字 Then
+                    If objRow("金融機関コード").ToString <> "" Then
                         imtxt_金融機関コード.Text = objRow("金融機関コード").ToString
                     Else
-                        imtxt_金融機関コード.Text = str空欄
+                        imtxt_金融機関コード.Text = ""
                     End If
-                    If objRow("金融機関名称").ToString <> str空文字 Then
+                    If objRow("金融機関名称").ToString <> "" Then
                         imtxt_金融機関名称.Text = objRow("金融機関名称").ToString
                     Else
-                        imtxt_金融機関名称.Text = str空欄
+                        imtxt_金融機関名称.Text = ""
                     End If
-                    If objRow("支店コード").ToString <> str空文字 Then
+                    If objRow("支店コード").ToString <> "" Then
                         imtxt_支店コード.Text = objRow("支店コード").ToString
                     Else
-                        imtxt_支店コード.Text = str空欄
+                        imtxt_支店コード.Text = ""
                     End If
-                    If objRow("支店名称").ToString <> str空文字 Then
+                    If objRow("支店名称").ToString <> "" Then
                         imtxt_支店名称.Text = objRow("支店名称").ToString
                     Else
-                        imtxt_支店名称.Text = str空欄
+                        imtxt_支店名称.Text = ""
                     End If
 
                     'DBのデータで特定
@@ -340,7 +333,7 @@ Partial Friend Class frm2010個人情報
                     '1
 
                     cbo_預金種目.SelectedIndex = -1
-                    If objRow("預金種目").ToString <> str空文字 Then
+                    If objRow("預金種目").ToString <> "" Then
                         ' Each candidate is selected in turn so that its Text can be read. If
                         ' nothing matches, the loop ends with the last item selected. With an
                         ' empty list, the index stays at -1.
@@ -355,46 +348,46 @@ Partial Friend Class frm2010個人情報
                         Next
                     End If
 
-                    If objRow("口座番号").ToString <> str空文字 Then
+                    If objRow("口座番号").ToString <> "" Then
                         imtxt_口座番号.Text = objRow("口座番号").ToString
                     Else
-                        imtxt_口座番号.Text = str空欄
+                        imtxt_口座番号.Text = ""
                     End If
-                    If objRow("口座名義人名").ToString <> str空文字 Then
+                    If objRow("口座名義人名").ToString <> "" Then
                         imtxt_口座名義人.Text = objRow("口座名義人名").ToString
                     Else
-                        imtxt_口座名義人.Text = str空欄
+                        imtxt_口座名義人.Text = ""
                     End If
                     ' A null postal code is cleared through Value instead of Text.
                     If IsDBNullEx(objRow("郵便番号")) = False Then
                         immsk_郵便番号.Text = CType(objRow("郵便番号"), String)
                     Else
-                        immsk_郵便番号.Value = str空欄
+                        immsk_郵便番号.Value = ""
                     End If
-                    If objRow("住所1").ToString <> str空欄 Then
+                    If objRow("住所1").ToString <> "" Then
                         _imtxt_住所_0.Text = objRow("住所1").ToString
                     Else
-                        _imtxt_住所_0.Text = str空欄
+                        _imtxt_住所_0.Text = ""
                     End If
-                    If objRow("住所2").ToString <> str空欄 Then
+                    If objRow("住所2").ToString <> "" Then
                         _imtxt_住所_1.Text = objRow("住所2").ToString
                     Else
-                        _imtxt_住所_1.Text = str空欄
+                        _imtxt_住所_1.Text = ""
                     End If
-                    If objRow("電話自宅").ToString <> str空文字 Then
+                    If objRow("電話自宅").ToString <> "" Then
                         imtxt_電話自宅.Text = objRow("電話自宅").ToString
                     Else
-                        imtxt_電話自宅.Text = str空欄
+                        imtxt_電話自宅.Text = ""
                     End If
-                    If objRow("勤務先名").ToString <> str空文字 Then
+                    If objRow("勤務先名").ToString <> "" Then
                         imtxt_勤務先名.Text = objRow("勤務先名").ToString
                     Else
-                        imtxt_勤務先名.Text = str空欄
+                        imtxt_勤務先名.Text = ""
                     End If
-                    If objRow("電話勤務先").ToString <> str空文字 Then
+                    If objRow("電話勤務先").ToString <> "" Then
                         imtxt_電話勤務.Text = objRow("電話勤務先").ToString
                     Else
-                        imtxt_電話勤務.Text = str空欄
+                        imtxt_電話勤務.Text = ""
                     End If
                     ' True selects the first workplace option. Any other value selects the second.
                     If objRow("勤務地区分フラグ") = True Then
@@ -435,25 +428,25 @@ Partial Friend Class frm2010個人情報
 
                     Next
 
-                    If objRow("団員遺族代表者名").ToString <> str空文字 Then
+                    If objRow("団員遺族代表者名").ToString <> "" Then
                         imtxt_団員遺族代表者名.Text = objRow("団員遺族代表者名").ToString
                     Else
-                        imtxt_団員遺族代表者名.Text = str空欄
+                        imtxt_団員遺族代表者名.Text = ""
                     End If
                     If IsDBNullEx(objRow("団員遺族郵便番号")) = False Then
                         immsk_団員遺族郵便番号.Text = CType(objRow("団員遺族郵便番号"), String)
                     Else
-                        immsk_団員遺族郵便番号.Value = str空欄
+                        immsk_団員遺族郵便番号.Value = ""
                     End If
-                    If objRow("団員遺族住所1").ToString <> str空文字 Then
+                    If objRow("団員遺族住所1").ToString <> "" Then
                         imtxt_団員遺族住所1.Text = objRow("団員遺族住所1").ToString
                     Else
-                        imtxt_団員遺族住所1.Text = str空欄
+                        imtxt_団員遺族住所1.Text = ""
                     End If
-                    If objRow("団員遺族住所2").ToString <> str空文字 Then
+                    If objRow("団員遺族住所2").ToString <> "" Then
                         imtxt_団員遺族住所2.Text = objRow("団員遺族住所2").ToString
                     Else
-                        imtxt_団員遺族住所2.Text = str空欄
+                        imtxt_団員遺族住所2.Text = ""
                     End If
 
                 Next
