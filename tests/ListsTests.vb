@@ -411,6 +411,19 @@ Public Class ListsTests
     End Sub
 
     <Fact>
+    Public Sub Job23_Statistics_SixOccupationsAllAddToTheTotal()
+        ' An occupation table of six (neither 18 nor 5): no column is kept out of the division's total.
+        Add("T_職業コード", "職業コード", 6, "職業名", "学生")
+        Dim f = Open("frm3020統計印刷")
+        DirectCast(Ctl(f, "imdte_所属基準日"), GrapeCity.Win.Editors.GcDateTime).Value = #4/1/2020#
+        Click(f, "cmd_所属出力")
+        Assert.Equal("処理が終了しました。", Msg(f))
+        Dim jobs = Csv("_所属部門別職業調")
+        Assert.Equal("""第一分団"",2,0,0,0,0,2,0,2,0,0,0,0", jobs(4))
+        Assert.Equal("""合計"",2,0,0,0,0,2,0,2,0,0,0,0", jobs(6))
+    End Sub
+
+    <Fact>
     Public Sub Rule_LatestPeriodPerMember()
         ' D's periods, the newer one (retired) entered first.
         Dim code = CStr(Query("SELECT 消防団コード FROM T_消防団").Rows(0)(0))

@@ -460,9 +460,9 @@ Partial Friend Class frm3020統計印刷
                         For iRec = 1 To intKousei.Length - 1
                             ' Column 14 (or column 2 when there are 5 occupations) is kept out of
                             ' the total. This way a member counted twice above adds only once to
-                            ' column 0.
-                            If int職業Cnt = 18 And iRec <> 14 _
-                            Or int職業Cnt = 5 And iRec <> 2 Then
+                            ' column 0. With any other number of occupations every column adds.
+                            If Not (int職業Cnt = 18 And iRec = 14 _
+                            Or int職業Cnt = 5 And iRec = 2) Then
                                 intKousei(0) = intKousei(0) + intKousei(iRec)
                             End If
 
